@@ -1,0 +1,208 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_ST_OUT
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_ST_OUT))
+        Me.cmdSave = New System.Windows.Forms.Button()
+        Me.btnAdd = New System.Windows.Forms.Button()
+        Me.CndClose = New System.Windows.Forms.Button()
+        Me.txtOffSend_nm = New System.Windows.Forms.TextBox()
+        Me.txtOffSend_ID = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.FG = New AxVSFlex8U.AxVSFlexGrid()
+        Me.btnDel = New System.Windows.Forms.Button()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Panel1.SuspendLayout()
+        CType(Me.FG, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'cmdSave
+        '
+        Me.cmdSave.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.cmdSave.Font = New System.Drawing.Font("Phetsarath OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdSave.Image = CType(resources.GetObject("cmdSave.Image"), System.Drawing.Image)
+        Me.cmdSave.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdSave.Location = New System.Drawing.Point(183, 13)
+        Me.cmdSave.Name = "cmdSave"
+        Me.cmdSave.Size = New System.Drawing.Size(117, 52)
+        Me.cmdSave.TabIndex = 69
+        Me.cmdSave.Text = "ບັນທຶກ"
+        Me.cmdSave.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.cmdSave.UseVisualStyleBackColor = False
+        '
+        'btnAdd
+        '
+        Me.btnAdd.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.btnAdd.Font = New System.Drawing.Font("Phetsarath OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnAdd.ForeColor = System.Drawing.Color.Black
+        Me.btnAdd.Image = CType(resources.GetObject("btnAdd.Image"), System.Drawing.Image)
+        Me.btnAdd.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAdd.Location = New System.Drawing.Point(64, 13)
+        Me.btnAdd.Name = "btnAdd"
+        Me.btnAdd.Size = New System.Drawing.Size(117, 52)
+        Me.btnAdd.TabIndex = 68
+        Me.btnAdd.Text = "ເລືອກໂອນ"
+        Me.btnAdd.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnAdd.UseVisualStyleBackColor = False
+        '
+        'CndClose
+        '
+        Me.CndClose.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CndClose.Image = CType(resources.GetObject("CndClose.Image"), System.Drawing.Image)
+        Me.CndClose.Location = New System.Drawing.Point(5, 12)
+        Me.CndClose.Name = "CndClose"
+        Me.CndClose.Size = New System.Drawing.Size(55, 52)
+        Me.CndClose.TabIndex = 67
+        Me.CndClose.UseVisualStyleBackColor = False
+        '
+        'txtOffSend_nm
+        '
+        Me.txtOffSend_nm.BackColor = System.Drawing.SystemColors.Window
+        Me.txtOffSend_nm.Font = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOffSend_nm.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtOffSend_nm.Location = New System.Drawing.Point(181, 106)
+        Me.txtOffSend_nm.Name = "txtOffSend_nm"
+        Me.txtOffSend_nm.Size = New System.Drawing.Size(729, 35)
+        Me.txtOffSend_nm.TabIndex = 98
+        '
+        'txtOffSend_ID
+        '
+        Me.txtOffSend_ID.BackColor = System.Drawing.SystemColors.Window
+        Me.txtOffSend_ID.Font = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOffSend_ID.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.txtOffSend_ID.Location = New System.Drawing.Point(181, 68)
+        Me.txtOffSend_ID.Name = "txtOffSend_ID"
+        Me.txtOffSend_ID.ReadOnly = True
+        Me.txtOffSend_ID.Size = New System.Drawing.Size(237, 35)
+        Me.txtOffSend_ID.TabIndex = 97
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Font = New System.Drawing.Font("Phetsarath OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label16.ForeColor = System.Drawing.Color.MidnightBlue
+        Me.Label16.Location = New System.Drawing.Point(104, 116)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(71, 25)
+        Me.Label16.TabIndex = 96
+        Me.Label16.Text = "ຊື່ພະແນກ:"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Phetsarath OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.MidnightBlue
+        Me.Label1.Location = New System.Drawing.Point(122, 74)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(53, 25)
+        Me.Label1.TabIndex = 99
+        Me.Label1.Text = "ລະຫັດ:"
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.Controls.Add(Me.FG)
+        Me.Panel1.Location = New System.Drawing.Point(12, 68)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(931, 434)
+        Me.Panel1.TabIndex = 100
+        '
+        'FG
+        '
+        Me.FG.DataSource = Nothing
+        Me.FG.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FG.Location = New System.Drawing.Point(0, 0)
+        Me.FG.Name = "FG"
+        Me.FG.OcxState = CType(resources.GetObject("FG.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.FG.Size = New System.Drawing.Size(931, 434)
+        Me.FG.TabIndex = 101
+        '
+        'btnDel
+        '
+        Me.btnDel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.btnDel.Font = New System.Drawing.Font("Phetsarath OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDel.ForeColor = System.Drawing.Color.Black
+        Me.btnDel.Image = CType(resources.GetObject("btnDel.Image"), System.Drawing.Image)
+        Me.btnDel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDel.Location = New System.Drawing.Point(301, 13)
+        Me.btnDel.Name = "btnDel"
+        Me.btnDel.Size = New System.Drawing.Size(117, 52)
+        Me.btnDel.TabIndex = 101
+        Me.btnDel.Text = "ລຶບ"
+        Me.btnDel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnDel.UseVisualStyleBackColor = False
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Phetsarath OT", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.MidnightBlue
+        Me.Label2.Location = New System.Drawing.Point(504, 9)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(439, 50)
+        Me.Label2.TabIndex = 102
+        Me.Label2.Text = "ລາຍການໂອນເອກະສານໃຫ້ພະແນກ"
+        '
+        'Frm_ST_OUT
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 24.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(187, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(249, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(943, 502)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.btnDel)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txtOffSend_nm)
+        Me.Controls.Add(Me.txtOffSend_ID)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.cmdSave)
+        Me.Controls.Add(Me.btnAdd)
+        Me.Controls.Add(Me.CndClose)
+        Me.Font = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Margin = New System.Windows.Forms.Padding(4, 6, 4, 6)
+        Me.Name = "Frm_ST_OUT"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "ລານການໂອນໃຫ້ພະແນກ"
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.FG, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents CndClose As System.Windows.Forms.Button
+    Friend WithEvents txtOffSend_nm As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffSend_ID As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents FG As AxVSFlex8U.AxVSFlexGrid
+    Friend WithEvents btnDel As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+End Class
