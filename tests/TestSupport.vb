@@ -1,0 +1,82 @@
+Imports System.Reflection
+Imports SyreRen
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+End Class
+
+''' <summary>Drives the program as a user would: its login, clicks, keys and message boxes.</summary>
+Public Module TestSupport
+    Public Const AdminID As String = "admin"
+    Public Const AdminPassword As String = "admin"
+    Private loggedIn As Boolean
+
+    ''' <summary>Logs in once as the seeded administrator through FrmLogin, as the program starts.</summary>
+    Public Sub LogIn()
+        If loggedIn Then Return
+        Dim f = SyreRen.My.MyProject.Forms.FrmLogin
+        f.Show()
+        f.txtUserID.Text = AdminID
+        Key(f.txtUserID, Keys.Enter)
+        f.txtPassword.Text = AdminPassword
+        Click(f.Button1)
+        loggedIn = (MUserID = AdminID)
+        Assert.True(loggedIn, "the seeded administrator could not log in")
+    End Sub
+
+    ''' <summary>Runs action; each message box shown meanwhile is answered with result and its text kept.</summary>
+    Public Function Answer(result As DialogResult, action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 30}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                       f.DialogResult = result
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>Raises the Click of a control or a menu/tool item.</summary>
+    Public Sub Click(item As Object)
+        If TypeOf item Is ToolStripItem Then
+            DirectCast(item, ToolStripItem).PerformClick()
+        Else
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item, {EventArgs.Empty})
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises KeyDown, KeyPress (for Enter) and KeyUp on a control.</summary>
+    Public Sub Key(ctl As Control, k As Keys)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(Control).GetMethod("OnKeyDown", flags).Invoke(ctl, {New KeyEventArgs(k)})
+        If k = Keys.Enter Then GetType(Control).GetMethod("OnKeyPress", flags).Invoke(ctl, {New KeyPressEventArgs(ChrW(13))})
+        GetType(Control).GetMethod("OnKeyUp", flags).Invoke(ctl, {New KeyEventArgs(k)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>First value of the first row, read through the program's connection (Nothing when no row).</summary>
+    Public Function Scalar(sql As String) As Object
+        Dim rs As New ADODB.Recordset
+        LoadData(sql, rs)
+        If rs.RecordCount = 0 Then Return Nothing
+        Return rs.Fields(0).Value
+    End Function
+
+    Public Sub Exec(sql As String)
+        CNN.Execute(sql)
+    End Sub
+End Module
