@@ -22,3 +22,14 @@ INSERT INTO AP_Header VALUES
   ('2', 'ລາຍງານເອກະສານອອກ', '', '', '', '', '', 'ວຽງຈັນ'),
   ('3', 'ສະຖິຕິເອກະສານເຂົ້າ', '', '', '', '', '', 'ວຽງຈັນ'),
   ('4', 'ສະຖິຕິເອກະສານອອກ', '', '', '', '', '', 'ວຽງຈັນ');
+-- The row whose Location holds the scan folder (frmDoc_Out's scan button), never listed as an office.
+INSERT INTO AP_Office (off_id, off_nm, Location) VALUES ('sa', 'sa', '');
+-- One entry in each list, so the document forms' pickers and lists have a first item to select.
+INSERT INTO AP_OffSend VALUES ('00001', 'ຫ້ອງການລັດຖະບານ');
+INSERT INTO AP_OffSend_out VALUES ('00001', 'ຫ້ອງການລັດຖະບານ');
+INSERT INTO AP_Location VALUES ('00001', 'ຫ້ອງການ');
+INSERT INTO AP_Location_Out VALUES ('00001', 'ຫ້ອງການ');
+INSERT INTO AP_Document VALUES ('00001', 'ໜັງສືແຈ້ງການ');
+INSERT INTO AP_PersRec VALUES ('00001', 'ຫົວໜ້າຫ້ອງການ');
+INSERT INTO AP_PersRec_Out VALUES ('00001', 'ຫົວໜ້າຫ້ອງການ');
+INSERT INTO AP_Lct_refer VALUES ('00001', 'ຕູ້ເອກະສານ 1');

@@ -7,7 +7,6 @@ Public Class FrmDocOutList
     Private Sub LdData(ByVal str As String)
         MD_SEC = ""
         MD_SECs = ""
-        SQL = " AND dbo.AP_DocOut.Bill_dt between '" & Format(DTFrom.Value, "MM/dd/yyyy") & "'" & "AND '" & Format(DTTo.Value, "MM/dd/yyyy") & "'" & "   "
         If MDSE = "00" Then
             MD_SEC = " "
             MD_SECs = ""

@@ -7,7 +7,6 @@ Public Class FrmLogin
     Public EditActive As Boolean
     Dim itemfgacc As Boolean
     Dim rs As New Recordset
-    Private mDest As String
     Private SQl As String
 
     Private Sub FrmLogin_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -62,32 +61,40 @@ Public Class FrmLogin
     End Sub
 
     Private Sub Cypp()
-        If txtPassword.Text <> "" Then
+        txtPSS.Text = Cypp(txtPassword.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The program's password encoding, as stored in AP_Users.Password; FrmChngPss and
+    ''' FrmUser_DDC store passwords with it too.
+    ''' </summary>
+    Friend Shared Function Cypp(ByVal password As String) As String
+        Dim mDest As String = ""
+        If password <> "" Then
 
             Dim charr As String
             Dim i As Integer
             Dim newchar As Integer
             Dim myleng As Integer
-            charr = Trim(txtPassword.Text)
+            charr = Trim(password)
             myleng = Len(charr)
-            mDest = ""
             For i = 1 To myleng
                 newchar = Asc(Mid(charr, i, 1)) + (i * 3)
                 If newchar > 225 Then newchar = newchar - 225
                 mDest = mDest & Chr(newchar)
             Next i
         End If
-        txtPSS.Text = mDest
-    End Sub
+        Return mDest
+    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        LoadUser()
         Dim Rt As Recordset = New Recordset
         If Trim(txtUserID.Text) = "" Then
             MsgBox("Please insert your UserID!")
             txtUserID.Focus()
             Exit Sub
         End If
+        LoadUser()
         Dim rsLg As Recordset = Rt
         LoadData("select * from AP_Users where User_id='" & Replace(Trim(txtUserID.Text), "'", "''") & "' ", Rt)
         If Rt.RecordCount = 0 Then Exit Sub
@@ -158,12 +165,14 @@ Public Class FrmLogin
                 Dim strSQL As String = "Select * From AP_Office where 1=1  " & StrKK & "   Order by off_id"
                 LoadData(strSQL, rsOffice)
                 If rsOffice.RecordCount <> 0 Then
+                    ' Button1 reloads the list, so the office already picked is kept.
+                    Dim picked As String = Me.cmbDept.Text
                     Me.cmbDept.Items.Clear()
                     Do While rsOffice.EOF = False
                         Me.cmbDept.Items.Add(Trim(rsOffice.Fields("off_nm").Value.ToString))
                         rsOffice.MoveNext()
                     Loop
-                    Me.cmbDept.SelectedIndex = 0
+                    Me.cmbDept.SelectedIndex = Math.Max(0, Me.cmbDept.FindStringExact(picked))
                 End If
 
             End If

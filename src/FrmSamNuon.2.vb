@@ -53,10 +53,10 @@ Partial Public Class FrmSamNuon
 
     End Sub
 
-    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
     End Sub
-    Private Sub btnAuthor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAuthor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuthor.Click
 
     End Sub
 
@@ -64,7 +64,7 @@ Partial Public Class FrmSamNuon
     ''' On Enter, checks the typed room code, then fills in its name for the current type and moves
     ''' on to txtContent.
     ''' </summary>
-    Private Sub txtPhong_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtPhong_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPhong.KeyPress
         Dim rs As ADODB.Recordset = New ADODB.Recordset
         Dim rsX As ADODB.Recordset
         Dim arrX() As String
@@ -106,7 +106,7 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
     End Sub
 
@@ -116,71 +116,71 @@ Partial Public Class FrmSamNuon
     ''' cmbLanguage, dtFrom, dtTo, cmbProtect, txtYrs, cmbScret, cmbUsing, txtDocCnt. Changing the
     ''' target in one handler breaks the chain at that point.
     ''' </summary>
-    Private Sub txtRoom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtRoom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRoom.KeyPress
         If e.KeyChar = Chr(13) Then
             txtFlour.Focus()
         End If
     End Sub
 
-    Private Sub txtCabinNo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtCabinNo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCabinNo.KeyPress
         If e.KeyChar = Chr(13) Then
             txtClass.Focus()
         End If
     End Sub
-    Private Sub txtContent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtContent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtContent.KeyPress
         If e.KeyChar = Chr(13) Then
             txtBox.Focus()
         End If
     End Sub
-    Private Sub txtBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBox.KeyPress
         If e.KeyChar = Chr(13) Then
             txtFolder.Focus()
         End If
     End Sub
 
-    Private Sub txtFolder_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtFolder_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFolder.KeyPress
         If e.KeyChar = Chr(13) Then
             txtIT.Focus()
         End If
     End Sub
 
-    Private Sub txtIT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtIT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIT.KeyPress
         If e.KeyChar = Chr(13) Then
             txtAuthor.Focus()
         End If
     End Sub
 
-    Private Sub txtTopic_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtTopic_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTopic.KeyPress
         If e.KeyChar = Chr(13) Then
             txtDescrip.Focus()
         End If
     End Sub
 
-    Private Sub cmbLanguage_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbLanguage_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbLanguage.KeyPress
         If e.KeyChar = Chr(13) Then
             dtFrom.Focus()
         End If
     End Sub
 
-    Private Sub dtFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub dtFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtFrom.KeyPress
         If e.KeyChar = Chr(13) Then
             dtTo.Focus()
         End If
     End Sub
 
-    Private Sub dtTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub dtTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtTo.KeyPress
         If e.KeyChar = Chr(13) Then
             cmbProtect.Focus()
         End If
     End Sub
 
-    Private Sub cmbProtect_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbProtect_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbProtect.KeyPress
         If e.KeyChar = Chr(13) Then
             txtYrs.Focus()
         End If
     End Sub
 
-    Private Sub cmbUsing_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbUsing_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbUsing.KeyPress
         If e.KeyChar = Chr(13) Then
             txtDocCnt.Focus()
         End If
@@ -192,7 +192,7 @@ Partial Public Class FrmSamNuon
     ''' check below still moves focus, because Handled does not end this handler. The next fields
     ''' are cmbChar, txtBreak, txtDark, txtBritleCnt, txtMoke and txtRemark.
     ''' </summary>
-    Private Sub txtPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtPage_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPage.KeyPress
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9, Keys.Back
                 e.Handled = False
@@ -207,7 +207,7 @@ Partial Public Class FrmSamNuon
     ''' <summary>
     ''' Same digit-only filter as txtPage. txtDark, txtBritleCnt and txtMoke use it too.
     ''' </summary>
-    Private Sub txtBreak_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtBreak_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBreak.KeyPress
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9, Keys.Back
                 e.Handled = False
@@ -218,7 +218,7 @@ Partial Public Class FrmSamNuon
             txtDark.Focus()
         End If
     End Sub
-    Private Sub txtDark_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtDark_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDark.KeyPress
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9, Keys.Back
                 e.Handled = False
@@ -230,7 +230,7 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub txtBritleCnt_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtBritleCnt_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBritleCnt.KeyPress
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9, Keys.Back
                 e.Handled = False
@@ -241,7 +241,7 @@ Partial Public Class FrmSamNuon
             txtMoke.Focus()
         End If
     End Sub
-    Private Sub txtMoke_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMoke_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMoke.KeyPress
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9, Keys.Back
                 e.Handled = False
@@ -253,7 +253,7 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub cmbUser_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbUser_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbUser.KeyPress
         If e.KeyChar = Chr(13) Then
             dtUpdate.Focus()
         End If
@@ -263,47 +263,47 @@ Partial Public Class FrmSamNuon
     ''' Enter on this last field saves the record. The KeyPressEventArgs is passed on as the save
     ''' handler's e.
     ''' </summary>
-    Private Sub dtUpdate_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub dtUpdate_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtUpdate.KeyPress
         If e.KeyChar = Chr(13) Then
             cmdSave_Click(sender, e)
         End If
     End Sub
 
-    Private Sub txtPhong_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPhong_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPhong.LostFocus
 
     End Sub
 
-    Private Sub txtFlour_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtFlour_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFlour.KeyPress
         If e.KeyChar = Chr(13) Then
             txtCabinNo.Focus()
         End If
     End Sub
 
-    Private Sub txtClass_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtClass_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtClass.KeyPress
         If e.KeyChar = Chr(13) Then
             txtPhong.Focus()
         End If
     End Sub
 
-    Private Sub txtAuthor_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtAuthor_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAuthor.KeyPress
         If e.KeyChar = Chr(13) Then
             txtTopic.Focus()
         End If
     End Sub
 
-    Private Sub txtDescrip_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtDescrip_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDescrip.KeyPress
         If e.KeyChar = Chr(13) Then
             cmbLanguage.Focus()
         End If
     End Sub
 
-    Private Sub txtYrs_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtYrs_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtYrs.KeyPress
         If e.KeyChar = Chr(13) Then
             cmbScret.Focus()
         End If
     End Sub
 
-    Private Sub txtDescrip_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDescrip_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescrip.TextChanged
 
     End Sub
 
@@ -311,7 +311,7 @@ Partial Public Class FrmSamNuon
     ''' The N prefix keeps Unicode language names intact in the comparison. When no row matches,
     ''' TxtLangID keeps its previous value.
     ''' </summary>
-    Private Sub cmbLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLanguage.SelectedIndexChanged
         Dim rs As ADODB.Recordset = New ADODB.Recordset
         Call LoadData("Select * from AP_Language Where ItemName=N'" + Replace(Trim(cmbLanguage.Text), "'", "''") + "'", rs)
         If rs.RecordCount <> 0 Then
@@ -319,36 +319,36 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub dtFrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtFrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtFrom.ValueChanged
 
     End Sub
 
-    Private Sub dtTo_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtTo_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtTo.ValueChanged
 
     End Sub
 
-    Private Sub cmbProtect_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbProtect_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbProtect.SelectedIndexChanged
 
     End Sub
 
-    Private Sub txtYrs_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtYrs_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtYrs.TextChanged
 
     End Sub
 
-    Private Sub cmbScret_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbScret_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbScret.KeyPress
         If e.KeyChar = Chr(13) Then
             cmbUsing.Focus()
         End If
     End Sub
 
-    Private Sub cmbScret_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbScret_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbScret.SelectedIndexChanged
 
     End Sub
 
     ''' <summary>
     ''' Same name-to-code lookup as cmbLanguage. If nothing matches, txtUesdID is left unchanged.
     ''' </summary>
-    Private Sub cmbUsing_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbUsing_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbUsing.SelectedIndexChanged
         Dim rs As ADODB.Recordset = New ADODB.Recordset
         Call LoadData("Select * from Regime_used Where UsedName=N'" + Replace(Trim(cmbUsing.Text), "'", "''") + "'", rs)
         If rs.RecordCount <> 0 Then
@@ -356,51 +356,51 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub txtDocCnt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDocCnt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDocCnt.TextChanged
 
     End Sub
 
-    Private Sub txtPage_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPage_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPage.TextChanged
 
     End Sub
 
-    Private Sub cmbChar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbChar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbChar.KeyPress
         If e.KeyChar = Chr(13) Then
             txtBreak.Focus()
         End If
     End Sub
 
-    Private Sub cmbChar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbChar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbChar.SelectedIndexChanged
 
     End Sub
-    Private Sub txtBreak_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBreak_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBreak.TextChanged
 
     End Sub
 
-    Private Sub txtDark_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDark_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDark.TextChanged
 
     End Sub
-    Private Sub txtBritleCnt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBritleCnt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBritleCnt.TextChanged
 
     End Sub
-    Private Sub txtRemark_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtRemark_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRemark.KeyDown
 
     End Sub
 
     ''' <summary>
     ''' Enter keeps focus here, so the chain of count fields ends at txtRemark.
     ''' </summary>
-    Private Sub txtRemark_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtRemark_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRemark.KeyPress
         If e.KeyChar = Chr(13) Then
             txtRemark.Focus()
         End If
     End Sub
 
-    Private Sub txtRemark_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtRemark_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRemark.TextChanged
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
     End Sub
 
@@ -408,7 +408,7 @@ Partial Public Class FrmSamNuon
     ''' This runs after the modal FrmUser closes. The user fields change only if UseAll.UserID is
     ''' non-empty after ldUSER; otherwise the previous user stays.
     ''' </summary>
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         FrmUser.ShowDialog()
         Call ldUSER()
         If UseAll.UserID <> "" Then
@@ -457,15 +457,15 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
     End Sub
 
@@ -473,7 +473,7 @@ Partial Public Class FrmSamNuon
     ''' Choosing a document type sets txtTypeID, which Auto and the room lookup depend on, and
     ''' enables btnAdd. If no row matches, both keep their previous state.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         Dim rs As New ADODB.Recordset
         Call LoadData("Select * from AP_PH_Type Where ItemName=N'" + Replace(Trim(ComboBox1.Text), "'", "''") + "'", rs)
         If rs.RecordCount <> 0 Then
@@ -483,15 +483,15 @@ Partial Public Class FrmSamNuon
         End If
     End Sub
 
-    Private Sub txtPhong_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPhong_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPhong.TextChanged
 
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
 
     End Sub
 
-    Private Sub cmbUser_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbUser_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbUser.SelectedIndexChanged
 
     End Sub
 

@@ -9,7 +9,7 @@ Partial Public Class FrmSamNuon
         Return Replace(value, "'", "''")
     End Function
 
-    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
 
         ' The fonds code and folder number are required because the date updates after the main
         ' save find the row by ItemID and FolderNo.
@@ -69,7 +69,7 @@ Partial Public Class FrmSamNuon
 
     End Sub
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         EditActive = False
         txtFolder.Text = ""
         txtFlour.Text = "" : txtClass.Text = "" : txtItem.Text = "" : txtTopic.Text = "" : txtDescrip.Text = ""
@@ -91,7 +91,7 @@ Partial Public Class FrmSamNuon
     ''' Only keystrokes are filtered: digits and Backspace pass, everything else is swallowed. Enter
     ''' is swallowed too and moves focus to the page count.
     ''' </summary>
-    Private Sub txtDocCnt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtDocCnt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDocCnt.KeyPress
         Select Case e.KeyChar
             Case ChrW(Keys.D0) To ChrW(Keys.D9), ChrW(Keys.Back)
                 e.Handled = False

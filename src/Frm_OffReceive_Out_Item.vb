@@ -33,7 +33,7 @@ Public Class Frm_OffReceive_Out_Item
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        Frm_OffReceive.ShowDialog()
+        Frm_OffReceive_Out.ShowDialog()
     End Sub
 
     Private Sub FG_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.DblClick

@@ -95,7 +95,7 @@ Public Class Frm_OffSend_Out_Item
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        Frm_OffSend.ShowDialog()
+        Frm_OffSend_Out.ShowDialog()
     End Sub
 
     Private Sub FG_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FG.DblClick

@@ -1,9 +1,11 @@
 Public Class Frm_PersRec_Out
+    ' The table and the grid's name header; Frm_PersRec keeps its receivers in AP_PersRec.
+    Protected Tbl As String = "AP_PersRec_Out", Hd As String = "ຊື່ຜູ່ເຊັນເອກກະສານ"
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
         Me.Close()
     End Sub
     Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ຜູ່ເຊັນເອກກະສານ                                              "
+        FG.FormatString = " ລດ |<ລະຫັດ             |<" & Hd & "                                              "
         Call LoadData_new()
         ' Clearing both boxes at load means the first save takes the empty-id path and gets an
         ' automatic number.
@@ -29,7 +31,7 @@ Public Class Frm_PersRec_Out
                 Me.txtPersRec_nm.Focus()
                 Exit Sub
             End If
-            Call LoadData("SELECT PersRec_id FROM AP_PersRec_Out WHERE PersRec_id = '" & Replace(Trim(txtPersRec_id.Text), "'", "''") & "'", RSC)
+            Call LoadData("SELECT PersRec_id FROM " & Tbl & " WHERE PersRec_id = '" & Replace(Trim(txtPersRec_id.Text), "'", "''") & "'", RSC)
             If RSC.RecordCount > 0 Then
                 MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtPersRec_id.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                 Me.txtPersRec_id.Focus()
@@ -49,7 +51,7 @@ Public Class Frm_PersRec_Out
     Private Sub AutoNumber()
         Dim LoadAutoRSC As ADODB.Recordset
         LoadAutoRSC = New ADODB.Recordset
-        Call LoadData("SELECT top 1 right(PersRec_id,5) As PersRec_id from AP_PersRec_Out Order by PersRec_id DESC", LoadAutoRSC)
+        Call LoadData("SELECT top 1 right(PersRec_id,5) As PersRec_id from " & Tbl & " Order by PersRec_id DESC", LoadAutoRSC)
         If LoadAutoRSC.RecordCount <> 0 Then
             ' The id is the last five characters of the highest stored id plus one, zero-padded to
             ' five digits: "00042" gives "00043", and an empty table gives "00001". The DESC order
@@ -63,14 +65,14 @@ Public Class Frm_PersRec_Out
     Sub save()
         Dim Crss As ADODB.Recordset
         Crss = New ADODB.Recordset
-        Call LoadData("SELECT PersRec_id FROM AP_PersRec_Out WHERE PersRec_id = '" & Replace(Me.txtPersRec_id.Text, "'", "''") & "'  ", Crss)
+        Call LoadData("SELECT PersRec_id FROM " & Tbl & " WHERE PersRec_id = '" & Replace(Me.txtPersRec_id.Text, "'", "''") & "'  ", Crss)
         With Crss
             ' A missing id is inserted and an existing one only has its name changed. N'' keeps
             ' Lao text as Unicode.
             If .RecordCount = 0 Then
-                CNN.Execute("INSERT INTO AP_PersRec_Out (PersRec_id,PersRec_nm)  VALUES(N'" & Apostrophe(txtPersRec_id.Text.Trim) & "', N'" & Replace(Me.txtPersRec_nm.Text, "'", "''") & "')")
+                CNN.Execute("INSERT INTO " & Tbl & " (PersRec_id,PersRec_nm)  VALUES(N'" & Apostrophe(txtPersRec_id.Text.Trim) & "', N'" & Replace(Me.txtPersRec_nm.Text, "'", "''") & "')")
             Else
-                CNN.Execute("UPDATE AP_PersRec_Out SET  PersRec_nm=N'" & Replace(Me.txtPersRec_nm.Text, "'", "''") & "'  WHERE PersRec_id= '" & Replace(txtPersRec_id.Text, "'", "''") & "'  ")
+                CNN.Execute("UPDATE " & Tbl & " SET  PersRec_nm=N'" & Replace(Me.txtPersRec_nm.Text, "'", "''") & "'  WHERE PersRec_id= '" & Replace(txtPersRec_id.Text, "'", "''") & "'  ")
             End If
         End With
     End Sub
@@ -79,7 +81,7 @@ Public Class Frm_PersRec_Out
         RSC = New ADODB.Recordset
         ' Keeping only the header row clears the old data before the reload.
         FG.Rows = 1
-        LoadSystem.LoadData("select *  from AP_PersRec_Out order by PersRec_id", RSC)
+        LoadSystem.LoadData("select *  from " & Tbl & " order by PersRec_id", RSC)
         With RSC
             If .RecordCount > 0 Then
                 While Not .EOF
@@ -112,7 +114,7 @@ Public Class Frm_PersRec_Out
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
         If MessageBox.Show("ທ່ານຕ້ອງການລຶບລາຍການນີ້: " & Trim(FG.TextMatrix(FG.Row, 1)) & "  ນີ້ແທ້ບໍ່?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            CNN.Execute("Delete From AP_PersRec_Out Where  PersRec_id='" & Trim(Replace(FG.TextMatrix(FG.Row, 1), "'", "''") & "'"))
+            CNN.Execute("Delete From " & Tbl & " Where  PersRec_id='" & Trim(Replace(FG.TextMatrix(FG.Row, 1), "'", "''") & "'"))
             Call LoadData_new()
             ' Clearing the boxes stops the deleted id from being saved again as an update.
             Call btnAdd_Click(sender, e)

@@ -310,6 +310,94 @@ Partial Public Class Frm_RPT_SATITE_New_In
         End If
     End Sub
 #End Region
+#Region "Load_year"
+    Private Sub Load_year()
+        Load_YearReport(New CrystalReport_RPT_Year)
+    End Sub
+
+    Private Sub Load_SOKYear()
+        Load_YearReport(New CrystalReport_RPT_SATETI_SOK_Year)
+    End Sub
+
+    ''' <summary>
+    ''' Fills Ap_RPT_QTY with one row per category of incoming documents in the year of dpFromDate
+    ''' and its monthly totals QTY1 to QTY12, adds the names, applies the name filter and opens rpts.
+    ''' </summary>
+    Private Sub Load_YearReport(ByVal rpts As CrystalDecisions.CrystalReports.Engine.ReportClass)
+        Dim chk As String
+        If Me.RadioButton1.Checked = True Then
+            chk = "OffSend_ID"
+        ElseIf Me.RadioButton2.Checked = True Then
+            chk = "DocType"
+        Else
+            chk = "OffReceive_Id"
+        End If
+        MD_DAY = Format(dpToDate.Value, "dd")
+        CNN.Execute(" Delete Ap_RPT_QTY  insert into Ap_RPT_QTY (Cat_id) select " & chk & " from AP_DocIn where AP_DocIn.Quant > 0 " & MD_SEC & " And year(Bill_dt)='" & Format(dpFromDate.Value, "yyyy") & "'    group by " & chk & " ")
+        Call LoadData("SELECT Cat_id FROM Ap_RPT_QTY ", RSC)
+        If RSC.RecordCount <> 0 Then
+            With RSC
+                Do While Not .EOF
+                    Dim catId As String = Replace(.Fields("Cat_id").Value.ToString, "'", "''")
+                    For I As Integer = 1 To 12
+                        CNN.Execute(" Update Ap_RPT_QTY set QTY" & I & " =  (select  sum(Quant)  from AP_DocIn  Where  month(bill_dt)=" & I & "  And year(bill_dt)='" & Format(dpFromDate.Value, "yyyy") & "' " & MD_SEC & "  And  " & chk & " ='" & catId & "'  group by " & chk & " ) where Cat_id='" & catId & "'")
+                        CNN.Execute("Update Ap_RPT_QTY set QTY" & I & " =0 where   QTY" & I & " is null")
+                    Next I
+                    .MoveNext()
+                Loop
+            End With
+        End If
+        sql = " WHERE 1=1 "
+        Dim Has As String
+        If Me.RadioButton1.Checked = True Then
+            Has = "ອົງກອນຜູ່ແຕ່ງ"
+            CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_OffSend.OffSend_nm FROM AP_RPT_QTY,AP_OffSend WHERE AP_RPT_QTY.Cat_id = AP_OffSend.OffSend_id ")
+            If Me.TextBox2.SelectedIndex <> 0 Then sql = sql & " AND dbo.AP_RPT_QTY.Cat_nm  = N'" & Replace(Me.TextBox2.Text, "'", "''") & "' "
+        ElseIf Me.RadioButton2.Checked = True Then
+            Has = "ຊື່ເອກະສານ"
+            CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_Document.Dcm_Nm FROM AP_RPT_QTY,AP_Document WHERE AP_RPT_QTY.Cat_id = AP_Document.Dcm_Id ")
+            If Me.TextBox5.SelectedIndex <> 0 Then sql = sql & " AND dbo.AP_RPT_QTY.Cat_nm  = N'" & Replace(Me.TextBox5.Text, "'", "''") & "' "
+        Else
+            Has = "ບ່ອນນຳສົ່ງ"
+            CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_Location.Location_Nm FROM AP_RPT_QTY,AP_Location WHERE AP_RPT_QTY.Cat_id = AP_Location.Location_id ")
+            If Me.TextBox4.SelectedIndex <> 0 Then sql = sql & " AND dbo.AP_RPT_QTY.Cat_nm  = N'" & Replace(Me.TextBox4.Text, "'", "''") & "' "
+        End If
+        Call UPDATE_Edit_Header()
+
+        Dim ks As CrystalDecisions.CrystalReports.Engine.TextObject
+        ks = rpts.ReportDefinition.ReportObjects("Text3")
+        ks.Text = Me.TextBox9.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text31")
+        ks.Text = Me.txtNo_id.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text38")
+        ks.Text = Me.txtSig1.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text39")
+        ks.Text = Me.txtSig2.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text40")
+        ks.Text = Me.txtSig3.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text41")
+        ks.Text = Me.txtSig4.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text2")
+        ks.Text = Me.txtplace.Text
+        ks = rpts.ReportDefinition.ReportObjects("Text5")
+        ks.Text = Has
+        Dim RS2 As New ADODB.Recordset
+        Call LoadData(" SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
+                      "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " Order by AP_RPT_QTY.Cat_id  ", RS2)
+        If RS2.RecordCount <= 0 Then
+            MsgBox("ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ ", MsgBoxStyle.Information, " Check")
+            Exit Sub
+        End If
+        rpts.SetDataSource(RS2)
+        Dim Frm_view As New FrmPreview
+        Frm_view.CryViewer1.ReportSource = rpts
+        Frm_view.CryViewer1.DisplayGroupTree = False
+        Frm_view.MdiParent = APMAIN
+        Frm_view.WindowState = FormWindowState.Maximized
+        Frm_view.Show()
+        Frm_view.Focus()
+    End Sub
+#End Region
 #Region "Report"
     ''' <summary>
     ''' Prints a single document. It needs a search filter in sql and a selected SaleID first.

@@ -3,7 +3,7 @@ Public Class Frm_S_Out
 
 
     Dim mSql As String
-    Dim sql As String = ""
+    Dim sql As String = " WHERE 1=1 "
     Dim MDS As String = ""
     Dim MDS2 As String = ""
     Dim MDSD As String = ""
@@ -23,7 +23,8 @@ Public Class Frm_S_Out
         ComboBox1.SelectedIndex = 0
         ComboBox2.SelectedIndex = 0
 
-        FG.FormatString = "<ລ/ດ |<ເລກທີອອກ        |^ວັນທີອອກ        |<ເລກທີແລະຕົວອັກສອນຫຍໍ້ |^ວັນເດືອນປີເອກະສານ |<ລະດັບລັບ |<ລະດັບດ່ວນ |^ກຳນົດເວລາແກ້ໄຂ|<ອົງການຜູ່ແຕ່ງ             |<ສະບັບຕົ້ນ ຫຼືສຳເນົາ |<ບ່ອນນຳສົ່ງ                 |<ຊື່ເອກະສານ         |<ເລື່ອງ                |<ສະເໜີການນຳ     |<ຂັ້ນຕອນການແກ້ໄຂ      |<ຕອບເອກະສານເລກທີ |<ເນື້ອໃນຄຳຕອບ          |<ຄຳເຫັນຂອງການແກ້ໄຂ       |<ສັງລວມເນື້ອໃນຫຍໍ້          |<ຜູ່ຮັບເອກະສານ     |^ເອກະສານເຂົ້າທັງໝົດ  |^ຢູ່ເອກະສານສະບັບທີ |^ເກັບມ້ຽນສຳນວນເລກທີ |^ໄດ້ແກ້ໄຂ ຫຼື ບໍ່ |<ຜູ່ບັນທຶກ          "
+        FG.FormatString = "<ລ/ດ |<ເລກທີອອກ        |^ວັນທີອອກ        |<ເລກທີແລະຕົວອັກສອນຫຍໍ້ |^ວັນເດືອນປີເອກະສານ |<ລະດັບລັບ |<ລະດັບດ່ວນ |^ກຳນົດເວລາແກ້ໄຂ|<ອົງການຜູ່ແຕ່ງ             |<ສະບັບຕົ້ນ ຫຼືສຳເນົາ |<ບ່ອນນຳສົ່ງ                 |<ຊື່ເອກະສານ         |<ເລື່ອງ                |<ສະເໜີການນຳ     |<ຂັ້ນຕອນການແກ້ໄຂ      |<ຕອບເອກະສານເລກທີ |<ເນື້ອໃນຄຳຕອບ          |<ຄຳເຫັນຂອງການແກ້ໄຂ       |<ສັງລວມເນື້ອໃນຫຍໍ້          |<ຜູ່ຮັບເອກະສານ     |^ເອກະສານເຂົ້າທັງໝົດ  |^ຢູ່ເອກະສານສະບັບທີ |^ເກັບມ້ຽນສຳນວນເລກທີ |^ໄດ້ແກ້ໄຂ ຫຼື ບໍ່ |<ຜູ່ບັນທຶກ          |Bill_Run"
+        FG.ColHidden(25) = True
         FG2.FormatString = "|^ເຊື່ອມຕໍ່|<ຈຸດປະສົງຄົ້ນຫາ             |< ເງື່ອນໄຂ            |<ຄ່າກຳນົດ           |^ ເຊື່ອມຕໍ່    |<ຈຸດປະສົງຄົ້ນຫາ   |< ເງື່ອນໄຂ  |<ຄ່າກຳນົດ          |<ຄ່າ           "
         RadioButton1.Checked = True
 
@@ -31,6 +32,19 @@ Public Class Frm_S_Out
     Private Sub Save()
 
     End Sub
+
+    ''' <summary>The form's SQL as sent; Frm_S_in turns it to the incoming tables.</summary>
+    Protected Overridable Function Q(ByVal s As String) As String
+        Return s
+    End Function
+
+    Protected Overridable Function DocReport() As CrystalDecisions.CrystalReports.Engine.ReportClass
+        Return New CrystalReport_Ducoment_Out
+    End Function
+
+    Protected Overridable Function ListReport() As CrystalDecisions.CrystalReports.Engine.ReportClass
+        Return New CrystalReport_Ducoment_Out_List_New_S
+    End Function
     Private Sub LdData(ByVal str As String)
         Dim cmd As ADODB.Recordset
         Dim sqlCMD As String
@@ -46,7 +60,7 @@ Public Class Frm_S_Out
                  " dbo.AP_Document ON dbo.AP_DocOut.DocType = dbo.AP_Document.Dcm_Id   " & _
                    " " & sql & " " & MD_SEC & " Order by dbo.AP_DocOut.Bill_no " & str
 
-        LoadSystem.LoadData(sqlCMD, cmd)
+        LoadSystem.LoadData(Q(sqlCMD), cmd)
 
         FG.Rows = 1
 
@@ -64,7 +78,7 @@ Public Class Frm_S_Out
                             Format(cmd.Fields("DateS").Value, "dd/MM/yyyy") & vbTab & _
                             Trim(cmd.Fields("SecType").Value.ToString) & vbTab & _
                             Trim(cmd.Fields("Urgent").Value.ToString) & vbTab & _
-                            Format(cmd.Fields("Dt_Exp").Value, "dd/MM/yyyy") & vbTab & _
+                            If(IsDBNull(cmd.Fields("Dt_Exp").Value), "", Format(cmd.Fields("Dt_Exp").Value, "dd/MM/yyyy")) & vbTab & _
                             Trim(cmd.Fields("OffSend_nm").Value.ToString) & vbTab & _
                             Trim(cmd.Fields("Origenail").Value.ToString) & vbTab & _
                             Trim(cmd.Fields("Location_Nm").Value.ToString) & vbTab & _
@@ -81,7 +95,8 @@ Public Class Frm_S_Out
                             Trim(cmd.Fields("IDno").Value.ToString) & vbTab & _
                             Trim(cmd.Fields("Lct_refer").Value.ToString) & vbTab & _
                             IIf(cmd.Fields("ST").Value = 0, "ຍັງບໍ່ແກ້ໄຂ", "ແກ້ໄຂແລ້ວ") & vbTab & _
-                            Trim(cmd.Fields("lst_usr").Value.ToString))
+                            Trim(cmd.Fields("lst_usr").Value.ToString) & vbTab & _
+                            Trim(cmd.Fields("Bill_Run").Value.ToString))
                 cmd.MoveNext()
             End While
         Else
@@ -393,7 +408,7 @@ Public Class Frm_S_Out
         If e.KeyChar = ChrW(Keys.Enter) Then
 
 
-            sql = " AND dbo.AP_DocOut. LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "%'  "
+            sql = " WHERE " & MD_CMB1 & " LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "%'  "
             LdData(mSql)
         End If
 
@@ -539,7 +554,7 @@ Public Class Frm_S_Out
             Declear.AccCD = FG2.TextMatrix(FG2.Row, 1)
 
             If MessageBox.Show("ທ່ານຕ້ອງການລືບລາຍການ " & "'" & Declear.AccCD & "'" & " ແທ້ ຫຼື ບໍ່ ?", "Cancle", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                CONN.BeginTrans()
+                CNN.BeginTrans()
                 FG2.RemoveItem(FG2.Row)
 
                 If FG2.Rows = 1 Then
@@ -577,12 +592,12 @@ Public Class Frm_S_Out
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         Dim oRs As ADODB.Recordset
-        Dim report As CrystalReport_Ducoment_Out
+        Dim report As CrystalDecisions.CrystalReports.Engine.ReportClass
         Dim sqlCMD As String
         Dim rd As FrmPreview
 
         oRs = New ADODB.Recordset
-        report = New CrystalReport_Ducoment_Out
+        report = DocReport()
         rd = New FrmPreview
 
         sqlCMD = "SELECT   dbo.AP_DocOut.*, dbo.AP_OffSend_out.OffSend_nm, dbo.AP_Location_out.Location_Nm, dbo.AP_Document.Dcm_Nm " & _
@@ -591,7 +606,7 @@ Public Class Frm_S_Out
                        " dbo.AP_Location_out ON dbo.AP_DocOut.OffReceive_Id = dbo.AP_Location_out.Location_id INNER JOIN " & _
                        " dbo.AP_Document ON dbo.AP_DocOut.DocType = dbo.AP_Document.Dcm_Id" & _
                        " WHERE 1=1 AND  AP_DocOut.Bill_no='" & Replace(FG.TextMatrix(FG.Row, 1), "'", "''") & "'"
-        LoadSystem.LoadData(sqlCMD, oRs)
+        LoadSystem.LoadData(Q(sqlCMD), oRs)
 
         report.SetDataSource(oRs)
         rd.CryViewer1.ReportSource = report
@@ -605,15 +620,15 @@ Public Class Frm_S_Out
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Protected Overridable Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         EditActive = True
         frmDoc_Out.MdiParent = APMAIN
         frmDoc_Out.Show()
         frmDoc_Out.Focus()
     End Sub
 
-    Private Sub FG_SelChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.SelChange
-        SaleID = FG.TextMatrix(FG.Row, 1)
+    Protected Overridable Sub FG_SelChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.SelChange
+        SaleID = FG.TextMatrix(FG.Row, 25)
 
     End Sub
 
@@ -622,12 +637,12 @@ Public Class Frm_S_Out
         Call Office()
 
         Dim oRs As ADODB.Recordset
-        Dim report As CrystalReport_Ducoment_Out_List_New_S
+        Dim report As CrystalDecisions.CrystalReports.Engine.ReportClass
         Dim sqlCMD As String
         Dim rd As FrmPreview
 
         oRs = New ADODB.Recordset
-        report = New CrystalReport_Ducoment_Out_List_New_S
+        report = ListReport()
         rd = New FrmPreview
         Dim txt As CrystalDecisions.CrystalReports.Engine.TextObject
 
@@ -643,7 +658,7 @@ Public Class Frm_S_Out
                        " dbo.AP_Office " & _
                         sql & " " & MD_SEC & " and  AP_Office.off_id=N'" & Declear.office_id & "'  Order by AP_Docout.Bill_no"
 
-        LoadSystem.LoadData(sqlCMD, oRs)
+        LoadSystem.LoadData(Q(sqlCMD), oRs)
 
         If oRs.RecordCount = 0 Then Exit Sub
         UseAll.Sub_office = oRs.Fields("off_nm").Value.ToString

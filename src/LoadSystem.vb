@@ -62,6 +62,19 @@ Err1:
         End With
     End Sub
 
+    ''' <summary>
+    ''' Runs sql on Cn with the values bound, in order, to its ? marks; a SELECT returns its rows.
+    ''' </summary>
+    Public Function ExecuteSql(ByVal Cn As ADODB.Connection, ByVal sql As String, ByVal ParamArray values() As String) As ADODB.Recordset
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = Cn
+        cmd.CommandText = sql
+        For Each value As String In values
+            cmd.Parameters.Append(cmd.CreateParameter("", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(value)), value))
+        Next
+        Return cmd.Execute()
+    End Function
+
     Public Sub LoadWeb(ByVal StrSql As String, ByVal Rs As ADODB.Recordset)
         With Rs
             If .State = 1 Then .Close()

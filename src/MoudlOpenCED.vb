@@ -10,7 +10,7 @@ Module Declear
     Public DoMK As Integer, DoSAL As Integer, DoAcc As Integer
     Public DoSrv As Integer, DoFin As Integer, DoHR As Integer, Chan_C As String, VCI As String
     Public Curr As String
-    Public fHostftpX As String = "ftp://192.168.1.233/"
+    Public fHostftpX As String = My.Settings.fHostftp
     Public fUserftpX As String = "ftpuser"
     Public fpwdftpX As String = "<FTP_PASSWORD>"
 

@@ -9,7 +9,7 @@ Partial Public Class frmDoc_Out
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdDelFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelFile.Click
-        Dim CMD As New OleDbCommand
+        Dim CMD As OleDbCommand
         Dim strSQL As String
         Dim str As String
         Dim MyDeleteFile() As String

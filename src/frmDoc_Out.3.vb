@@ -293,12 +293,11 @@ Partial Public Class frmDoc_Out
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Try
-            ' The dialog result is overwritten on the next line. The path taken is whatever
+            ' The dialog result is not checked. The path taken is whatever
             ' FileName holds after the dialog closes. If nothing was ever picked, that is an empty
             ' string.
-            fHostftp = OpenFileDialog1.ShowDialog
-            fHostftp = OpenFileDialog1.FileName.ToString
-            txtAddress.Text = fHostftp
+            OpenFileDialog1.ShowDialog()
+            txtAddress.Text = OpenFileDialog1.FileName.ToString
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -35,7 +35,7 @@ Partial Public Class frmDoc_Out
     ''' are filled in the order the parameters are appended.
     ''' </summary>
     Private Sub SaveDocFile(ByVal itm As Integer, ByVal docfile As String)
-        Dim cmd As New System.Data.OleDb.OleDbCommand
+        Dim cmd As System.Data.OleDb.OleDbCommand
         Dim StrSQL As String
         StrSQL = "INSERT INTO AP_DocFile(ItemID, ItemName)"
         StrSQL += " VALUES(? , ?)"
@@ -73,7 +73,7 @@ Partial Public Class frmDoc_Out
         End If
         ' This runs after Loaddata_Eidt, so the bill date shown is always today's, also when a
         ' stored record is opened.
-        txtBill_Dt.Value = Format(Date.Today, "dd/MM/yyyy")
+        txtBill_Dt.Value = Strings.Format(Date.Today, "dd/MM/yyyy")
         Panel1.Visible = False
 
         Call load_Cmbnew()
@@ -128,13 +128,14 @@ Partial Public Class frmDoc_Out
 
                 txt_Run.Text = .Fields("Bill_Run").Value.ToString
 
-                txtBill_Dt.Text = .Fields("Bill_Dt").Value.ToString
+                ' & "" turns a stored date into its date alone (a NULL into ""), the text the picker reads back.
+                txtBill_Dt.Text = .Fields("Bill_Dt").Value & ""
                 txtNumberIN.Text = .Fields("NumberIN").Value.ToString
                 Cmb_Origenail.Text = .Fields("Origenail").Value.ToString
 
 
-                txtDateS.Text = .Fields("DateS").Value.ToString
-                txtDt_Exp.Text = .Fields("Dt_Exp").Value.ToString
+                txtDateS.Text = .Fields("DateS").Value & ""
+                txtDt_Exp.Text = .Fields("Dt_Exp").Value & ""
 
                 txtSecType.Text = .Fields("SecType").Value.ToString
                 txtUrgent.Text = .Fields("Urgent").Value.ToString
@@ -194,8 +195,8 @@ Partial Public Class frmDoc_Out
                 txtCh3.Text = Trim(.Fields("Ck3").Value.ToString)
                 TxtS1.Text = Trim(.Fields("TxtS1").Value.ToString)
                 TxtS2.Text = Trim(.Fields("TxtS1").Value.ToString)
-                Dt1.Text = Trim(.Fields("dt1").Value.ToString)
-                Dt2.Text = Trim(.Fields("dt2").Value.ToString)
+                Dt1.Text = Trim(.Fields("dt1").Value & "")
+                Dt2.Text = Trim(.Fields("dt2").Value & "")
 
                 ' A stored "1" means checked; any other value, including empty, leaves the box
                 ' unchecked.
@@ -222,7 +223,7 @@ Partial Public Class frmDoc_Out
                 ' A null date leaves the picker unchecked instead of showing a value.
                 If Not IsDBNull(l_Rs.Fields("DateFrom").Value) Then
 
-                    dtFrom.Value = Format(CDate(l_Rs.Fields("DateFrom").Value), "dd/MM/yyyy")
+                    dtFrom.Value = Strings.Format(CDate(l_Rs.Fields("DateFrom").Value), "dd/MM/yyyy")
                     dtFrom.Checked = True
                 Else : dtFrom.Checked = False
                 End If
@@ -230,7 +231,7 @@ Partial Public Class frmDoc_Out
 
                 If Not IsDBNull(l_Rs.Fields("DateTo").Value) Then
 
-                    dtTo.Value = Format(CDate(l_Rs.Fields("DateTo").Value), "dd/MM/yyyy")
+                    dtTo.Value = Strings.Format(CDate(l_Rs.Fields("DateTo").Value), "dd/MM/yyyy")
                     dtTo.Checked = True
                 Else : dtTo.Checked = False
                 End If
@@ -245,7 +246,7 @@ Partial Public Class frmDoc_Out
     End Sub
     Private Sub setvalues()
         Dim currm As Integer = Month(Now)
-        Dim currd As Integer = Format(Now, "dd")
+        Dim currd As Integer = Strings.Format(Now, "dd")
 
     End Sub
     Private Sub LoadDoc()
@@ -437,7 +438,7 @@ Partial Public Class frmDoc_Out
                     ' AbsolutePosition gives the running number from 1. Right(..., 4) takes the
                     ' last four characters as the type, e.g. "memo.pdf" gives ".pdf" and "a.docx"
                     ' gives "docx".
-                    .AddItem(RsT.AbsolutePosition & vbTab & Trim(RsT.Fields("ItemName").Value.ToString) & vbTab & Right(RsT.Fields("ItemName").Value.ToString, 4) & vbTab & Trim(RsT.Fields("Remark").Value.ToString))
+                    .AddItem(RsT.AbsolutePosition & vbTab & Trim(RsT.Fields("ItemName").Value.ToString) & vbTab & Strings.Right(RsT.Fields("ItemName").Value.ToString, 4) & vbTab & Trim(RsT.Fields("Remark").Value.ToString))
                     RsT.MoveNext()
 
                 End While

@@ -16,6 +16,12 @@ Public Module TestSupport
     ''' <summary>Logs in once as the seeded administrator through FrmLogin, as the program starts.</summary>
     Public Sub LogIn()
         If loggedIn Then Return
+        ' The program runs from the repository root, where TblImage's db/blank.png lies.
+        Dim root As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until IO.File.Exists(IO.Path.Combine(root.FullName, "db/blank.png"))
+            root = root.Parent
+        Loop
+        Environment.CurrentDirectory = root.FullName
         Dim f = SyreRen.My.MyProject.Forms.FrmLogin
         f.Show()
         f.txtUserID.Text = AdminID

@@ -1,0 +1,6 @@
+''' <summary>
+''' Opened by Help ▸ test; nothing says what it holds, so it is a plain empty form.
+''' </summary>
+Public Class Form2
+    Inherits System.Windows.Forms.Form
+End Class

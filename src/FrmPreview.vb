@@ -1,0 +1,3 @@
+Public Class FrmPreview
+
+End Class

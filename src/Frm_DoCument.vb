@@ -1,0 +1,83 @@
+''' <summary>
+''' Document types (AP_Document), kept like Frm_OffSend: a blank code gets the next five-digit
+''' number when saved; a row picked in the grid is renamed or deleted.
+''' </summary>
+Public Class Frm_DoCument
+    Private Sub CndClose_Click(sender As Object, e As EventArgs) Handles CndClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Frm_DoCument_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ເອກະສານ                                                "
+        LoadData_new()
+        btnAdd_Click(sender, e)
+    End Sub
+
+    Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
+        If txtDcm_Nm.Text = "" Then
+            MsgBox("ກະລຸນາໃສ່ຊື່ເອກະສານ ກ່ອນ!")
+            txtDcm_Nm.Focus()
+            Exit Sub
+        End If
+        ' A blank code means a new type; a code picked from the grid renames that type.
+        If txtDcm_Id.Text = "" Then
+            AutoNumber()
+            ExecuteCommand("INSERT INTO AP_Document (Dcm_Id,Dcm_Nm) VALUES(?, ?)", txtDcm_Id.Text, txtDcm_Nm.Text)
+        Else
+            ExecuteCommand("UPDATE AP_Document SET Dcm_Nm=? WHERE Dcm_Id=?", txtDcm_Nm.Text, txtDcm_Id.Text)
+        End If
+        MsgBox("Save complete!")
+        LoadData_new()
+    End Sub
+
+    Private Sub AutoNumber()
+        Dim RS As New ADODB.Recordset
+        LoadData("SELECT top 1 right(Dcm_Id,5) As Dcm_Id from AP_Document Order by Dcm_Id DESC", RS)
+        If RS.RecordCount <> 0 Then
+            txtDcm_Id.Text = Format(CDbl(RS.Fields("Dcm_Id").Value) + 1, "00000")
+        Else
+            txtDcm_Id.Text = Format(1, "00000")
+        End If
+    End Sub
+
+    Private Sub ExecuteCommand(ByVal sql As String, ByVal ParamArray values() As String)
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = CNN
+        cmd.CommandText = sql
+        ' Values bind to the ? marks in order; an empty string still needs a size of 1.
+        For Each v As String In values
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(v.Length, 1), v))
+        Next
+        cmd.Execute()
+    End Sub
+
+    Sub LoadData_new()
+        Dim RS As New ADODB.Recordset
+        FG.Rows = 1
+        LoadData("select *  from AP_Document order by Dcm_Id", RS)
+        Do While Not RS.EOF
+            FG.AddItem(RS.AbsolutePosition & vbTab & RS.Fields("Dcm_Id").Value.ToString & vbTab & RS.Fields("Dcm_Nm").Value.ToString)
+            RS.MoveNext()
+        Loop
+    End Sub
+
+    Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
+        txtDcm_Id.Text = ""
+        txtDcm_Nm.Text = ""
+        txtDcm_Nm.Focus()
+    End Sub
+
+    Private Sub FG_SelChange(sender As Object, e As EventArgs) Handles FG.SelChange
+        If FG.Row = 0 Or FG.TextMatrix(FG.Row, 1) = "" Then Exit Sub
+        txtDcm_Id.Text = FG.TextMatrix(FG.Row, 1)
+        txtDcm_Nm.Text = FG.TextMatrix(FG.Row, 2)
+    End Sub
+
+    Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click
+        If MessageBox.Show("ທ່ານຕ້ອງການລຶບລາຍການນີ້: " & Trim(FG.TextMatrix(FG.Row, 1)) & "  ນີ້ແທ້ບໍ່?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            ExecuteCommand("Delete From AP_Document Where Dcm_Id=?", Trim(FG.TextMatrix(FG.Row, 1)))
+            LoadData_new()
+            btnAdd_Click(sender, e)
+        End If
+    End Sub
+End Class
