@@ -13,9 +13,9 @@ Public Module TestSupport
     Public Const AdminPassword As String = "admin"
     Private loggedIn As Boolean
 
-    ''' <summary>Logs in once as the seeded administrator through FrmLogin, as the program starts.</summary>
+    ''' <summary>Logs in as the seeded administrator through FrmLogin, as the program starts, unless the main window is open.</summary>
     Public Sub LogIn()
-        If loggedIn Then Return
+        If loggedIn AndAlso SyreRen.My.MyProject.Forms.APMAIN.Visible Then Return
         ' The program runs from the repository root, where TblImage's db/blank.png lies.
         Dim root As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Do Until IO.File.Exists(IO.Path.Combine(root.FullName, "db/blank.png"))
