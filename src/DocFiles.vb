@@ -25,12 +25,14 @@ Module DocFiles
     ''' </summary>
     Public Sub LoadDocFiles(ByVal run As String, ByVal FG As AxVSFlex8U.AxVSFlexGrid)
         Dim RsT As New ADODB.Recordset
+        ' Every row returned shares the same ItemID, so this ORDER BY does not fix the order of
+        ' the files.
         LoadSystem.LoadData("SELECT * from AP_DocFile where ItemID='" & Replace(run, "'", "''") & "' Order by ItemID", RsT)
         FG.Rows = 1
         If RsT.RecordCount > 0 Then
             While Not RsT.EOF
                 ' AbsolutePosition gives the running number from 1; the last four characters of the
-                ' name stand as its type, e.g. "memo.pdf" gives ".pdf".
+                ' name stand as its type, e.g. "memo.pdf" gives ".pdf" and "a.docx" gives "docx".
                 FG.AddItem(RsT.AbsolutePosition & vbTab & Trim(RsT.Fields("ItemName").Value.ToString) & vbTab & Right(RsT.Fields("ItemName").Value.ToString, 4) & vbTab & Trim(RsT.Fields("Remark").Value.ToString))
                 RsT.MoveNext()
             End While
@@ -51,6 +53,9 @@ Module DocFiles
             Exit Sub
         End If
         Try
+            ' When CheckBox2 is ticked the user picks the target folder; otherwise the folder
+            ' already held in fHostftp is used. The trailing backslash lets the file name be
+            ' appended directly.
             If CheckBox2.Checked = True Then
                 FolderBrowserDialog1.ShowDialog()
                 fHostftp = FolderBrowserDialog1.SelectedPath + "\"
@@ -70,14 +75,18 @@ Module DocFiles
             Dim upload_request As System.Net.FileWebRequest = System.Net.WebRequest.Create(fHostftp & sfna)
             upload_request.Credentials = New System.Net.NetworkCredential(fUserftp, fpwdftp)
             upload_request.Method = System.Net.WebRequestMethods.File.UploadFile
+            ' The whole file is read into memory before it is written to the request stream.
             Dim ffs() As Byte = System.IO.File.ReadAllBytes(fnm)
             Dim st As System.IO.Stream = upload_request.GetRequestStream
             st.Write(ffs, 0, ffs.Length)
             st.Close()
             ' The row is added only after the file has been written, so a failed copy adds no row.
+            ' If the insert fails after the copy, the file stays in the folder with no row
+            ' pointing to it.
             SaveDocFile(run, sfna)
             LoadDocFiles(run, FG)
         Catch ex As Exception
+            ' Any failure in choosing, copying or recording the file ends here as a message box.
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -89,6 +98,8 @@ Module DocFiles
         If MsgBox("ຕ້ອງການລຶບ ເອກະສານນີ້ບໍ?", vbQuestion + vbYesNo + vbDefaultButton2) <> vbYes Then
             Exit Sub
         End If
+        ' The file is removed before the database row. A missing file still lets the row be
+        ' deleted. If File.Delete throws, the routine stops and the row stays.
         Dim str As String = fHostftp & Trim(FG.TextMatrix(FG.Row, 1))
         If System.IO.File.Exists(str) = True Then
             System.IO.File.Delete(str)
@@ -102,6 +113,8 @@ Module DocFiles
     ''' </summary>
     Public Sub OpenDocFile(ByVal FG As AxVSFlex8U.AxVSFlexGrid)
         Try
+            ' Any failure, such as no row selected or no handler for the file type, is shown to
+            ' the user.
             Process.Start(fHostftp & Trim(FG.TextMatrix(FG.Row, 1)))
         Catch ex As Exception
             MessageBox.Show(ex.Message)

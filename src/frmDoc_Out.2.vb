@@ -9,48 +9,11 @@ Partial Public Class frmDoc_Out
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdDelFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelFile.Click
-        Dim CMD As OleDbCommand
-        Dim strSQL As String
-        Dim str As String
-        Dim MyDeleteFile() As String
-        If MsgBox("ຕ້ອງການລຶບ ເອກະສານນີ້ບໍ?", vbQuestion + vbYesNo + vbDefaultButton2) <> vbYes Then
-            Exit Sub
-        End If
-        ' The file is removed before the database row. A missing file still lets the row be
-        ' deleted. If File.Delete throws, the handler stops and the row stays.
-        str = fHostftp & Trim(FG.TextMatrix(FG.Row, 1))
-        If System.IO.File.Exists(str) = True Then
-            System.IO.File.Delete(str)
-        End If
-
-        ReDim MyDeleteFile(4)
-        MyDeleteFile(0) = "DELETE FROM AP_DocFile where ItemID='" & Apostrophe(Trim(txt_Run.Text)) & "' and ItemName=N'" & Apostrophe(FG.TextMatrix(FG.Row, 1)) & "'"
-
-        strSQL = MyDeleteFile(0)
-        CNN.Execute(strSQL)
-        ' Row 0 is the header. With only one data row left, the grid is cut back to the header and
-        ' then given one blank row instead of removing the last data row.
-        If FG.Rows > 2 Then
-            FG.RemoveItem(FG.Row)
-        Else
-            FG.Rows = 1
-            FG.Rows = 2
-        End If
-        ' The grid is reloaded after the manual row change, so the displayed list comes from the
-        ' database.
-        LoadFile()
+        DelDocFile(txt_Run.Text, FG)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim str As String
-        Try
-            ' The file is opened with whatever program Windows associates with it. Any failure,
-            ' such as no row selected or no handler for the file type, is shown to the user.
-            str = fHostftp & Trim(FG.TextMatrix(FG.Row, 1))
-            Process.Start(str)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        OpenDocFile(FG)
     End Sub
 
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click

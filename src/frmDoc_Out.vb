@@ -31,29 +31,6 @@ Partial Public Class frmDoc_Out
     Friend WithEvents Button12 As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Adds one attachment row linking a file name to a document's run number. The "?" placeholders
-    ''' are filled in the order the parameters are appended.
-    ''' </summary>
-    Private Sub SaveDocFile(ByVal itm As Integer, ByVal docfile As String)
-        Dim cmd As System.Data.OleDb.OleDbCommand
-        Dim StrSQL As String
-        StrSQL = "INSERT INTO AP_DocFile(ItemID, ItemName)"
-        StrSQL += " VALUES(? , ?)"
-        Dim adoCmd As New ADODB.Command
-        adoCmd.ActiveConnection = LoadSystem.CNN
-        adoCmd.CommandText = StrSQL
-        ' The integer is stored as text, and LoadFile finds these rows by comparing ItemID with
-        ' txt_Run.Text as a string.
-        adoCmd.Parameters.Append(adoCmd.CreateParameter("ItemID", adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 50, CStr(itm)))
-        ' ADO needs a positive size for a variable-length parameter, so an empty file name still
-        ' gets size 1 rather than 0.
-        adoCmd.Parameters.Append(adoCmd.CreateParameter("ItemName", adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(docfile)), docfile))
-        adoCmd.Execute()
-
-    End Sub
-
-
-    ''' <summary>
     ''' Fills the receiver and reference lists, then either loads the record chosen for editing or
     ''' starts a new one.
     ''' </summary>
@@ -421,37 +398,7 @@ Partial Public Class frmDoc_Out
     ''' Rebuilds the attachment grid from AP_DocFile for the run number in txt_Run.
     ''' </summary>
     Public Sub LoadFile()
-        Dim RsT As New ADODB.Recordset
-        ' Every row returned shares the same ItemID, so this ORDER BY does not fix the order of
-        ' the files.
-        Dim StrSQL As String = "SELECT * from AP_DocFile where ItemID='" & Replace(txt_Run.Text, "'", "''") & "' Order by ItemID"
-
-        LoadSystem.LoadData(StrSQL, RsT)
-        If RsT.RecordCount > 0 Then
-
-            With FG
-
-                .Rows = 1
-
-                While Not RsT.EOF
-
-                    ' AbsolutePosition gives the running number from 1. Right(..., 4) takes the
-                    ' last four characters as the type, e.g. "memo.pdf" gives ".pdf" and "a.docx"
-                    ' gives "docx".
-                    .AddItem(RsT.AbsolutePosition & vbTab & Trim(RsT.Fields("ItemName").Value.ToString) & vbTab & Strings.Right(RsT.Fields("ItemName").Value.ToString, 4) & vbTab & Trim(RsT.Fields("Remark").Value.ToString))
-                    RsT.MoveNext()
-
-                End While
-
-            End With
-
-        Else
-            ' With no attachments the grid keeps its header plus one empty row.
-            FG.Rows = 1
-            FG.Rows = 2
-
-        End If
-
+        LoadDocFiles(txt_Run.Text, FG)
     End Sub
 
     ''' <summary>
@@ -459,60 +406,7 @@ Partial Public Class frmDoc_Out
     ''' refreshes the grid.
     ''' </summary>
     Private Sub cmdAddFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddFile.Click
-        ' Attachments are keyed by the run number, so the document must be saved first to have
-        ' one.
-        If txt_Run.Text = "" Then
-            MsgBox("ກະລຸນາບັນທຶກເນື້ອໃນເອກະສານກ່ອນ")
-            Exit Sub
-        End If
-        Try
-            ' When CheckBox2 is ticked the user picks the target folder; otherwise the folder
-            ' already held in fHostftp is used. The trailing backslash lets the file name be
-            ' appended directly.
-            If CheckBox2.Checked = True Then
-                fHostftp = FolderBrowserDialog1.ShowDialog
-                fHostftp = FolderBrowserDialog1.SelectedPath
-                fHostftp = fHostftp + "\"
-            End If
-
-            Dim sfna As String = ""
-            Dim root As String
-            root = fHostftp
-            With OpenFileDialog1
-                .Filter = "All File (*.*)|*.*"
-                .FileName = ""
-                If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                    txtFNm.Text = .FileName.ToString
-                    sfna = Path.GetFileName(OpenFileDialog1.FileName)
-
-                End If
-            End With
-            root = root & sfna
-
-            ' root must be a file path, local or UNC, so that Create returns a FileWebRequest;
-            ' another scheme gives a different request type and the assignment throws into the
-            ' Catch below.
-            Dim upload_request As System.Net.FileWebRequest = System.Net.WebRequest.Create(root)
-
-            upload_request.Credentials = New System.Net.NetworkCredential(fUserftp, fpwdftp)
-
-            upload_request.Method = System.Net.WebRequestMethods.File.UploadFile
-            ' The whole file is read into memory before it is written to the request stream.
-            Dim ffs() As Byte = System.IO.File.ReadAllBytes(Trim(txtFNm.Text))
-            Dim st As System.IO.Stream = upload_request.GetRequestStream
-            st.Write(ffs, 0, ffs.Length)
-            st.Close()
-            st.Dispose()
-            ' The row is added only after the file has been written, so a failed copy adds no row.
-            ' If the insert fails after the copy, the file stays in the folder with no row
-            ' pointing to it.
-            SaveDocFile(txt_Run.Text, sfna)
-            LoadFile()
-        Catch ex As Exception
-            ' Any failure in choosing, copying or recording the file ends here as a message box.
-            MsgBox(ex.Message)
-        End Try
-
+        AddDocFile(txt_Run.Text, FG, CheckBox2, FolderBrowserDialog1, OpenFileDialog1)
     End Sub
 
     Private Sub ListView1_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs)
