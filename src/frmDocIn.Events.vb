@@ -39,14 +39,14 @@ Partial Public Class frmDocIn
     ''' then lists its attachments.
     ''' </summary>
     Private Sub Loaddata_Eidt()
-        Dim l_Rs As New ADODB.Recordset
+        Dim l_Rs As ADODB.Recordset
         txtBill_no.Enabled = False
         FG.Rows = 1
-        LoadData(" SELECT     dbo.AP_DocIn.*, dbo.AP_OffSend.OffSend_nm, dbo.AP_Location.Location_Nm, dbo.AP_Document.Dcm_Nm  FROM         dbo.AP_DocIn INNER JOIN " & _
+        l_Rs = ExecuteSql(CNN, " SELECT     dbo.AP_DocIn.*, dbo.AP_OffSend.OffSend_nm, dbo.AP_Location.Location_Nm, dbo.AP_Document.Dcm_Nm  FROM         dbo.AP_DocIn INNER JOIN " & _
 " dbo.AP_OffSend ON dbo.AP_DocIn.OffSend_ID = dbo.AP_OffSend.OffSend_id INNER JOIN " & _
 " dbo.AP_Location ON dbo.AP_DocIn.OffReceive_Id = dbo.AP_Location.Location_id INNER JOIN " & _
 " dbo.AP_Document ON dbo.AP_DocIn.DocType = dbo.AP_Document.Dcm_Id" & _
-" WHERE 1=1 AND  AP_DocIn.Bill_no=N'" & Replace(SaleID, "'", "''") & "' AND  AP_DocIn.Bill_Run='" & Replace(SaleID2, "'", "''") & "' ", l_Rs)
+" WHERE 1=1 AND  AP_DocIn.Bill_no=? AND  AP_DocIn.Bill_Run=? ", SaleID, SaleID2)
         With l_Rs
             If .RecordCount <> 0 Then
                 txtBill_no.Text = .Fields("Bill_no").Value.ToString
@@ -152,7 +152,7 @@ Partial Public Class frmDocIn
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim Rs As New ADODB.Recordset
+        Dim Rs As ADODB.Recordset
         If txtOffSend_nm.Text = "" Then
             MsgBox("ກະລຸນາປ້ອນຂໍ້ມູນອົງການຜູ້ແຕ່ງກ່ອນ!")
             txtOffSend_nm.Focus()
@@ -169,9 +169,9 @@ Partial Public Class frmDocIn
             If txtDocType_id.Text = "" Then Insert_Code("AP_Document", "Dcm_Id", "Dcm_Nm", txtDocType_id, txtDocType_nm)
 
             If txtBill_no.Enabled = True Then
-                LoadData("SELECT Bill_no FROM AP_DocIn" & _
-                         " WHERE Bill_no =N'" & Apostrophe(Trim(txtBill_no.Text)) & "' " & _
-                         " AND Bill_Run =N'" & Apostrophe(txt_Run.Text) & "'  ", Rs)
+                Rs = ExecuteSql(CNN, "SELECT Bill_no FROM AP_DocIn" & _
+                         " WHERE Bill_no =? " & _
+                         " AND Bill_Run =?  ", Trim(txtBill_no.Text), txt_Run.Text)
                 If Rs.RecordCount > 0 Then
                     MsgBox("ເລກທີເອກະສານນີ້ມີແລ້ວ ກະລຸນາກວດເຊັກເລກທີເອກະສານຄືນໃໝ່ ")
                     txtBill_no.Focus()
@@ -203,7 +203,7 @@ Partial Public Class frmDocIn
         Else
             txtId.Text = Format(1, "00000")
         End If
-        CNN.Execute("INSERT INTO " & tbl & " (" & idCol & "," & nmCol & ") " & " VALUES(N'" & Apostrophe(txtId.Text.Trim) & "', N'" & Apostrophe(txtNm.Text) & "')")
+        ExecuteSql(CNN, "INSERT INTO " & tbl & " (" & idCol & "," & nmCol & ") " & " VALUES(?, ?)", txtId.Text.Trim, txtNm.Text)
     End Sub
 
     ''' <summary>
@@ -224,99 +224,38 @@ Partial Public Class frmDocIn
     End Sub
 
     Private Sub Save()
-        Dim RsRUNS As New ADODB.Recordset
+        Dim RsRUNS As ADODB.Recordset
         If CheckBox1.Checked = True Then
             MD_CK = 1
         Else
             MD_CK = 0
         End If
         ' An existing row is found by run number; the update keeps the stored bill number.
-        LoadData("SELECT Bill_no FROM AP_DocIn" & _
-                " WHERE Bill_Run =N'" & Apostrophe(txt_Run.Text) & "'  ", RsRUNS)
+        RsRUNS = ExecuteSql(CNN, "SELECT Bill_no FROM AP_DocIn" & _
+                " WHERE Bill_Run =?  ", txt_Run.Text)
         If RsRUNS.RecordCount = 0 Then
-            CNN.Execute("INSERT INTO AP_DocIn (Bill_no,Bill_Run,Refer, Doc_h, Sfc, Set_S, Protect,Sh,dt_m, DateFrom, DateTo, Bill_Dt, NumberIN, Origenail, DateS, Dt_Exp, SecType, Urgent, OffSend_ID, OffReceive_Id, DocType, Description, PSS, Document_no, Descript, Comment,  Quant, IDno, Lct_refer, Dcm_edit, Dcml, PersRec, Remark,ST,office_id, Get_date, lst_usr, pc_nm, EnterBy, EnterDate) " & _
-                        " VALUES(N'" & Apostrophe(txtBill_no.Text.Trim) & "', " & _
-                                     "N'" & Apostrophe(txt_Run.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Refer.Text) & "', " & _
-                                     "N'" & Apostrophe(txtDoc_h.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Sfc.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Set.Text) & "', " & _
-                                     "N'" & Apostrophe(cmbProtect.SelectedIndex) & "', " & _
-                                     "N'" & Apostrophe(txt_Sh.Text) & "', " & _
-                                     "'" & Format(Dt_m.Value, "yyyy-MM-dd") & "', " & _
-                                     "'" & Format(dtFrom.Value, "yyyy-MM-dd") & "', " & _
-                                     "'" & Format(dtTo.Value, "yyyy-MM-dd") & "', " & _
-                                     "'" & Format(txtBill_Dt.Value, "yyyy-MM-dd") & "', " & _
-                                     "N'" & Apostrophe(txtNumberIN.Text) & "', " & _
-                                     "N'" & Apostrophe(Cmb_Origenail.Text) & "', " & _
-                                     "'" & Format(txtDateS.Value, "yyyy-MM-dd") & "', " & _
-                                     "'" & Format(txtDt_Exp.Value, "yyyy-MM-dd") & "', " & _
-                                     "N'" & Apostrophe(txtSecType.Text) & "', " & _
-                                     "N'" & Apostrophe(txtUrgent.Text) & "', " & _
-                                     "N'" & Apostrophe(txtOffSend_ID.Text) & "', " & _
-                                     "N'" & Apostrophe(txtlOffReceive_Id.Text) & "', " & _
-                                     "N'" & Apostrophe(txtDocType_id.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_description.Text) & "', " & _
-                                     "N'" & Apostrophe(txtPSS.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Document_no.Text) & "', " & _
-                                     "N'" & Apostrophe(txtDescript.Text) & "', " & _
-                                     "N'" & Apostrophe(txtComment.Text) & "', " & _
-                                     CDbl(txtQuant.Text) & ", " & _
-                                     "N'" & Apostrophe(txt_IDno.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Lct_refer.Text) & "', " & _
-                                     "N'" & Apostrophe(txtDcm_edit.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Dcml.Text) & "', " & _
-                                     "N'" & Apostrophe(txtPersRec.Text) & "', " & _
-                                     "N'" & Apostrophe(txt_Remark.Text) & "', " & _
-                                     CDbl(MD_CK) & ", " & _
-                                     "N'" & Apostrophe(office_id) & "', " & _
-                                     "Getdate(), " & _
-                                     "N'" & MUserName & "', " & _
-                                     "N'" & MDServerName & "', " & _
-                                     "N'" & Apostrophe(cmbUser.Text) & "', " & _
-                                     "'" & Format(dtUpdate.Value, "yyyy-MM-dd") & "')")
+            ExecuteSql(CNN, "INSERT INTO AP_DocIn (Bill_no,Bill_Run,Refer, Doc_h, Sfc, Set_S, Protect,Sh,dt_m, DateFrom, DateTo, Bill_Dt, NumberIN, Origenail, DateS, Dt_Exp, SecType, Urgent, OffSend_ID, OffReceive_Id, DocType, Description, PSS, Document_no, Descript, Comment,  Quant, IDno, Lct_refer, Dcm_edit, Dcml, PersRec, Remark,ST,office_id, Get_date, lst_usr, pc_nm, EnterBy, EnterDate) " & _
+                        " VALUES(?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, Getdate(), ?, ?, ?, ?)", _
+                        txtBill_no.Text.Trim, txt_Run.Text, txt_Refer.Text, txtDoc_h.Text, txt_Sfc.Text, txt_Set.Text, cmbProtect.SelectedIndex, txt_Sh.Text, _
+                        Format(Dt_m.Value, "yyyy-MM-dd HH:mm:ss"), Format(dtFrom.Value, "yyyy-MM-dd HH:mm:ss"), Format(dtTo.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtBill_Dt.Value, "yyyy-MM-dd HH:mm:ss"), _
+                        txtNumberIN.Text, Cmb_Origenail.Text, Format(txtDateS.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtDt_Exp.Value, "yyyy-MM-dd HH:mm:ss"), _
+                        txtSecType.Text, txtUrgent.Text, txtOffSend_ID.Text, txtlOffReceive_Id.Text, txtDocType_id.Text, txt_description.Text, txtPSS.Text, _
+                        txt_Document_no.Text, txtDescript.Text, txtComment.Text, CDbl(txtQuant.Text), txt_IDno.Text, txt_Lct_refer.Text, txtDcm_edit.Text, _
+                        txt_Dcml.Text, txtPersRec.Text, txt_Remark.Text, MD_CK, office_id, MUserName, MDServerName, cmbUser.Text, Format(dtUpdate.Value, "yyyy-MM-dd HH:mm:ss"))
         Else
-            CNN.Execute("UPDATE AP_DocIn SET  " & _
-                        "Bill_Run=N'" & Apostrophe(txt_Run.Text) & "', " & _
-                        "Refer=N'" & Apostrophe(txt_Refer.Text) & "', " & _
-                        "Doc_h=N'" & Apostrophe(txtDoc_h.Text) & "', " & _
-                        "Sfc=N'" & Apostrophe(txt_Sfc.Text) & "', " & _
-                        "Set_S=N'" & Apostrophe(txt_Set.Text) & "', " & _
-                        "Protect=N'" & Apostrophe(cmbProtect.SelectedIndex) & "', " & _
-                        "Dt_m='" & Format(Dt_m.Value, "yyyy-MM-dd") & "', " & _
-                        "Sh=N'" & Apostrophe(txt_Sh.Text) & "', " & _
-                        "DateFrom='" & Format(dtFrom.Value, "yyyy-MM-dd") & "', " & _
-                        "DateTo='" & Format(dtTo.Value, "yyyy-MM-dd") & "', " & _
-                        "Bill_Dt='" & Format(txtBill_Dt.Value, "yyyy-MM-dd") & "', " & _
-                        "NumberIN=N'" & Apostrophe(txtNumberIN.Text) & "', " & _
-                        "Origenail=N'" & Apostrophe(Cmb_Origenail.Text) & "', " & _
-                        "DateS='" & Format(txtDateS.Value, "yyyy-MM-dd") & "', " & _
-                        "Dt_Exp='" & Format(txtDt_Exp.Value, "yyyy-MM-dd") & "', " & _
-                        "SecType=N'" & Apostrophe(txtSecType.Text) & "', " & _
-                        "Urgent=N'" & Apostrophe(txtUrgent.Text) & "', " & _
-                        "OffSend_ID=N'" & Apostrophe(txtOffSend_ID.Text) & "', " & _
-                        "OffReceive_Id=N'" & Apostrophe(txtlOffReceive_Id.Text) & "', " & _
-                        "DocType=N'" & Apostrophe(txtDocType_id.Text) & "', " & _
-                        "Description=N'" & Apostrophe(txt_description.Text) & "', " & _
-                        "PSS=N'" & Apostrophe(txtPSS.Text) & "', " & _
-                        "Document_no=N'" & Apostrophe(txt_Document_no.Text) & "', " & _
-                        "Descript=N'" & Apostrophe(txtDescript.Text) & "', " & _
-                        "Comment=N'" & Apostrophe(txtComment.Text) & "', " & _
-                        "Quant= " & CDbl(txtQuant.Text) & ", " & _
-                        "IDno=N'" & Apostrophe(txt_IDno.Text) & "', " & _
-                        "Lct_refer=N'" & Apostrophe(txt_Lct_refer.Text) & "', " & _
-                        "Dcm_edit=N'" & Apostrophe(txtDcm_edit.Text) & "', " & _
-                        "Dcml=N'" & Apostrophe(txt_Dcml.Text) & "', " & _
-                        "PersRec=N'" & Apostrophe(txtPersRec.Text) & "', " & _
-                        "Remark=N'" & Apostrophe(txt_Remark.Text) & "', " & _
-                        "ST=" & CDbl(MD_CK) & ", " & _
-                        "office_id=N'" & Apostrophe(office_id) & "', " & _
-                        "Get_date=Getdate(), " & _
-                        "Lst_usr=N'" & MUserName & "', " & _
-                        "Pc_nm=N'" & MDServerName & "', " & _
-                        "EnterBy=N'" & Apostrophe(cmbUser.Text) & "', " & _
-                        "EnterDate='" & Format(dtUpdate.Value, "yyyy-MM-dd") & "' " & _
-                        " WHERE  Bill_Run =N'" & Apostrophe(txt_Run.Text) & "' ")
+            ExecuteSql(CNN, "UPDATE AP_DocIn SET  " & _
+                        "Bill_Run=?, Refer=?, Doc_h=?, Sfc=?, Set_S=?, Protect=?, Dt_m=?, Sh=?, DateFrom=?, DateTo=?, Bill_Dt=?, " & _
+                        "NumberIN=?, Origenail=?, DateS=?, Dt_Exp=?, SecType=?, Urgent=?, OffSend_ID=?, OffReceive_Id=?, DocType=?, " & _
+                        "Description=?, PSS=?, Document_no=?, Descript=?, Comment=?, Quant=?, IDno=?, Lct_refer=?, Dcm_edit=?, " & _
+                        "Dcml=?, PersRec=?, Remark=?, ST=?, office_id=?, Get_date=Getdate(), Lst_usr=?, Pc_nm=?, EnterBy=?, EnterDate=? " & _
+                        " WHERE  Bill_Run =? ", _
+                        txt_Run.Text, txt_Refer.Text, txtDoc_h.Text, txt_Sfc.Text, txt_Set.Text, cmbProtect.SelectedIndex, Format(Dt_m.Value, "yyyy-MM-dd HH:mm:ss"), txt_Sh.Text, _
+                        Format(dtFrom.Value, "yyyy-MM-dd HH:mm:ss"), Format(dtTo.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtBill_Dt.Value, "yyyy-MM-dd HH:mm:ss"), _
+                        txtNumberIN.Text, Cmb_Origenail.Text, Format(txtDateS.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtDt_Exp.Value, "yyyy-MM-dd HH:mm:ss"), _
+                        txtSecType.Text, txtUrgent.Text, txtOffSend_ID.Text, txtlOffReceive_Id.Text, txtDocType_id.Text, _
+                        txt_description.Text, txtPSS.Text, txt_Document_no.Text, txtDescript.Text, txtComment.Text, CDbl(txtQuant.Text), txt_IDno.Text, _
+                        txt_Lct_refer.Text, txtDcm_edit.Text, txt_Dcml.Text, txtPersRec.Text, txt_Remark.Text, MD_CK, office_id, _
+                        MUserName, MDServerName, cmbUser.Text, Format(dtUpdate.Value, "yyyy-MM-dd HH:mm:ss"), txt_Run.Text)
         End If
     End Sub
 
@@ -325,12 +264,12 @@ Partial Public Class frmDocIn
     ''' lists it. A saved document keeps its rows, so its transfers stay.
     ''' </summary>
     Private Sub save_se()
-        Dim Rs As New ADODB.Recordset
-        LoadData("SELECT Bill_no FROM AP_ST" & _
-                 " WHERE Bill_no =N'" & Apostrophe(txtBill_no.Text) & "' " & _
-                 " AND Bill_Run =N'" & Apostrophe(txt_Run.Text) & "' ", Rs)
+        Dim Rs As ADODB.Recordset
+        Rs = ExecuteSql(CNN, "SELECT Bill_no FROM AP_ST" & _
+                 " WHERE Bill_no =? " & _
+                 " AND Bill_Run =? ", txtBill_no.Text, txt_Run.Text)
         If Rs.RecordCount = 0 Then
-            CNN.Execute("INSERT INTO AP_ST (Bill_no,sect_id,Bill_Run,CHK,sect_idto) " & " VALUES(N'" & Apostrophe(txtBill_no.Text.Trim) & "', N'" & MDSE & "', N'" & Apostrophe(txt_Run.Text) & "', 0 , N'" & MDSE & "')")
+            ExecuteSql(CNN, "INSERT INTO AP_ST (Bill_no,sect_id,Bill_Run,CHK,sect_idto) " & " VALUES(?, ?, ?, 0 , ?)", txtBill_no.Text.Trim, MDSE, txt_Run.Text, MDSE)
         End If
     End Sub
 
@@ -338,9 +277,9 @@ Partial Public Class frmDocIn
     ''' Writes NULL for each date picker left unchecked.
     ''' </summary>
     Private Sub Update_Dt()
-        If dtFrom.Checked = False Then CNN.Execute("UPDATE AP_DocIn SET DateFrom = Null Where  Bill_Run=N'" & Apostrophe(txt_Run.Text) & "' ")
-        If dtTo.Checked = False Then CNN.Execute("UPDATE AP_DocIn SET DateTo = Null Where  Bill_Run=N'" & Apostrophe(txt_Run.Text) & "' ")
-        If txtDt_Exp.Checked = False Then CNN.Execute("UPDATE AP_DocIn SET Dt_Exp = Null Where  Bill_Run=N'" & Apostrophe(txt_Run.Text) & "' ")
+        If dtFrom.Checked = False Then ExecuteSql(CNN, "UPDATE AP_DocIn SET DateFrom = Null Where  Bill_Run=? ", txt_Run.Text)
+        If dtTo.Checked = False Then ExecuteSql(CNN, "UPDATE AP_DocIn SET DateTo = Null Where  Bill_Run=? ", txt_Run.Text)
+        If txtDt_Exp.Checked = False Then ExecuteSql(CNN, "UPDATE AP_DocIn SET Dt_Exp = Null Where  Bill_Run=? ", txt_Run.Text)
     End Sub
 
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
@@ -389,20 +328,20 @@ Partial Public Class frmDocIn
 
     ' A name picked from a list brings its code; a name with no row leaves the code as it was.
     Private Sub txtOffSend_nm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOffSend_nm.SelectedIndexChanged
-        Dim Rs As New ADODB.Recordset
-        LoadData("SELECT * FROM AP_OffSend where OffSend_nm=N'" & txtOffSend_nm.Text.Replace("'", "''") & "' ", Rs)
+        Dim Rs As ADODB.Recordset
+        Rs = ExecuteSql(CNN, "SELECT * FROM AP_OffSend where OffSend_nm=? ", txtOffSend_nm.Text)
         If Rs.RecordCount <> 0 Then txtOffSend_ID.Text = Rs.Fields("OffSend_id").Value.ToString
     End Sub
 
     Private Sub txtlOffReceive_nm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtlOffReceive_nm.SelectedIndexChanged
-        Dim Rs As New ADODB.Recordset
-        LoadData("SELECT * FROM AP_Location where Location_Nm=N'" & txtlOffReceive_nm.Text.Replace("'", "''") & "' ", Rs)
+        Dim Rs As ADODB.Recordset
+        Rs = ExecuteSql(CNN, "SELECT * FROM AP_Location where Location_Nm=? ", txtlOffReceive_nm.Text)
         If Rs.RecordCount <> 0 Then txtlOffReceive_Id.Text = Rs.Fields("Location_id").Value.ToString
     End Sub
 
     Private Sub txtDocType_nm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDocType_nm.SelectedIndexChanged
-        Dim Rs As New ADODB.Recordset
-        LoadData("SELECT * FROM AP_Document where Dcm_Nm=N'" & txtDocType_nm.Text.Replace("'", "''") & "' ", Rs)
+        Dim Rs As ADODB.Recordset
+        Rs = ExecuteSql(CNN, "SELECT * FROM AP_Document where Dcm_Nm=? ", txtDocType_nm.Text)
         If Rs.RecordCount <> 0 Then txtDocType_id.Text = Rs.Fields("Dcm_Id").Value.ToString
     End Sub
 
