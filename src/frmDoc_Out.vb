@@ -105,14 +105,14 @@ Partial Public Class frmDoc_Out
 
                 txt_Run.Text = .Fields("Bill_Run").Value.ToString
 
-                ' & "" turns a stored date into its date alone (a NULL into ""), the text the picker reads back.
-                txtBill_Dt.Text = .Fields("Bill_Dt").Value & ""
+                ' A stored date is written in the pickers' dd/MM/yyyy, the text they read back (a NULL as "").
+                txtBill_Dt.Text = String.Format("{0:dd/MM/yyyy}", .Fields("Bill_Dt").Value)
                 txtNumberIN.Text = .Fields("NumberIN").Value.ToString
                 Cmb_Origenail.Text = .Fields("Origenail").Value.ToString
 
 
-                txtDateS.Text = .Fields("DateS").Value & ""
-                txtDt_Exp.Text = .Fields("Dt_Exp").Value & ""
+                txtDateS.Text = String.Format("{0:dd/MM/yyyy}", .Fields("DateS").Value)
+                txtDt_Exp.Text = String.Format("{0:dd/MM/yyyy}", .Fields("Dt_Exp").Value)
 
                 txtSecType.Text = .Fields("SecType").Value.ToString
                 txtUrgent.Text = .Fields("Urgent").Value.ToString
@@ -154,7 +154,7 @@ Partial Public Class frmDoc_Out
                 txt_Set.Text = .Fields("Set_S").Value.ToString
                 cmbProtect.SelectedIndex = .Fields("Protect").Value.ToString
 
-                Dt_m.Text = .Fields("Dt_m").Value
+                Dt_m.Text = String.Format("{0:dd/MM/yyyy}", .Fields("Dt_m").Value)
                 txt_Sh.Text = .Fields("Sh").Value.ToString
                 txt_Refer.Text = .Fields("Refer").Value.ToString
                 CheckBox1.Checked = .Fields("ST").Value
@@ -172,8 +172,8 @@ Partial Public Class frmDoc_Out
                 txtCh3.Text = Trim(.Fields("Ck3").Value.ToString)
                 TxtS1.Text = Trim(.Fields("TxtS1").Value.ToString)
                 TxtS2.Text = Trim(.Fields("TxtS1").Value.ToString)
-                Dt1.Text = Trim(.Fields("dt1").Value & "")
-                Dt2.Text = Trim(.Fields("dt2").Value & "")
+                Dt1.Text = String.Format("{0:dd/MM/yyyy}", .Fields("dt1").Value)
+                Dt2.Text = String.Format("{0:dd/MM/yyyy}", .Fields("dt2").Value)
 
                 ' A stored "1" means checked; any other value, including empty, leaves the box
                 ' unchecked.

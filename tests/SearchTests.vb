@@ -34,7 +34,7 @@ Public Class SearchTests
         f.ComboBox1.SelectedIndex = 11
         f.ComboBox2.SelectedIndex = 1
         f.TextBox1.Text = text
-        Click(f.Button1)
+        Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.Button1)))
     End Sub
 
     ''' <summary>Reset lists all the office's documents; one condition finds A, not B; A OR B finds both.</summary>
@@ -48,7 +48,7 @@ Public Class SearchTests
         Assert.Equal({Tag & "A"}, Found(f.FG))
         f.RadioButton2.Checked = True
         AddCondition(f, "about B" & Tag)
-        Click(f.btnServ)
+        Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.btnServ)))
         Assert.Equal({Tag & "A", Tag & "B"}, Found(f.FG))
     End Sub
 
@@ -60,7 +60,7 @@ Public Class SearchTests
             Dim f = SyreRen.My.MyProject.Forms.Frm_S_Out
             DefinedSearch(f, "AP_DocOut", "AP_OffSend_out", "AP_Location_Out")
             f.FG.Row = 2
-            Click(f.Button4)
+            Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.Button4)))
             Assert.Equal(Tag & "B", SyreRen.My.MyProject.Forms.frmDoc_Out.txt_Run.Text)
             Click(SyreRen.My.MyProject.Forms.frmDoc_Out.CndClose)
         Finally
@@ -76,7 +76,7 @@ Public Class SearchTests
             Dim f = SyreRen.My.MyProject.Forms.Frm_S_in
             DefinedSearch(f, "AP_DocIn", "AP_OffSend", "AP_Location")
             f.FG.Row = 2
-            Click(f.Button4)
+            Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.Button4)))
             Assert.Equal(Tag & "B", SyreRen.My.MyProject.Forms.frmDocIn.txt_Run.Text)
             Click(SyreRen.My.MyProject.Forms.frmDocIn.CndClose)
         Finally
