@@ -135,7 +135,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month_28.ReportDefinition.ReportObjects("Text5")
             ks.Text = Has
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
-                                "FROM         dbo.AP_RPT_QTY CROSS JOIN  dbo.AP_Office  " & sql & " Order by AP_RPT_QTY.Cat_id  "
+                                "FROM         dbo.AP_RPT_QTY CROSS JOIN  dbo.AP_Office  " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
             ' RecordCount of -1 (count not available from the cursor) is also treated as empty
             ' here, so the report is not shown.
@@ -188,7 +188,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month_29.ReportDefinition.ReportObjects("Text5")
             ks.Text = Has
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
-                                "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " Order by AP_RPT_QTY.Cat_id  "
+                                "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
             If RS2.RecordCount <= 0 Then
                 MsgBox("ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ ", MsgBoxStyle.Information, " Check")
@@ -231,7 +231,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month_30.ReportDefinition.ReportObjects("Text5")
             ks.Text = Has
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
-                                "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " Order by AP_RPT_QTY.Cat_id  "
+                                "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
             If RS2.RecordCount <= 0 Then
                 MsgBox("ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ ", MsgBoxStyle.Information, " Check")
@@ -347,20 +347,20 @@ Partial Public Class Frm_RPT_SATITE_New_In
                 Loop
             End With
         End If
-        sql = " WHERE 1=1 "
+        Dim nm As String = Nothing
         Dim Has As String
         If Me.RadioButton1.Checked = True Then
             Has = "ອົງກອນຜູ່ແຕ່ງ"
             CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_OffSend.OffSend_nm FROM AP_RPT_QTY,AP_OffSend WHERE AP_RPT_QTY.Cat_id = AP_OffSend.OffSend_id ")
-            If Me.TextBox2.SelectedIndex <> 0 Then sql = sql & " AND dbo.AP_RPT_QTY.Cat_nm  = N'" & Replace(Me.TextBox2.Text, "'", "''") & "' "
+            If Me.TextBox2.SelectedIndex <> 0 Then nm = Me.TextBox2.Text
         ElseIf Me.RadioButton2.Checked = True Then
             Has = "ຊື່ເອກະສານ"
             CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_Document.Dcm_Nm FROM AP_RPT_QTY,AP_Document WHERE AP_RPT_QTY.Cat_id = AP_Document.Dcm_Id ")
-            If Me.TextBox5.SelectedIndex <> 0 Then sql = sql & " AND dbo.AP_RPT_QTY.Cat_nm  = N'" & Replace(Me.TextBox5.Text, "'", "''") & "' "
+            If Me.TextBox5.SelectedIndex <> 0 Then nm = Me.TextBox5.Text
         Else
             Has = "ບ່ອນນຳສົ່ງ"
             CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_Location.Location_Nm FROM AP_RPT_QTY,AP_Location WHERE AP_RPT_QTY.Cat_id = AP_Location.Location_id ")
-            If Me.TextBox4.SelectedIndex <> 0 Then sql = sql & " AND dbo.AP_RPT_QTY.Cat_nm  = N'" & Replace(Me.TextBox4.Text, "'", "''") & "' "
+            If Me.TextBox4.SelectedIndex <> 0 Then nm = Me.TextBox4.Text
         End If
         Call UPDATE_Edit_Header()
 
@@ -381,9 +381,8 @@ Partial Public Class Frm_RPT_SATITE_New_In
         ks.Text = Me.txtplace.Text
         ks = rpts.ReportDefinition.ReportObjects("Text5")
         ks.Text = Has
-        Dim RS2 As New ADODB.Recordset
-        Call LoadData(" SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
-                      "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " Order by AP_RPT_QTY.Cat_id  ", RS2)
+        Dim RS2 As ADODB.Recordset = ExecuteSql(CNN, " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
+                      "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office WHERE AP_Office.off_id=? " & If(nm Is Nothing, "", " AND AP_RPT_QTY.Cat_nm=? ") & " Order by AP_RPT_QTY.Cat_id  ", If(nm Is Nothing, {office_id}, {office_id, nm}))
         If RS2.RecordCount <= 0 Then
             MsgBox("ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ ", MsgBoxStyle.Information, " Check")
             Exit Sub

@@ -129,10 +129,9 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         txtObject = rpts.ReportDefinition.ReportObjects("Text5")
         txtObject.Text = strHeader
 
-        ' CROSS JOIN adds the office columns to every row. If AP_Office has several rows, each
-        ' category repeats once per office. If it has none, the result is empty and the message
-        ' below appears.
-        sql1 = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & (sql) & " Order by AP_RPT_QTY.Cat_id  "
+        ' CROSS JOIN adds the logged-in office's columns to every row. If that office has no
+        ' AP_Office row, the result is empty and the message below appears.
+        sql1 = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & (sql) & "  and  AP_Office.off_id=N'" & Declear.office_id & "'  Order by AP_RPT_QTY.Cat_id  "
         Call LoadData(sql1, rls)
         ' Using <= 0 also catches -1, which ADO returns when it cannot count the records.
         If rls.RecordCount <= 0 Then
@@ -258,7 +257,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         txtObject = rpts.ReportDefinition.ReportObjects("Text5")
         txtObject.Text = strHeader
 
-        sql1 = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office  " & (sql) & " Order by AP_RPT_QTY.Cat_id  "
+        sql1 = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office  " & (sql) & "  and  AP_Office.off_id=N'" & Declear.office_id & "'  Order by AP_RPT_QTY.Cat_id  "
         Call LoadData(sql1, rls)
         If rls.RecordCount <= 0 Then
             MsgBox("ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ ", MsgBoxStyle.Information, " Check")

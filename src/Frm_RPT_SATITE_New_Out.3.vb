@@ -145,12 +145,10 @@ Partial Public Class Frm_RPT_SATITE_New_Out
             txt = RPTs.ReportDefinition.ReportObjects("Text5")
             txt.Text = TxtReceive
             Dim strsql As String
-            ' The CROSS JOIN repeats each summary row once per AP_Office row. This branch adds no
-            ' off_id condition, so with three offices each category appears three times.
             strsql = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL, " & _
                                 " dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax " & _
                         " FROM         dbo.AP_RPT_QTY CROSS JOIN " & _
-                      " dbo.AP_Office  " & sql & " Order by AP_RPT_QTY.Cat_id  "
+                      " dbo.AP_Office  " & sql & "  and  AP_Office.off_id=N'" & Declear.office_id & "'  Order by AP_RPT_QTY.Cat_id  "
             LoadData(strsql, RSC)
 
             ' Leaving here still leaves the month's figures in Ap_RPT_QTY. The preview form was
@@ -213,7 +211,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
             strsql = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL, " & _
                                 " dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax " & _
                         " FROM         dbo.AP_RPT_QTY CROSS JOIN " & _
-                      "  dbo.AP_Office " & sql & " Order by AP_RPT_QTY.Cat_id  "
+                      "  dbo.AP_Office " & sql & "  and  AP_Office.off_id=N'" & Declear.office_id & "'  Order by AP_RPT_QTY.Cat_id  "
             LoadData(strsql, RSC)
 
             If RSC.RecordCount <= 0 Then
@@ -272,7 +270,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
             strsql = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL, " & _
                                 " dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax " & _
                         " FROM         dbo.AP_RPT_QTY CROSS JOIN " & _
-                      "  dbo.AP_Office " & sql & " Order by AP_RPT_QTY.Cat_id  "
+                      "  dbo.AP_Office " & sql & "  and  AP_Office.off_id=N'" & Declear.office_id & "'  Order by AP_RPT_QTY.Cat_id  "
             LoadData(strsql, RSC)
 
             If RSC.RecordCount <= 0 Then

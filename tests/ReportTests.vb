@@ -32,10 +32,12 @@ Public Class ReportTests
              K & n & "', '" & day & "', '" & day & "', '" & K & sender & "', '" & K & "L', '" & K & "D', " & quant & ", 0, '" & office_id & "', 'ເລື່ອງ " & n & "')")
     End Sub
 
-    ''' <summary>Clicks print and returns the preview it opened (Nothing when none).</summary>
+    Private Said As List(Of String)
+
+    ''' <summary>Clicks print, answering the message boxes it shows (kept in Said), and returns the preview it opened (Nothing when none).</summary>
     Private Function Print(f As Form, btn As Control) As FrmPreview
         Dim before As Integer = Main.MdiChildren.Length
-        Click(btn)
+        Said = Answer(DialogResult.OK, Sub() Click(btn))
         If Main.MdiChildren.Length = before Then Return Nothing
         Return CType(Main.MdiChildren(Main.MdiChildren.Length - 1), FrmPreview)
     End Function
@@ -152,9 +154,8 @@ Public Class ReportTests
         f.OptMonth.Checked = True
         f.dpFromDate.Value = #6/1/2039#
         f.dpToDate.Value = #6/30/2039#
-        Dim p As FrmPreview = Nothing
-        Dim msgs = Answer(DialogResult.OK, Sub() p = Print(f, f.btnPrint))
-        Assert.Equal({"ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ "}, msgs)
+        Dim p = Print(f, f.btnPrint)
+        Assert.Equal({"ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ "}, Said)
         Assert.Null(p)
     End Sub
 End Class
