@@ -49,6 +49,18 @@ Public Class DocInTests
         t.Start()
     End Sub
 
+    ''' <summary>Clicks a print button; returns the preview it opened in the main window.</summary>
+    Private Shared Function Print(btn As Control) As FrmPreview
+        Dim before = SyreRen.My.MyProject.Forms.APMAIN.MdiChildren
+        Click(btn)
+        Return SyreRen.My.MyProject.Forms.APMAIN.MdiChildren.Except(before).OfType(Of FrmPreview).Single()
+    End Function
+
+    ''' <summary>The rows the preview's report holds (the viewer shows them in its grid).</summary>
+    Private Shared Function Rows(p As FrmPreview) As System.Data.DataTable
+        Return CType(CType(p.CryViewer1.Controls(0), DataGridView).DataSource, System.Data.DataTable)
+    End Function
+
     Private Sub CleanUp(run As String)
         If SyreRen.My.MyProject.Forms.frmDocIn.Visible Then Click(SyreRen.My.MyProject.Forms.frmDocIn.CndClose)
         For Each t In {"AP_DocIn", "AP_DocIn_Items", "AP_ST"}
@@ -138,6 +150,25 @@ Public Class DocInTests
             Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM AP_DocIn WHERE NumberIN='" & Tag & "'")))
         Finally
             Click(d.CndClose)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ListAndDocumentPrintShowTheDocument()
+        Dim run = SaveDocument()
+        Dim p As FrmPreview = Nothing, p1 As FrmPreview = Nothing
+        Try
+            Dim l = FindInList()
+            p = Print(l.btnPrint)
+            Assert.IsType(Of CrystalReport_Ducoment_In_ListNew)(p.CryViewer1.ReportSource)
+            Assert.Equal(Tag, Rows(p).Select("Bill_Run='" & run & "'").Single()("NumberIN"))
+            p1 = Print(l.Button1)
+            Assert.IsType(Of CrystalReport_Ducoment_in)(p1.CryViewer1.ReportSource)
+            Assert.Equal(run, Rows(p1).Rows.Cast(Of System.Data.DataRow).Single()("Bill_Run"))
+        Finally
+            If p IsNot Nothing Then p.Close()
+            If p1 IsNot Nothing Then p1.Close()
+            CleanUp(run)
         End Try
     End Sub
 End Class

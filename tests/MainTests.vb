@@ -51,7 +51,9 @@ Public Class MainTests
         LogIn()
         Dim m = SyreRen.My.MyProject.Forms.APMAIN
         Dim before = m.BackgroundImage
-        Dim png = Path.Combine(Path.GetTempPath(), "syreren-bg-" & Rnd.Next(10000, 99999) & ".png")
+        ' A folder of its own, so the file dialog has only this picture to show.
+        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "syreren-bg-" & Rnd.Next(10000, 99999))).FullName
+        Dim png = Path.Combine(dir, "bg.png")
         File.Copy("db/blank.png", png, True)
         ' The handler reads the dialog's FileName, so the file is named there and the dialog just closed.
         m.OpenFileDialog1.FileName = png
@@ -71,6 +73,7 @@ Public Class MainTests
         Finally
             t.Stop()
             CONN.Execute("UPDATE TblImage SET FileAddress='db/blank.png', FileNmae='db/blank.png' WHERE BackID='00001'")
+            Directory.Delete(dir, True)
         End Try
     End Sub
 
@@ -194,6 +197,90 @@ Public Class MainTests
         Finally
             IO.File.Delete(file)
             f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Exit_CancelKeepsMainWindow_ConfirmEndsProgram()
+        LogIn()
+        Dim m = SyreRen.My.MyProject.Forms.APMAIN
+        Dim confirm As Boolean
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of FrmExit).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                               If f IsNot Nothing Then Click(If(confirm, f.btnYes, f.btnNo))
+                           End Sub
+        t.Start()
+        Try
+            Click(m.ExitToolStripMenuItem)
+            Assert.True(m.Visible)
+            confirm = True
+            Click(m.ExitToolStripMenuItem)
+            Assert.True(m.IsDisposed)
+        Finally
+            t.Stop()
+            LogIn()
+        End Try
+        Assert.True(SyreRen.My.MyProject.Forms.APMAIN.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub TestMenu_OpensTheTestForms()
+        LogIn()
+        Dim m = SyreRen.My.MyProject.Forms.APMAIN
+        Click(m.DdToolStripMenuItem)
+        Assert.True(SyreRen.My.MyProject.Forms.Form1.Visible)
+        Click(m.FffToolStripMenuItem)
+        Assert.True(SyreRen.My.MyProject.Forms.Form2.Visible)
+        Click(m.GgToolStripMenuItem)
+        Assert.True(SyreRen.My.MyProject.Forms.Form3.Visible)
+        For Each f As Form In {SyreRen.My.MyProject.Forms.Form1, SyreRen.My.MyProject.Forms.Form2, SyreRen.My.MyProject.Forms.Form3}
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SignersReport_ShowsSignRows()
+        LogIn()
+        Dim nm = "Signer " & Rnd.Next(10000, 99999)
+        Exec("INSERT INTO AP_Sign VALUES ('" & nm & "', '" & nm & "')")
+        Try
+            Click(SyreRen.My.MyProject.Forms.APMAIN.ລາຍການຜເຊນເອກກະສານToolStripMenuItem)
+            Click(SyreRen.My.MyProject.Forms.Frm_PersRec_Out.btnPrint)
+            Dim r = SyreRen.My.MyProject.Forms.FrmReport
+            Assert.True(r.Visible)
+            Dim rows = CType(CType(r.ReportViewer1.Controls(0), DataGridView).DataSource, BindingSource)
+            Assert.Contains(nm, rows.Cast(Of System.Data.DataRowView).Select(Function(x) x("Sign_nm").ToString()))
+        Finally
+            Exec("DELETE FROM AP_Sign WHERE Sign_id='" & nm & "'")
+            SyreRen.My.MyProject.Forms.FrmReport.Close()
+            SyreRen.My.MyProject.Forms.Frm_PersRec_Out.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ArchiveDossierCard_SavesRow()
+        LogIn()
+        Dim k = "S" & Rnd.Next(10000, 99999)
+        ' New needs a dossier type, a protection term and a usage term to pick from.
+        Exec("INSERT INTO AP_PH_Type VALUES ('" & k & "', 'ປະເພດ " & k & "')")
+        Exec("INSERT INTO AP_Time VALUES ('" & k & "', 'ໄລຍະ " & k & "')")
+        Exec("INSERT INTO Regime_used VALUES ('" & k & "', 'ນຳໃຊ້ " & k & "')")
+        Dim f As New FrmSamNuon
+        Try
+            f.Show()
+            Click(f.btnAdd)
+            f.txtPhong.Text = k
+            f.txtFolder.Text = "F" & k
+            Assert.Equal({"ການບັນທຶກສໍາເລັດ"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
+            Assert.Equal("F" & k, Scalar("SELECT FolderNo FROM AP_Samnuon WHERE ItemID='" & f.txtItem.Text & "' AND PhongNo='" & k & "'"))
+        Finally
+            f.Close()
+            EditActive = False
+            Exec("DELETE FROM AP_Samnuon WHERE PhongNo='" & k & "'")
+            Exec("DELETE FROM AP_PH_Type WHERE ItemID='" & k & "'")
+            Exec("DELETE FROM AP_Time WHERE ItemID='" & k & "'")
+            Exec("DELETE FROM Regime_used WHERE UsedID='" & k & "'")
         End Try
     End Sub
 End Class
