@@ -49,18 +49,6 @@ Public Class DocInTests
         t.Start()
     End Sub
 
-    ''' <summary>Clicks a print button; returns the preview it opened in the main window.</summary>
-    Private Shared Function Print(btn As Control) As FrmPreview
-        Dim before = SyreRen.My.MyProject.Forms.APMAIN.MdiChildren
-        Click(btn)
-        Return SyreRen.My.MyProject.Forms.APMAIN.MdiChildren.Except(before).OfType(Of FrmPreview).Single()
-    End Function
-
-    ''' <summary>The rows the preview's report holds (the viewer shows them in its grid).</summary>
-    Private Shared Function Rows(p As FrmPreview) As System.Data.DataTable
-        Return CType(CType(p.CryViewer1.Controls(0), DataGridView).DataSource, System.Data.DataTable)
-    End Function
-
     Private Sub CleanUp(run As String)
         If SyreRen.My.MyProject.Forms.frmDocIn.Visible Then Click(SyreRen.My.MyProject.Forms.frmDocIn.CndClose)
         For Each t In {"AP_DocIn", "AP_DocIn_Items", "AP_ST"}

@@ -32,23 +32,6 @@ Public Class ReportTests
              K & n & "', '" & day & "', '" & day & "', '" & K & sender & "', '" & K & "L', '" & K & "D', " & quant & ", 0, '" & office_id & "', 'ເລື່ອງ " & n & "')")
     End Sub
 
-    Private Said As List(Of String)
-
-    ''' <summary>Clicks print, answering the message boxes it shows (kept in Said), and returns the preview it opened (Nothing when none).</summary>
-    Private Function Print(f As Form, btn As Control) As FrmPreview
-        Dim before As Integer = Main.MdiChildren.Length
-        Said = Answer(DialogResult.OK, Sub() Click(btn))
-        If Main.MdiChildren.Length = before Then Return Nothing
-        Return CType(Main.MdiChildren(Main.MdiChildren.Length - 1), FrmPreview)
-    End Function
-
-    Private Function Rows(p As FrmPreview) As System.Data.DataTable
-        For Each c As Control In p.CryViewer1.Controls
-            If TypeOf c Is DataGridView Then Return CType(CType(c, DataGridView).DataSource, System.Data.DataTable)
-        Next
-        Return Nothing
-    End Function
-
     Private Function Row(t As System.Data.DataTable, cat As String) As System.Data.DataRow
         Return t.Select("Cat_id = '" & K & cat & "'")(0)
     End Function
@@ -76,7 +59,7 @@ Public Class ReportTests
         f.RadioButton1.Checked = True
         f.dpFromDate.Value = #2/1/2037#
         f.dpToDate.Value = #2/28/2037#
-        Dim p = Print(f, f.btnPrint)
+        Dim p = Print(f.btnPrint)
         Assert.IsType(Of CrystalReport_RPT_SATETI_Month_28)(p.CryViewer1.ReportSource)
         Assert.Equal("ອົງກອນຜູ່ແຕ່ງ", Txt(p, "Text5"))
         Dim t = Rows(p)
@@ -96,7 +79,7 @@ Public Class ReportTests
         f.RadioButton2.Checked = True
         f.dpFromDate.Value = #4/1/2037#
         f.dpToDate.Value = #4/30/2037#
-        Dim p = Print(f, f.btnPrint)
+        Dim p = Print(f.btnPrint)
         Assert.IsType(Of CrystalReport_RPT_SATETI_Month_30)(p.CryViewer1.ReportSource)
         Dim t = Rows(p)
         Assert.Equal("ປະເພດ " & K, Row(t, "D")("Cat_nm"))
@@ -111,14 +94,14 @@ Public Class ReportTests
         f.RadioButton3.Checked = True
         f.OptYear.Checked = True
         f.dpFromDate.Value = #1/1/2038#
-        Dim p = Print(f, f.btnPrint)
+        Dim p = Print(f.btnPrint)
         Assert.IsType(Of CrystalReport_RPT_Year)(p.CryViewer1.ReportSource)
         Assert.Equal("ບ່ອນນຳສົ່ງ", Txt(p, "Text5"))
         Dim t = Rows(p)
         Assert.Equal({2.0, 3.0, 0.0}, {CDbl(Row(t, "L")("QTY2")), CDbl(Row(t, "L")("QTY11")), CDbl(Row(t, "L")("QTY12"))})
         f.OptGrp.Checked = True
         f.dpFromDate.Value = #1/1/2038#
-        p = Print(f, f.btnPrint)
+        p = Print(f.btnPrint)
         Assert.IsType(Of CrystalReport_RPT_SATETI_SOK_Year)(p.CryViewer1.ReportSource)
         Assert.Equal(3.0, CDbl(Row(Rows(p), "L")("QTY11")))
     End Sub
@@ -134,7 +117,7 @@ Public Class ReportTests
         f.dpToDate.Value = #3/31/2037#
         f.TextBox9.Text = "ສັງລວມ " & K
         f.txtSig1.Text = "ເຊັນ " & K
-        Dim p = Print(f, f.btnPrint)
+        Dim p = Print(f.btnPrint)
         Try
             Assert.Equal("ສັງລວມ " & K, Scalar("SELECT Header_name FROM AP_Header WHERE ID='1'"))
             Assert.IsType(Of CrystalRePort_RPT_LOM_IN)(p.CryViewer1.ReportSource)
@@ -154,7 +137,7 @@ Public Class ReportTests
         f.OptMonth.Checked = True
         f.dpFromDate.Value = #6/1/2039#
         f.dpToDate.Value = #6/30/2039#
-        Dim p = Print(f, f.btnPrint)
+        Dim p = Print(f.btnPrint)
         Assert.Equal({"ບໍ່ມີຂໍ້ມູນ ກະລຸນາກວດສອບເງື່ອນໄຂຄືນໃໝ່ "}, Said)
         Assert.Null(p)
     End Sub

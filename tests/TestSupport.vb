@@ -74,6 +74,21 @@ Public Module TestSupport
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The message boxes the last Print answered.</summary>
+    Public Said As List(Of String)
+
+    ''' <summary>Clicks a print button, answering its message boxes; returns the preview it opened in the main window, or Nothing.</summary>
+    Public Function Print(btn As Control) As FrmPreview
+        Dim before = SyreRen.My.MyProject.Forms.APMAIN.MdiChildren
+        Said = Answer(DialogResult.OK, Sub() Click(btn))
+        Return SyreRen.My.MyProject.Forms.APMAIN.MdiChildren.Except(before).OfType(Of FrmPreview).SingleOrDefault()
+    End Function
+
+    ''' <summary>The rows the preview's report holds (the viewer shows them in its grid).</summary>
+    Public Function Rows(p As FrmPreview) As System.Data.DataTable
+        Return CType(CType(p.CryViewer1.Controls(0), DataGridView).DataSource, System.Data.DataTable)
+    End Function
+
     ''' <summary>First value of the first row, read through the program's connection (Nothing when no row).</summary>
     Public Function Scalar(sql As String) As Object
         Dim rs As New ADODB.Recordset
