@@ -37,8 +37,8 @@ Public Class SearchTests
         Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.Button1)))
     End Sub
 
-    ''' <summary>Reset lists all the office's documents; one condition finds A, not B; A OR B finds both.</summary>
-    Private Sub DefinedSearch(f As Frm_S_Out, doc As String, offSend As String, location As String)
+    ''' <summary>Reset lists all the office's documents; one condition finds A, not B; A OR B finds both, printed as a list and one by one.</summary>
+    Private Sub DefinedSearch(f As Frm_S_Out, doc As String, offSend As String, location As String, listReport As Type, docReport As Type)
         Click(f.Button2)
         Assert.Equal(CInt(Scalar("SELECT COUNT(*) FROM " & doc & " d JOIN " & offSend & " s ON d.OffSend_ID=s.OffSend_id JOIN " & location & " l ON d.OffReceive_Id=l.Location_id " &
                                  "JOIN AP_Document t ON d.DocType=t.Dcm_Id WHERE d.office_id LIKE '" & Declear.office_id & "%'")), f.FG.Rows - 1)
@@ -46,6 +46,14 @@ Public Class SearchTests
         AddCondition(f, "about A" & Tag)
         Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.btnServ)))
         Assert.Equal({Tag & "A"}, Found(f.FG))
+        Dim list = Print(f.btnPrint)
+        Assert.IsType(listReport, list.CryViewer1.ReportSource)
+        Assert.Equal({Tag & "A"}, Rows(list).Select("Bill_no LIKE '" & Tag & "%'").Select(Function(r) r("Bill_no")))
+        f.FG.Row = 1
+        Dim one = Print(f.Button3)
+        Assert.IsType(docReport, one.CryViewer1.ReportSource)
+        Assert.Equal(Tag & "A", Rows(one).Rows.Cast(Of System.Data.DataRow).Single()("Bill_no"))
+        list.Close() : one.Close()
         f.RadioButton2.Checked = True
         AddCondition(f, "about B" & Tag)
         Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.btnServ)))
@@ -58,7 +66,7 @@ Public Class SearchTests
         Try
             Click(SyreRen.My.MyProject.Forms.APMAIN.ຕາມເງອນໄຂກຳນດToolStripMenuItem1)
             Dim f = SyreRen.My.MyProject.Forms.Frm_S_Out
-            DefinedSearch(f, "AP_DocOut", "AP_OffSend_out", "AP_Location_Out")
+            DefinedSearch(f, "AP_DocOut", "AP_OffSend_out", "AP_Location_Out", GetType(CrystalReport_Ducoment_Out_List_New_S), GetType(CrystalReport_Ducoment_Out))
             f.FG.Row = 2
             Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.Button4)))
             Assert.Equal(Tag & "B", SyreRen.My.MyProject.Forms.frmDoc_Out.txt_Run.Text)
@@ -74,7 +82,7 @@ Public Class SearchTests
         Try
             Click(SyreRen.My.MyProject.Forms.APMAIN.ຕາມເງອນໄຂກຳນດToolStripMenuItem)
             Dim f = SyreRen.My.MyProject.Forms.Frm_S_in
-            DefinedSearch(f, "AP_DocIn", "AP_OffSend", "AP_Location")
+            DefinedSearch(f, "AP_DocIn", "AP_OffSend", "AP_Location", GetType(CrystalReport_Ducoment_In_ListNew), GetType(CrystalReport_Ducoment_in))
             f.FG.Row = 2
             Assert.Empty(Answer(DialogResult.OK, Sub() Click(f.Button4)))
             Assert.Equal(Tag & "B", SyreRen.My.MyProject.Forms.frmDocIn.txt_Run.Text)
