@@ -112,7 +112,8 @@ Public Class DocOutTests
 
     <Fact>
     Public Sub AttachmentIsCopiedRecordedAndDeleted()
-        Dim src = Path.Combine(Path.GetTempPath(), Tag & ".txt")
+        ' A folder of its own, so the file dialog has only this file to show.
+        Dim src = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "syreren-src-" & Tag)).FullName, Tag & ".txt")
         File.WriteAllText(src, "attachment " & Tag)
         ' Under Mono My.Settings reads the entry program's config, which the test host lacks, so the test
         ' points the attachments' folder at a local one itself, as SyreRen.exe.config does for the program.
@@ -131,7 +132,7 @@ Public Class DocOutTests
             Assert.Null(Scalar("SELECT ItemName FROM AP_DocFile WHERE ItemID='" & run & "'"))
         Finally
             CleanUp(run)
-            File.Delete(src)
+            Directory.Delete(Path.GetDirectoryName(src), True)
         End Try
     End Sub
 
