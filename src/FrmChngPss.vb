@@ -20,8 +20,9 @@ Public Class FrmChngPss
             txtConfirm.Focus()
             Exit Sub
         End If
-        ExecuteSql(CNN, "UPDATE AP_Users SET Password = ? WHERE User_id = ?", FrmLogin.Cypp(txtNew.Text), MUserID)
-        MPws = FrmLogin.Cypp(txtNew.Text)
+        Dim pss As String = FrmLogin.Cypp(txtNew.Text)
+        ExecuteSql(CNN, "UPDATE AP_Users SET Password = ? WHERE User_id = ?", pss, MUserID)
+        MPws = pss
         MsgBox("ປ່ຽນລະຫັດຜ່ານສຳເລັດ")
         Me.Close()
     End Sub

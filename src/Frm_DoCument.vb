@@ -22,9 +22,9 @@ Public Class Frm_DoCument
         ' A blank code means a new type; a code picked from the grid renames that type.
         If txtDcm_Id.Text = "" Then
             AutoNumber()
-            ExecuteCommand("INSERT INTO AP_Document (Dcm_Id,Dcm_Nm) VALUES(?, ?)", txtDcm_Id.Text, txtDcm_Nm.Text)
+            ExecuteSql(CNN, "INSERT INTO AP_Document (Dcm_Id,Dcm_Nm) VALUES(?, ?)", txtDcm_Id.Text, txtDcm_Nm.Text)
         Else
-            ExecuteCommand("UPDATE AP_Document SET Dcm_Nm=? WHERE Dcm_Id=?", txtDcm_Nm.Text, txtDcm_Id.Text)
+            ExecuteSql(CNN, "UPDATE AP_Document SET Dcm_Nm=? WHERE Dcm_Id=?", txtDcm_Nm.Text, txtDcm_Id.Text)
         End If
         MsgBox("Save complete!")
         LoadData_new()
@@ -38,17 +38,6 @@ Public Class Frm_DoCument
         Else
             txtDcm_Id.Text = Format(1, "00000")
         End If
-    End Sub
-
-    Private Sub ExecuteCommand(ByVal sql As String, ByVal ParamArray values() As String)
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = CNN
-        cmd.CommandText = sql
-        ' Values bind to the ? marks in order; an empty string still needs a size of 1.
-        For Each v As String In values
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(v.Length, 1), v))
-        Next
-        cmd.Execute()
     End Sub
 
     Sub LoadData_new()
@@ -75,7 +64,7 @@ Public Class Frm_DoCument
 
     Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click
         If MessageBox.Show("ທ່ານຕ້ອງການລຶບລາຍການນີ້: " & Trim(FG.TextMatrix(FG.Row, 1)) & "  ນີ້ແທ້ບໍ່?", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-            ExecuteCommand("Delete From AP_Document Where Dcm_Id=?", Trim(FG.TextMatrix(FG.Row, 1)))
+            ExecuteSql(CNN, "Delete From AP_Document Where Dcm_Id=?", Trim(FG.TextMatrix(FG.Row, 1)))
             LoadData_new()
             btnAdd_Click(sender, e)
         End If

@@ -10,19 +10,24 @@ Partial Public Class frmDocIn
     ''' </summary>
     Private Sub frmDocIn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = "ລ/ດ   |<ຊື່ເອກະສານ                              |^ປະເພດ"
-        txtPersRec.Items.Clear()
-        load_Cmb(" SELECT PersRec_nm FROM AP_PersRec ORDER BY PersRec_id ", "PersRec_nm", txtPersRec)
-        If txtPersRec.Items.Count > 0 Then txtPersRec.SelectedIndex = 0
+        Call load_PersRec()
         txt_Lct_refer.Items.Clear()
         load_Cmb(" SELECT Lct_refer_nm FROM AP_Lct_refer ORDER BY Lct_refer_id ", "Lct_refer_nm", txt_Lct_refer)
         If txt_Lct_refer.Items.Count > 0 Then txt_Lct_refer.SelectedIndex = 0
-        ' The name lists are filled first: clearing a list also clears the name shown in it.
-        Call load_Cmbnew()
+        ' The name lists are filled first (Add_new fills them itself): clearing a list also clears the
+        ' name shown in it.
         If EditActive = True Then
+            Call load_Cmbnew()
             Loaddata_Eidt()
         Else : Call Add_new()
         End If
         Panel1.Visible = False
+    End Sub
+
+    Private Sub load_PersRec()
+        txtPersRec.Items.Clear()
+        load_Cmb(" SELECT PersRec_nm FROM AP_PersRec ORDER BY PersRec_id ", "PersRec_nm", txtPersRec)
+        If txtPersRec.Items.Count > 0 Then txtPersRec.SelectedIndex = 0
     End Sub
 
     Private Sub load_Cmbnew()
@@ -237,11 +242,11 @@ Partial Public Class frmDocIn
             ExecuteSql(CNN, "INSERT INTO AP_DocIn (Bill_no,Bill_Run,Refer, Doc_h, Sfc, Set_S, Protect,Sh,dt_m, DateFrom, DateTo, Bill_Dt, NumberIN, Origenail, DateS, Dt_Exp, SecType, Urgent, OffSend_ID, OffReceive_Id, DocType, Description, PSS, Document_no, Descript, Comment,  Quant, IDno, Lct_refer, Dcm_edit, Dcml, PersRec, Remark,ST,office_id, Get_date, lst_usr, pc_nm, EnterBy, EnterDate) " & _
                         " VALUES(?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, Getdate(), ?, ?, ?, ?)", _
                         txtBill_no.Text.Trim, txt_Run.Text, txt_Refer.Text, txtDoc_h.Text, txt_Sfc.Text, txt_Set.Text, cmbProtect.SelectedIndex, txt_Sh.Text, _
-                        Format(Dt_m.Value, "yyyy-MM-dd HH:mm:ss"), Format(dtFrom.Value, "yyyy-MM-dd HH:mm:ss"), Format(dtTo.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtBill_Dt.Value, "yyyy-MM-dd HH:mm:ss"), _
-                        txtNumberIN.Text, Cmb_Origenail.Text, Format(txtDateS.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtDt_Exp.Value, "yyyy-MM-dd HH:mm:ss"), _
+                        IsoDate(Dt_m.Value), IsoDate(dtFrom.Value), IsoDate(dtTo.Value), IsoDate(txtBill_Dt.Value), _
+                        txtNumberIN.Text, Cmb_Origenail.Text, IsoDate(txtDateS.Value), IsoDate(txtDt_Exp.Value), _
                         txtSecType.Text, txtUrgent.Text, txtOffSend_ID.Text, txtlOffReceive_Id.Text, txtDocType_id.Text, txt_description.Text, txtPSS.Text, _
                         txt_Document_no.Text, txtDescript.Text, txtComment.Text, CDbl(txtQuant.Text), txt_IDno.Text, txt_Lct_refer.Text, txtDcm_edit.Text, _
-                        txt_Dcml.Text, txtPersRec.Text, txt_Remark.Text, MD_CK, office_id, MUserName, MDServerName, cmbUser.Text, Format(dtUpdate.Value, "yyyy-MM-dd HH:mm:ss"))
+                        txt_Dcml.Text, txtPersRec.Text, txt_Remark.Text, MD_CK, office_id, MUserName, MDServerName, cmbUser.Text, IsoDate(dtUpdate.Value))
         Else
             ExecuteSql(CNN, "UPDATE AP_DocIn SET  " & _
                         "Bill_Run=?, Refer=?, Doc_h=?, Sfc=?, Set_S=?, Protect=?, Dt_m=?, Sh=?, DateFrom=?, DateTo=?, Bill_Dt=?, " & _
@@ -249,15 +254,20 @@ Partial Public Class frmDocIn
                         "Description=?, PSS=?, Document_no=?, Descript=?, Comment=?, Quant=?, IDno=?, Lct_refer=?, Dcm_edit=?, " & _
                         "Dcml=?, PersRec=?, Remark=?, ST=?, office_id=?, Get_date=Getdate(), Lst_usr=?, Pc_nm=?, EnterBy=?, EnterDate=? " & _
                         " WHERE  Bill_Run =? ", _
-                        txt_Run.Text, txt_Refer.Text, txtDoc_h.Text, txt_Sfc.Text, txt_Set.Text, cmbProtect.SelectedIndex, Format(Dt_m.Value, "yyyy-MM-dd HH:mm:ss"), txt_Sh.Text, _
-                        Format(dtFrom.Value, "yyyy-MM-dd HH:mm:ss"), Format(dtTo.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtBill_Dt.Value, "yyyy-MM-dd HH:mm:ss"), _
-                        txtNumberIN.Text, Cmb_Origenail.Text, Format(txtDateS.Value, "yyyy-MM-dd HH:mm:ss"), Format(txtDt_Exp.Value, "yyyy-MM-dd HH:mm:ss"), _
+                        txt_Run.Text, txt_Refer.Text, txtDoc_h.Text, txt_Sfc.Text, txt_Set.Text, cmbProtect.SelectedIndex, IsoDate(Dt_m.Value), txt_Sh.Text, _
+                        IsoDate(dtFrom.Value), IsoDate(dtTo.Value), IsoDate(txtBill_Dt.Value), _
+                        txtNumberIN.Text, Cmb_Origenail.Text, IsoDate(txtDateS.Value), IsoDate(txtDt_Exp.Value), _
                         txtSecType.Text, txtUrgent.Text, txtOffSend_ID.Text, txtlOffReceive_Id.Text, txtDocType_id.Text, _
                         txt_description.Text, txtPSS.Text, txt_Document_no.Text, txtDescript.Text, txtComment.Text, CDbl(txtQuant.Text), txt_IDno.Text, _
                         txt_Lct_refer.Text, txtDcm_edit.Text, txt_Dcml.Text, txtPersRec.Text, txt_Remark.Text, MD_CK, office_id, _
-                        MUserName, MDServerName, cmbUser.Text, Format(dtUpdate.Value, "yyyy-MM-dd HH:mm:ss"), txt_Run.Text)
+                        MUserName, MDServerName, cmbUser.Text, IsoDate(dtUpdate.Value), txt_Run.Text)
         End If
     End Sub
+
+    ''' <summary>A date as the text a ? parameter carries into a datetime column.</summary>
+    Private Shared Function IsoDate(ByVal d As Date) As String
+        Return Format(d, "yyyy-MM-dd HH:mm:ss")
+    End Function
 
     ''' <summary>
     ''' Gives a new document its own AP_ST row (its department, CHK 0), through which FrmDocInList
@@ -321,9 +331,7 @@ Partial Public Class frmDocIn
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Frm_PersRec.ShowDialog()
         ' Refilled so that receivers added in the list appear.
-        txtPersRec.Items.Clear()
-        load_Cmb(" SELECT PersRec_nm FROM AP_PersRec ORDER BY PersRec_id ", "PersRec_nm", txtPersRec)
-        If txtPersRec.Items.Count > 0 Then txtPersRec.SelectedIndex = 0
+        Call load_PersRec()
     End Sub
 
     ' A name picked from a list brings its code; a name with no row leaves the code as it was.
