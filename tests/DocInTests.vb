@@ -38,17 +38,6 @@ Public Class DocInTests
         Return l
     End Function
 
-    ''' <summary>Runs act once, as soon as the modal form f is on screen.</summary>
-    Private Shared Sub WhenShown(f As Form, act As Action)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If Not f.Visible Then Return
-                               t.Stop()
-                               act()
-                           End Sub
-        t.Start()
-    End Sub
-
     Private Sub CleanUp(run As String)
         If SyreRen.My.MyProject.Forms.frmDocIn.Visible Then Click(SyreRen.My.MyProject.Forms.frmDocIn.CndClose)
         For Each t In {"AP_DocIn", "AP_DocIn_Items", "AP_ST"}

@@ -172,18 +172,10 @@ Public Class DocOutTests
     ''' <summary>Runs action; when the file dialog opens, types path into its file name box and presses Open. Returns the message boxes' texts.</summary>
     Private Shared Function ChooseFile(dlg As OpenFileDialog, path As String, action As Action) As List(Of String)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If Not DirectCast(GetType(FileDialog).GetField("form", flags).GetValue(dlg), Form).Visible Then Return
-                               DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = path
-                               DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
-                           End Sub
-        t.Start()
-        Try
-            Return Answer(DialogResult.OK, action)
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
+        WhenShown(DirectCast(GetType(FileDialog).GetField("form", flags).GetValue(dlg), Form), Sub()
+                      DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = path
+                      DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+                  End Sub)
+        Return Answer(DialogResult.OK, action)
     End Function
 End Class

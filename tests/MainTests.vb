@@ -204,21 +204,15 @@ Public Class MainTests
     Public Sub Exit_CancelKeepsMainWindow_ConfirmEndsProgram()
         LogIn()
         Dim m = SyreRen.My.MyProject.Forms.APMAIN
-        Dim confirm As Boolean
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.OfType(Of FrmExit).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
-                               If f IsNot Nothing Then Click(If(confirm, f.btnYes, f.btnNo))
-                           End Sub
-        t.Start()
+        Dim ex = SyreRen.My.MyProject.Forms.FrmExit
         Try
+            WhenShown(ex, Sub() Click(ex.btnNo))
             Click(m.ExitToolStripMenuItem)
             Assert.True(m.Visible)
-            confirm = True
+            WhenShown(ex, Sub() Click(ex.btnYes))
             Click(m.ExitToolStripMenuItem)
             Assert.True(m.IsDisposed)
         Finally
-            t.Stop()
             LogIn()
         End Try
         Assert.True(SyreRen.My.MyProject.Forms.APMAIN.Visible)

@@ -55,6 +55,17 @@ Public Module TestSupport
         Return texts
     End Function
 
+    ''' <summary>Runs act once, as soon as the modal form f is on screen.</summary>
+    Public Sub WhenShown(f As Form, act As Action)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If Not f.Visible Then Return
+                               t.Stop()
+                               act()
+                           End Sub
+        t.Start()
+    End Sub
+
     ''' <summary>Raises the Click of a control or a menu/tool item.</summary>
     Public Sub Click(item As Object)
         If TypeOf item Is ToolStripItem Then
