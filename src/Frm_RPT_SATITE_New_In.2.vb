@@ -332,7 +332,6 @@ Partial Public Class Frm_RPT_SATITE_New_In
         Else
             chk = "OffReceive_Id"
         End If
-        MD_DAY = Format(dpToDate.Value, "dd")
         CNN.Execute(" Delete Ap_RPT_QTY  insert into Ap_RPT_QTY (Cat_id) select " & chk & " from AP_DocIn where AP_DocIn.Quant > 0 " & MD_SEC & " And year(Bill_dt)='" & Format(dpFromDate.Value, "yyyy") & "'    group by " & chk & " ")
         Call LoadData("SELECT Cat_id FROM Ap_RPT_QTY ", RSC)
         If RSC.RecordCount <> 0 Then
