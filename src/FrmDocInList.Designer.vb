@@ -89,6 +89,7 @@ Partial Class FrmDocInList
         'DTTo
         '
         Me.DTTo.Font = New System.Drawing.Font("Saysettha Unicode", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTTo.CustomFormat = "dd/MM/yyyy"
         Me.DTTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTTo.Location = New System.Drawing.Point(262, 59)
         Me.DTTo.Name = "DTTo"
@@ -99,6 +100,7 @@ Partial Class FrmDocInList
         'DTFrom
         '
         Me.DTFrom.Font = New System.Drawing.Font("Saysettha Unicode", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTFrom.CustomFormat = "dd/MM/yyyy"
         Me.DTFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTFrom.Location = New System.Drawing.Point(84, 59)
         Me.DTFrom.Name = "DTFrom"

@@ -185,6 +185,7 @@ Partial Class FrmDocOutList
         '
         Me.DTTo.CalendarFont = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DTTo.Font = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTTo.CustomFormat = "dd/MM/yyyy"
         Me.DTTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTTo.Location = New System.Drawing.Point(270, 59)
         Me.DTTo.Name = "DTTo"
@@ -196,6 +197,7 @@ Partial Class FrmDocOutList
         '
         Me.DTFrom.CalendarFont = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DTFrom.Font = New System.Drawing.Font("Saysettha OT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DTFrom.CustomFormat = "dd/MM/yyyy"
         Me.DTFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTFrom.Location = New System.Drawing.Point(76, 60)
         Me.DTFrom.Name = "DTFrom"

@@ -79,9 +79,9 @@ Public Class FrmLogin
             charr = Trim(password)
             myleng = Len(charr)
             For i = 1 To myleng
-                newchar = Asc(Mid(charr, i, 1)) + (i * 3)
+                newchar = AscW(Mid(charr, i, 1)) + (i * 3)
                 If newchar > 225 Then newchar = newchar - 225
-                mDest = mDest & Chr(newchar)
+                mDest = mDest & ChrW(newchar)
             Next i
         End If
         Return mDest

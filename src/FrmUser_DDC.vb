@@ -16,6 +16,7 @@ Public Class FrmUser_DDC
     Private Sub FrmUser_DDC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ລະຫັດ         |<ຊື່ຜູ່ໃຊ້                         |<ສະຖານະ    |<ລະຫັດພະແນກ |<ພະແນກ                         |^ເພີ່ມ |^ແກ້ໄຂ |^ລຶບ "
         Dim rs As New Recordset
+        deptIds.Clear() : cmbDeprt.Items.Clear()
         LoadData("select Se_id, se_nm from AP_section order by Se_id", rs)
         Do While Not rs.EOF
             deptIds.Add(Trim(rs.Fields("Se_id").Value.ToString))

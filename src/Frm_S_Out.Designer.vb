@@ -211,6 +211,7 @@ Partial Class Frm_S_Out
         '
         'DateTimePicker1
         '
+        Me.DateTimePicker1.CustomFormat = "dd/MM/yyyy"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(50, 1)
         Me.DateTimePicker1.Name = "DateTimePicker1"

@@ -48,9 +48,8 @@ Partial Public Class frmDoc_Out
             Loaddata_Eidt()
         Else : Call Add_new()
         End If
-        ' This runs after Loaddata_Eidt, so the bill date shown is always today's, also when a
-        ' stored record is opened.
-        txtBill_Dt.Value = Strings.Format(Date.Today, "dd/MM/yyyy")
+        ' A new document starts on today's date; a stored one keeps the date Loaddata_Eidt read.
+        If EditActive = False Then txtBill_Dt.Value = Strings.Format(Date.Today, "dd/MM/yyyy")
         Panel1.Visible = False
 
         Call load_Cmbnew()
@@ -171,7 +170,7 @@ Partial Public Class frmDoc_Out
                 txtCh2.Text = Trim(.Fields("CK2").Value.ToString)
                 txtCh3.Text = Trim(.Fields("Ck3").Value.ToString)
                 TxtS1.Text = Trim(.Fields("TxtS1").Value.ToString)
-                TxtS2.Text = Trim(.Fields("TxtS1").Value.ToString)
+                TxtS2.Text = Trim(.Fields("TxtS2").Value.ToString)
                 Dt1.Text = String.Format("{0:dd/MM/yyyy}", .Fields("dt1").Value)
                 Dt2.Text = String.Format("{0:dd/MM/yyyy}", .Fields("dt2").Value)
 

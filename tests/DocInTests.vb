@@ -61,6 +61,14 @@ Public Class DocInTests
         Dim run = SaveDocument()
         Try
             Click(SyreRen.My.MyProject.Forms.frmDocIn.CndClose)
+            ' Dated a week back, it is listed only once the list's period reaches that day.
+            Exec("UPDATE AP_DocIn SET Bill_Dt='" & Format(Date.Today.AddDays(-7), "yyyy-MM-dd") & "' WHERE Bill_Run='" & run & "'")
+            Dim l = SyreRen.My.MyProject.Forms.FrmDocInList
+            l.txtNo.Text = Tag
+            Key(l.txtNo, Keys.Enter)
+            Assert.Equal("", l.FG.TextMatrix(1, 27))
+            l.DTFrom.Value = Date.Today.AddDays(-7)
+            Assert.Equal(Format(l.DTFrom.Value, "dd/MM/yyyy"), l.DTFrom.Text)
             Click(FindInList().btnEdit)
             Dim d = SyreRen.My.MyProject.Forms.frmDocIn
             Assert.Equal(Tag, d.txtNumberIN.Text)
@@ -69,6 +77,7 @@ Public Class DocInTests
             Assert.Equal("edited " & Tag, Scalar("SELECT Description FROM AP_DocIn WHERE Bill_Run='" & run & "'"))
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AP_DocIn WHERE NumberIN='" & Tag & "'")))
         Finally
+            SyreRen.My.MyProject.Forms.FrmDocInList.DTFrom.Value = Date.Today
             CleanUp(run)
         End Try
     End Sub

@@ -83,15 +83,26 @@ Public Class DocOutTests
         Dim run = SaveDocument()
         Try
             Click(SyreRen.My.MyProject.Forms.frmDoc_Out.CndClose)
-            Dim l = FindInList()
+            ' Dated a week back, it is listed only once the list's period reaches that day.
+            Dim billDt = Format(Date.Today.AddDays(-7), "yyyy-MM-dd")
+            Exec("UPDATE AP_DocOut SET Bill_Dt='" & billDt & "', TxtS1='one', TxtS2='two' WHERE Bill_Run='" & run & "'")
+            Dim l = SyreRen.My.MyProject.Forms.FrmDocOutList
+            l.txtNo.Text = Tag
+            Key(l.txtNo, Keys.Enter)
+            Assert.Equal("", l.FG.TextMatrix(1, 24))
+            l.DTFrom.Value = Date.Today.AddDays(-7)
+            Assert.Equal(Format(l.DTFrom.Value, "dd/MM/yyyy"), l.DTFrom.Text)
+            FindInList()
             GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l.FG.Controls(0), {New DataGridViewCellEventArgs(1, 0)})
             Dim d = SyreRen.My.MyProject.Forms.frmDoc_Out
             Assert.Equal(Tag, d.txtNumberIN.Text)
+            Assert.Equal("one|two", d.TxtS1.Text & "|" & d.TxtS2.Text)
             d.txt_description.Text = "edited " & Tag
             Assert.Equal({"ການບັນທຶກສຳເລັດ!"}, Answer(DialogResult.OK, Sub() Click(d.cmdSave)))
-            Assert.Equal("edited " & Tag, Scalar("SELECT Description FROM AP_DocOut WHERE Bill_Run='" & run & "'"))
+            Assert.Equal("edited " & Tag & "|" & billDt, Scalar("SELECT CONCAT(Description, '|', DATE(Bill_Dt)) FROM AP_DocOut WHERE Bill_Run='" & run & "'"))
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AP_DocOut WHERE NumberIN='" & Tag & "'")))
         Finally
+            SyreRen.My.MyProject.Forms.FrmDocOutList.DTFrom.Value = Date.Today
             CleanUp(run)
         End Try
     End Sub

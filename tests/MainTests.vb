@@ -104,25 +104,34 @@ Public Class MainTests
     <Fact>
     Public Sub NewUser_LogsIn_SeesOnlyWhatHideMenuLeaves()
         LogIn()
-        Dim f As New FrmUser_DDC
+        Dim m = SyreRen.My.MyProject.Forms.APMAIN
+        Dim f = SyreRen.My.MyProject.Forms.FrmUser_DDC
+        For i = 1 To 2 ' opened twice from the menu, its department list still holds each department once
+            WhenShown(f, Sub() f.Close())
+            Click(m.MenuItemUser)
+        Next
+        Assert.Equal(CInt(Scalar("SELECT COUNT(*) FROM AP_section")), f.cmbDeprt.Items.Count)
+        f = New FrmUser_DDC
         f.Show()
         Dim id = "u" & Rnd.Next(10000, 99999)
-        Dim m = SyreRen.My.MyProject.Forms.APMAIN
+        ' "zyxwv" is stored with codes past 127; "zy~~~" differs from it only there.
+        Dim pw = "zyxwv"
         Try
-            f.txtUserID.Text = id : f.txtUserName.Text = "Test " & id : f.txtPassword.Text = "p1"
+            f.txtUserID.Text = id : f.txtUserName.Text = "Test " & id : f.txtPassword.Text = pw
             f.cmbPermiss.Text = "User" : f.cmbDeprt.SelectedIndex = 0 : f.chkEdt.Checked = True
             Assert.Equal({"Save complete!"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
-            Assert.Equal(FrmLogin.Cypp("p1"), Scalar("SELECT Password FROM AP_Users WHERE User_id='" & id & "'"))
+            Assert.Equal(FrmLogin.Cypp(pw), Scalar("SELECT Password FROM AP_Users WHERE User_id='" & id & "'"))
             Assert.Equal("00|0|1|0", Scalar("SELECT CONCAT(DeprtID,'|',isAdd,'|',isEdt,'|',isDel) FROM AP_Users WHERE User_id='" & id & "'"))
             Click(f.btnAdd)
             f.txtUserID.Text = id : f.txtUserName.Text = "Other" : f.cmbDeprt.SelectedIndex = 0
             Assert.StartsWith("ລະຫັດນີ້ມີແລ້ວ", Assert.Single(Answer(DialogResult.OK, Sub() Click(f.cmdSave))))
 
-            Assert.Empty(LoginAs(id, "p1"))
+            Assert.Equal({"ລະຫັດຜ່ານບໍ່ຖືກ / Incorrect Password"}, LoginAs(id, "zy~~~"))
+            Assert.Empty(LoginAs(id, pw))
             Assert.Equal(id, MUserID)
             MuHideMenu.HideMenu() ' APMAIN's Load runs it at the first login; the window stays open here
             Assert.True(m.MenuChngPSS.Available And m.ExitToolStripMenuItem.Available And m.ເອກະສານເຂາToolStripMenuItem.Available)
-            Assert.False(m.MenuItemUser.Available Or m.ToolStripMenuItem1.Available Or m.ConnectDataBaseToolStripMenuItem.Available Or m.NewToolStripMenuItem.Available)
+            Assert.False(m.MenuItemUser.Available Or m.ToolStripMenuItem1.Available Or m.ConnectDataBaseToolStripMenuItem.Available Or m.NewToolStripMenuItem.Available Or m.ລາຍການພະແນກToolStripMenuItem.Available)
             Assert.False(m.ລາຍການເອກະສານToolStripMenuItem.Available) ' isAdd = 0
         Finally
             Dim fg = f.FG
@@ -134,7 +143,10 @@ Public Class MainTests
             f.Close()
         End Try
         Assert.Null(Scalar("SELECT User_id FROM AP_Users WHERE User_id='" & id & "'"))
-        Assert.True(m.MenuItemUser.Available And m.ລາຍການເອກະສານToolStripMenuItem.Available)
+        Assert.True(m.MenuItemUser.Available And m.ລາຍການເອກະສານToolStripMenuItem.Available And m.ລາຍການພະແນກToolStripMenuItem.Available)
+        Click(m.ລາຍການພະແນກToolStripMenuItem)
+        Assert.True(SyreRen.My.MyProject.Forms.Frm_section.Visible)
+        SyreRen.My.MyProject.Forms.Frm_section.Close()
     End Sub
 
     <Fact>
