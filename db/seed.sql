@@ -33,3 +33,10 @@ INSERT INTO AP_Document VALUES ('00001', 'ໜັງສືແຈ້ງການ')
 INSERT INTO AP_PersRec VALUES ('00001', 'ຫົວໜ້າຫ້ອງການ');
 INSERT INTO AP_PersRec_Out VALUES ('00001', 'ຫົວໜ້າຫ້ອງການ');
 INSERT INTO AP_Lct_refer VALUES ('00001', 'ຕູ້ເອກະສານ 1');
+-- The archive dossier card's lookup lists (FrmSamNuon): New selects the first entry of several.
+INSERT INTO AP_PH_Type VALUES ('01', 'ເອກະສານບໍລິຫານ');
+INSERT INTO AP_Language VALUES ('01', 'ລາວ');
+INSERT INTO AP_Font VALUES ('01', 'ພິມ');
+INSERT INTO AP_Short VALUES ('01', 'ທົ່ວໄປ');
+INSERT INTO AP_Time VALUES ('01', 'ຖາວອນ');
+INSERT INTO Regime_used VALUES ('01', 'ເປີດ');

@@ -60,6 +60,7 @@ Partial Class APMAIN
         Me.ເອກະສານອອກToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator
         Me.ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ບດສຳນວນເອກະສານToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ລາຍການຜຮບເອກກະສານToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ລາຍການຜເຊນເອກກະສານToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ຄນຫາToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -235,7 +236,7 @@ Partial Class APMAIN
         '
         'ເກບກຳຂມນToolStripMenuItem
         '
-        Me.ເກບກຳຂມນToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ເອກະສານເຂາToolStripMenuItem, Me.ເອກະສານອອກToolStripMenuItem, Me.ToolStripSeparator4, Me.ລາຍການເອກະສານToolStripMenuItem, Me.ToolStripSeparator6, Me.ລາຍການອງກອນຜແຕງເອກະສານToolStripMenuItem, Me.ລາຍການບອນນຳສງເອກະສານToolStripMenuItem, Me.ToolStripSeparator7, Me.ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1, Me.ລາຍການຜຮບເອກກະສານToolStripMenuItem, Me.ລາຍການຜເຊນເອກກະສານToolStripMenuItem})
+        Me.ເກບກຳຂມນToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ເອກະສານເຂາToolStripMenuItem, Me.ເອກະສານອອກToolStripMenuItem, Me.ToolStripSeparator4, Me.ລາຍການເອກະສານToolStripMenuItem, Me.ToolStripSeparator6, Me.ລາຍການອງກອນຜແຕງເອກະສານToolStripMenuItem, Me.ລາຍການບອນນຳສງເອກະສານToolStripMenuItem, Me.ToolStripSeparator7, Me.ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1, Me.ບດສຳນວນເອກະສານToolStripMenuItem, Me.ລາຍການຜຮບເອກກະສານToolStripMenuItem, Me.ລາຍການຜເຊນເອກກະສານToolStripMenuItem})
         Me.ເກບກຳຂມນToolStripMenuItem.Name = "ເກບກຳຂມນToolStripMenuItem"
         Me.ເກບກຳຂມນToolStripMenuItem.Size = New System.Drawing.Size(93, 29)
         Me.ເກບກຳຂມນToolStripMenuItem.Text = "ເກັບກຳຂໍ້ມູນ"
@@ -318,6 +319,12 @@ Partial Class APMAIN
         Me.ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1.Name = "ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1"
         Me.ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1.Size = New System.Drawing.Size(281, 30)
         Me.ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1.Text = "ລາຍການສະຖານທີ່ເກັບມ້ຽນສຳນວນ"
+        '
+        'ບດສຳນວນເອກະສານToolStripMenuItem
+        '
+        Me.ບດສຳນວນເອກະສານToolStripMenuItem.Name = "ບດສຳນວນເອກະສານToolStripMenuItem"
+        Me.ບດສຳນວນເອກະສານToolStripMenuItem.Size = New System.Drawing.Size(281, 30)
+        Me.ບດສຳນວນເອກະສານToolStripMenuItem.Text = "ບັດສຳນວນເອກະສານ"
         '
         'ລາຍການຜຮບເອກກະສານToolStripMenuItem
         '
@@ -628,6 +635,7 @@ Partial Class APMAIN
     Friend WithEvents ລາຍການອງກອນຜແຕງເອກະສານToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ລາຍການບອນນຳສງເອກະສານToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ບດສຳນວນເອກະສານToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ລາຍການຜຮບເອກກະສານToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator

@@ -249,6 +249,13 @@ Sb2:
         Frm_Lct.Show()
     End Sub
 
+    Private Sub ບດສຳນວນເອກະສານToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ບດສຳນວນເອກະສານToolStripMenuItem.Click
+        EditActive = False
+        FrmSamNuon.MdiParent = Me
+        FrmSamNuon.WindowState = FormWindowState.Maximized
+        FrmSamNuon.Show()
+    End Sub
+
     Private Sub ລາຍການຜຮບເອກກະສານToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ລາຍການຜຮບເອກກະສານToolStripMenuItem.Click
         EditActive = False
         Frm_PersRec.MdiParent = Me

@@ -69,6 +69,10 @@ Partial Public Class FrmSamNuon
 
     End Sub
 
+    Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
+        Me.Close()
+    End Sub
+
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         EditActive = False
         txtFolder.Text = ""

@@ -14,7 +14,7 @@ Module MuHideMenu
             Next
             For Each item As ToolStripItem In New ToolStripItem() {.ToolStripSeparator4, .ລາຍການເອກະສານToolStripMenuItem, .ToolStripSeparator6, _
                     .ລາຍການອງກອນຜແຕງເອກະສານToolStripMenuItem, .ລາຍການບອນນຳສງເອກະສານToolStripMenuItem, .ToolStripSeparator7, _
-                    .ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1, .ລາຍການຜຮບເອກກະສານToolStripMenuItem, .ລາຍການຜເຊນເອກກະສານToolStripMenuItem}
+                    .ລາຍການສະຖານທເກບມຽນສຳນວນToolStripMenuItem1, .ບດສຳນວນເອກະສານToolStripMenuItem, .ລາຍການຜຮບເອກກະສານToolStripMenuItem, .ລາຍການຜເຊນເອກກະສານToolStripMenuItem}
                 item.Visible = isAdmin Or ADD = "1"
             Next
         End With

@@ -132,7 +132,7 @@ Public Class MainTests
             MuHideMenu.HideMenu() ' APMAIN's Load runs it at the first login; the window stays open here
             Assert.True(m.MenuChngPSS.Available And m.ExitToolStripMenuItem.Available And m.ເອກະສານເຂາToolStripMenuItem.Available)
             Assert.False(m.MenuItemUser.Available Or m.ToolStripMenuItem1.Available Or m.ConnectDataBaseToolStripMenuItem.Available Or m.NewToolStripMenuItem.Available Or m.ລາຍການພະແນກToolStripMenuItem.Available)
-            Assert.False(m.ລາຍການເອກະສານToolStripMenuItem.Available) ' isAdd = 0
+            Assert.False(m.ລາຍການເອກະສານToolStripMenuItem.Available Or m.ບດສຳນວນເອກະສານToolStripMenuItem.Available) ' isAdd = 0
         Finally
             Dim fg = f.FG
             For r = 1 To fg.Rows - 1
@@ -268,25 +268,22 @@ Public Class MainTests
     Public Sub ArchiveDossierCard_SavesRow()
         LogIn()
         Dim k = "S" & Rnd.Next(10000, 99999)
-        ' New needs a dossier type, a protection term and a usage term to pick from.
-        Exec("INSERT INTO AP_PH_Type VALUES ('" & k & "', 'ປະເພດ " & k & "')")
-        Exec("INSERT INTO AP_Time VALUES ('" & k & "', 'ໄລຍະ " & k & "')")
-        Exec("INSERT INTO Regime_used VALUES ('" & k & "', 'ນຳໃຊ້ " & k & "')")
-        Dim f As New FrmSamNuon
+        Click(SyreRen.My.MyProject.Forms.APMAIN.ບດສຳນວນເອກະສານToolStripMenuItem)
+        Dim f = SyreRen.My.MyProject.Forms.FrmSamNuon
         Try
-            f.Show()
-            Click(f.btnAdd)
+            Assert.True(f.Visible)
+            Click(f.btnAdd) ' New picks the first seeded type, protection and usage terms
+            Assert.Equal({"ກະລຸນາພິມລະຫັດຟົງເອກະສານກ່ອນ"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
             f.txtPhong.Text = k
             f.txtFolder.Text = "F" & k
             Assert.Equal({"ການບັນທຶກສໍາເລັດ"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
-            Assert.Equal("F" & k, Scalar("SELECT FolderNo FROM AP_Samnuon WHERE ItemID='" & f.txtItem.Text & "' AND PhongNo='" & k & "'"))
+            Assert.Equal("F" & k & "|ຖາວອນ|ເປີດ", Scalar("SELECT CONCAT(FolderNo,'|',ProtectTerm,'|',UsingTerm) FROM AP_Samnuon WHERE ItemID='" & f.txtItem.Text & "' AND PhongNo='" & k & "'"))
+            Click(f.CndClose)
+            Assert.True(f.IsDisposed)
         Finally
-            f.Close()
+            If Not f.IsDisposed Then f.Close()
             EditActive = False
             Exec("DELETE FROM AP_Samnuon WHERE PhongNo='" & k & "'")
-            Exec("DELETE FROM AP_PH_Type WHERE ItemID='" & k & "'")
-            Exec("DELETE FROM AP_Time WHERE ItemID='" & k & "'")
-            Exec("DELETE FROM Regime_used WHERE UsedID='" & k & "'")
         End Try
     End Sub
 End Class
