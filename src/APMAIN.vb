@@ -100,6 +100,14 @@ Public Class APMAIN
             Exit Sub
         Else
 
+            ' A file that is not an image is refused before its path is stored.
+            Try
+                Image.FromFile(StrFIlePath).Dispose()
+            Catch ex As Exception
+                MessageBox.Show("Please Select Image To Background")
+                Exit Sub
+            End Try
+
             SaveBackgroundPath(StrFIlePath)
             ' The image is reloaded from the stored row rather than from StrFIlePath, so the
             ' screen shows what the database now holds. If several rows share the ID, the last one
@@ -112,7 +120,9 @@ Public Class APMAIN
 
                     ' Image.FromFile keeps the file open while the image is in use, so the chosen
                     ' file cannot be moved or deleted meanwhile.
+                    Dim oldImage As Image = Me.BackgroundImage
                     Me.BackgroundImage = Image.FromFile(rs.Fields("FileAddress").Value.ToString)
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
                     Me.BackgroundImageLayout = ImageLayout.Stretch
                     rs.MoveNext()
                 End While
@@ -137,6 +147,8 @@ Sb2:
             Me.BackgroundImage = Image.FromFile(rs.Fields("FileAddress").Value.ToString)
             VSysError = False
         Else
+            On Error GoTo -1
+            On Error GoTo Sb3
             VSysError = True
             ' The stored path is shown so the user can see which file could not be loaded.
             MessageBox.Show("No Background " & rs.Fields("FileAddress").Value.ToString & "  in data base please Select Image To Background")
@@ -161,6 +173,7 @@ Sb2:
         End If
 
         ' Runs after both the normal and the re-pick paths, so the layout is Stretch either way.
+Sb3:
         Me.BackgroundImageLayout = ImageLayout.Stretch
     End Sub
 
