@@ -78,8 +78,8 @@ Public Class FrmDocInList
     End Sub
 
     Private Sub FG_MouseUpEvent(ByVal sender As Object, ByVal e As AxVSFlex8U._IVSFlexGridEvents_MouseUpEvent) Handles FG.MouseUpEvent
-        ' The selection keys are taken only on mouse release. The delete and detail-print handlers
-        ' read SaleID and SaleID2 from here.
+        ' The selection keys are taken only on mouse release. The detail-print handler reads
+        ' SaleID and SaleID2 from here.
         SaleID = FG.TextMatrix(FG.Row, 2)
         SaleID2 = FG.TextMatrix(FG.Row, 27)
     End Sub
@@ -132,6 +132,7 @@ Public Class FrmDocInList
     Private Sub cmdDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
 
         Dim strsql3 As String
+        SaleID2 = FG.TextMatrix(FG.Row, 27)
         strsql3 = "SELECT * FROM AP_DocIn WHERE Bill_no=N'" & SqlLiteral(FG.TextMatrix(FG.Row, 2)) & "' AND Bill_Run='" & SqlLiteral(SaleID2) & "' and Transfer='1' "
         LoadData(strsql3, RSC)
 
@@ -192,7 +193,7 @@ Public Class FrmDocInList
 
         Dim strsql As String
         ' CROSS JOIN with a single off_id attaches that office's header columns to every document
-        ' row. The date pickers only label the header, and this query has no date condition.
+        ' row. The date pickers label the header and limit the documents by Bill_dt.
         strsql = " SELECT   dbo.AP_DocIn.*, dbo.AP_OffSend.OffSend_nm, dbo.AP_Location.Location_Nm, dbo.AP_Document.Dcm_Nm  " & _
                  ", dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, " & _
                  "dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL, " & _
@@ -203,16 +204,19 @@ Public Class FrmDocInList
                  " dbo.AP_Document ON dbo.AP_DocIn.DocType = dbo.AP_Document.Dcm_Id " & _
                  " CROSS JOIN  dbo.AP_Office" & _
                  " WHERE 1=1 " & MD_SEC & _
+                 " AND dbo.AP_DocIn.Bill_dt between '" & Format(DTFrom.Value, "MM/dd/yyyy") & "' AND '" & Format(DTTo.Value, "MM/dd/yyyy") & "' " & _
                  " and " & _
                  " AP_Office.off_id=N'" & office_id & "'  " & _
                  "Order by AP_DocIn.Bill_no"
         LoadData(strsql, RSC)
-        ' The office fields are read from the first row, so the query must return at least one
+        ' The office fields are read from the first row when the query returns at least one
         ' document.
-        Sub_office = RSC.Fields("off_nm").Value.ToString
-        Sub_office_Tel = RSC.Fields("Tel").Value.ToString
-        Sub_office_Fax = RSC.Fields("Fax").Value.ToString
-        Sub_office_Email = RSC.Fields("Email").Value.ToString
+        If Not RSC.EOF Then
+            Sub_office = RSC.Fields("off_nm").Value.ToString
+            Sub_office_Tel = RSC.Fields("Tel").Value.ToString
+            Sub_office_Fax = RSC.Fields("Fax").Value.ToString
+            Sub_office_Email = RSC.Fields("Email").Value.ToString
+        End If
 
 
         CrReport.SetDataSource(RSC)
@@ -289,7 +293,7 @@ Public Class FrmDocInList
             FG.Rows = 2
         End If
         For r = 1 To FG.Rows - 1
-            S = S + FG.TextMatrix(r, 2)
+            If FG.TextMatrix(r, 2) <> "" Then S = S + FG.TextMatrix(r, 2)
         Next
         FG.Redraw = True
     End Sub
