@@ -20,10 +20,10 @@ Partial Public Class FrmSamNuon
         ' keeps the same 7-digit width this method pads to.
         Call LoadData("Select Top 1 ItemID From AP_Samnuon Where TypeID='" + Replace(Trim(txtTypeID.Text), "'", "''") + "' Order By ItemID DESC", rs)
         If rs.RecordCount <> 0 Then
-            ' Reads characters 4 to 10, so the counter is read correctly only when TypeID plus the
-            ' dot take the first three characters. Val turns a non-numeric part into 0, so the
-            ' next code is 0000001. Example: "AB.0000041" gives 41.
-            iInt = CInt(Val(Mid(rs.Fields("ItemID").Value.ToString(), 4, 7)))
+            ' Reads the 7 characters that follow TypeID and the dot, whatever the TypeID length.
+            ' Val turns a non-numeric part into 0, so the next code is 0000001. Example:
+            ' "AB.0000041" gives 41.
+            iInt = CInt(Val(Mid(rs.Fields("ItemID").Value.ToString(), Len(Trim(txtTypeID.Text)) + 2, 7)))
             ' Str puts a leading space before a non-negative number, and Trim removes it so sLen
             ' counts digits only. Example: 41 + 1 = 42, sLen 2, five zeros added, giving
             ' "0000042".
