@@ -9,6 +9,11 @@ Partial Public Class FrmSamNuon
         Return Replace(value, "'", "''")
     End Function
 
+    Private Function CountText(ByVal value As String) As Double
+        If Trim(value) = "" Then Return 0
+        Return CDbl(value)
+    End Function
+
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
 
         ' The fonds code and folder number are required because the date updates after the main
@@ -32,14 +37,15 @@ Partial Public Class FrmSamNuon
             ' into this row.
             Call Auto()
             ' The column list and the VALUES list are matched by position, so add or move entries
-            ' in both together. The count fields go in unquoted through CDbl, so each count box
-            ' must hold a number or CDbl throws before anything is written.
+            ' in both together. The count fields go in unquoted through CountText, so an empty count
+            ' box is written as 0, and any other text must be a number or it throws before anything
+            ' is written.
             sqlstr = "INSERT INTO AP_Samnuon(FolderNo,Char,Scret,Flour,Class,years, Topic, Last_Update, Last_User, CenterID, PhongNo, RoomNo, CabinNo, ContentNo, BoxNo, ITNo, AuthorID, Author, Descriptions, Language, ProtectTerm, UsingTerm, DocCnt, PageCnt, BreakCnt, DarkCnt, BritleCnt, Moke, Remark, EnterDate, EnterBy, Total, ItemID, PhongName, TypeID) " _
                  & " VALUES(N'" & SqlText(Trim(txtFolder.Text)) & "',N'" & SqlText(Trim(cmbChar.Text)) & "',N'" & SqlText(Trim(cmbScret.Text)) & "',N'" & SqlText(Trim(txtFlour.Text)) & "',N'" & SqlText(Trim(txtClass.Text)) & "',N'" & SqlText(Trim(txtYrs.Text)) & "', N'" & SqlText(Trim(txtTopic.Text)) & "', '" _
                   & Format(Date.Now, "yyyy-MM-dd") & "', N'" & SqlText(MUserID) & "', N'" & SqlText(Trim(txtCentrID.Text)) & "', N'" & SqlText(Trim(txtPhong.Text)) & "', N'" & SqlText(Trim(txtRoom.Text)) & "', N'" _
                   & SqlText(Trim(txtCabinNo.Text)) & "', N'" & SqlText(Trim(txtContent.Text)) & "',  N'" & SqlText(Trim(txtBox.Text)) & "', N'" & SqlText(Trim(txtIT.Text)) & "', '" _
                   & SqlText(Trim(txtAuthorID.Text)) & "', N'" & SqlText(Trim(txtAuthor.Text)) & "', N'" & SqlText(Trim(txtDescrip.Text)) & "', N'" & SqlText(Trim(cmbLanguage.Text)) & "', N'" & SqlText(Trim(cmbProtect.Text)) & "', N'" & SqlText(Trim(cmbUsing.Text)) & "', " _
-                  & CDbl(txtDocCnt.Text) & ", " & CDbl(txtPage.Text) & ", " & CDbl(txtBreak.Text) & ", " & CDbl(txtDark.Text) & ", " & CDbl(txtBritleCnt.Text) & ", " & CDbl(txtMoke.Text) & ", N'" & SqlText(Trim(txtRemark.Text)) & "',  '" _
+                  & CountText(txtDocCnt.Text) & ", " & CountText(txtPage.Text) & ", " & CountText(txtBreak.Text) & ", " & CountText(txtDark.Text) & ", " & CountText(txtBritleCnt.Text) & ", " & CountText(txtMoke.Text) & ", N'" & SqlText(Trim(txtRemark.Text)) & "',  '" _
                   & Format(dtUpdate.Value, "yyyy-MM-dd") & "', N'" & SqlText(Trim(cmbUser.Text)) & "', " & CDbl(txtTotal.Text) & ", N'" & SqlText(Trim(txtItem.Text)) & "', N'" & SqlText(Trim(txtPhongNm.Text)) & "', '" & SqlText(Trim(txtTypeID.Text)) & "' ) "
             CNN.Execute(sqlstr)
         Else
@@ -48,8 +54,8 @@ Partial Public Class FrmSamNuon
             sqlstr = "UPDATE AP_Samnuon SET Char=N'" & SqlText(Trim(cmbChar.Text)) & "',Scret=N'" & SqlText(Trim(cmbScret.Text)) & "',Topic=N'" & SqlText(Trim(txtTopic.Text)) & "', Last_Update=getdate(), Last_User=N'" & SqlText(MUserID) _
                   & "', CenterID=N'" & SqlText(Trim(txtCentrID.Text)) & "', ITNo=N'" & SqlText(Trim(txtIT.Text)) & "', Author=N'" & SqlText(Trim(txtAuthor.Text)) _
                   & "', Descriptions=N'" & SqlText(Trim(txtDescrip.Text)) & "', Language=N'" & SqlText(Trim(cmbLanguage.Text)) & "',   ProtectTerm=N'" & SqlText(Trim(cmbProtect.Text)) & "', UsingTerm=N'" & SqlText(Trim(cmbUsing.Text)) _
-                  & "', DocCnt=" & CDbl(txtDocCnt.Text) & ", PageCnt=" & CDbl(txtPage.Text) & ", BreakCnt=" & CDbl(txtBreak.Text) _
-                  & ", DarkCnt=" & CDbl(txtDark.Text) & ", BritleCnt=" & CDbl(txtBritleCnt.Text) & ", Moke=" & CDbl(txtMoke.Text) _
+                  & "', DocCnt=" & CountText(txtDocCnt.Text) & ", PageCnt=" & CountText(txtPage.Text) & ", BreakCnt=" & CountText(txtBreak.Text) _
+                  & ", DarkCnt=" & CountText(txtDark.Text) & ", BritleCnt=" & CountText(txtBritleCnt.Text) & ", Moke=" & CountText(txtMoke.Text) _
                   & ", Remark=N'" & SqlText(Trim(txtRemark.Text)) & "', EnterDate='" & Format(dtUpdate.Value, "yyyy-MM-dd") & "', EnterBy=N'" & SqlText(Trim(cmbUser.Text)) _
                   & "', Total=" & CDbl(txtTotal.Text) & ",  PhongNo=N'" & SqlText(Trim(txtPhong.Text)) & "' ,Flour=N'" & SqlText(Trim(txtFlour.Text)) & "',Class=N'" & SqlText(Trim(txtClass.Text)) & "',years=N'" & SqlText(Trim(txtYrs.Text)) & "',RoomNo=N'" & SqlText(Trim(txtRoom.Text)) & "' , CabinNo=N'" & SqlText(Trim(txtCabinNo.Text)) & "' , ContentNo=N'" & SqlText(Trim(txtContent.Text)) & "', BoxNo=N'" & SqlText(Trim(txtBox.Text)) & "', PhongName=N'" & SqlText(Trim(txtPhongNm.Text)) & "',  AuthorID='" & SqlText(Trim(txtAuthorID.Text)) & "' ,TypeID=N'" & SqlText(Trim(txtTypeID.Text)) & "'  WHERE ItemID= N'" & SqlText(Trim(txtItem.Text)) & "' "
             CNN.Execute(sqlstr)
@@ -83,7 +89,7 @@ Partial Public Class FrmSamNuon
 
 
         txtDocCnt.Text = 0 : txtPage.Text = 0 : txtBreak.Text = 0 : txtDark.Text = 0 : txtBritleCnt.Text = 0 : txtMoke.Text = 0 : txtRemark.Text = ""
-        dtFrom.Checked = False : dtTo.Checked = False : dtUpdate.Value = CDate(Format(Date.Today, "dd/MM/yyyy"))
+        dtFrom.Checked = False : dtTo.Checked = False : dtUpdate.Value = Date.Today
         txtFolder.ReadOnly = False
         txtRoom.Focus()
         ' Refreshes the count for the current fonds and type, which is then saved into the Total
@@ -229,13 +235,13 @@ Partial Public Class FrmSamNuon
                 txtRemark.Text = Trim(PS.Fields("Remark").Value.ToString)
 
                 cmbUser.Text = Trim(PS.Fields("EnterBy").Value.ToString)
-                ' The Format and CDate round trip keeps only the day part of the stored date.
-                dtUpdate.Value = CDate(Format(CDate(PS.Fields("EnterDate").Value), "dd/MM/yyyy"))
+                ' Only the day part of the stored date is kept.
+                dtUpdate.Value = CDate(PS.Fields("EnterDate").Value).Date
                 txtPhongNm.Text = Trim(PS.Fields("PhongName").Value.ToString)
                 ' A NULL DateFrom leaves the picker unchecked. Save turns the unchecked state back
                 ' into NULL, so a missing date survives a round trip.
-                If IsDBNull(PS.Fields("DateFrom").Value) = False Then dtFrom.Value = CDate(Format(CDate(PS.Fields("DateFrom").Value), "dd/MM/yyyy")) : dtFrom.Checked = True Else dtFrom.Checked = False
-                If IsDBNull(PS.Fields("DateTo").Value) = False Then dtTo.Value = CDate(Format(CDate(PS.Fields("DateTo").Value), "dd/MM/yyyy")) : dtTo.Checked = True Else dtTo.Checked = False
+                If IsDBNull(PS.Fields("DateFrom").Value) = False Then dtFrom.Value = CDate(PS.Fields("DateFrom").Value).Date : dtFrom.Checked = True Else dtFrom.Checked = False
+                If IsDBNull(PS.Fields("DateTo").Value) = False Then dtTo.Value = CDate(PS.Fields("DateTo").Value).Date : dtTo.Checked = True Else dtTo.Checked = False
                 ' Runs after txtPhong and txtTypeID are filled, because the count filters on both.
                 Call calcnt()
 
