@@ -64,6 +64,7 @@ Public Class Frm_Lct
             txtLct_refer_id.Text = Format(1, "00000")
         End If
         txtLct_refer_id.Text = "" & txtLct_refer_id.Text
+        If RSC.State = 1 Then RSC.Close()
     End Sub
     '########################################
     Sub save()
@@ -80,6 +81,7 @@ Public Class Frm_Lct
             CNN.Execute("UPDATE AP_Lct_refer SET  Lct_refer_nm=N'" & Replace(txtLct_refer_nm.Text, "'", "''") & "'  WHERE Lct_refer_id= '" & Replace(txtLct_refer_id.Text, "'", "''") & "'  ")
 
         End If
+        If Rs.State = 1 Then Rs.Close()
         Rs = Nothing
 
     End Sub
@@ -99,6 +101,7 @@ Public Class Frm_Lct
                 RS.MoveNext()
             Loop
         End If
+        If RS.State = 1 Then RS.Close()
         RS = Nothing
     End Sub
 
