@@ -81,6 +81,7 @@ Public Class Frm_OffReceive
                 CNN.Execute("UPDATE AP_Location SET  Location_Nm=N'" & Replace(txtLocation_Nm.Text, "'", "''") & "'  WHERE Location_id= '" & Replace(txtLocation_id.Text, "'", "''") & "'  ")
             End If
         End With
+        If rs.State = 1 Then rs.Close()
     End Sub
     Sub LoadData_new()
         Dim rs As ADODB.Recordset = New ADODB.Recordset
@@ -96,6 +97,7 @@ Public Class Frm_OffReceive
                 Loop
             End If
         End With
+        If rs.State = 1 Then rs.Close()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
