@@ -49,7 +49,7 @@ Public Class Frm_OffReceive_Item
 
     End Sub
 
-    Private Sub txtLocation_id_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_id.KeyDown
+    Private Sub txtLocation_id_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_id.KeyUp
         ' Single quotes are doubled so the typed text stays inside the N'...' literal. This code
         ' filter and the name filter in sql2 both stay applied.
         sql = " AND AP_Location.Location_id LIKE N'%" & Replace(txtLocation_id.Text, "'", "''") & "%' "
@@ -60,7 +60,7 @@ Public Class Frm_OffReceive_Item
 
     End Sub
 
-    Private Sub txtLocation_Nm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_Nm.KeyDown
+    Private Sub txtLocation_Nm_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_Nm.KeyUp
         sql2 = " AND AP_Location.Location_Nm LIKE N'%" & Replace(txtLocation_Nm.Text, "'", "''") & "%' "
         Call LoadData_new()
     End Sub
