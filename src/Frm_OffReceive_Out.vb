@@ -64,6 +64,7 @@ Public Class Frm_OffReceive_Out
             txtLocation_id.Text = Format(1, "00000")
         End If
         txtLocation_id.Text = "" & txtLocation_id.Text
+        If RSSQ.State = 1 Then RSSQ.Close()
     End Sub
     Sub save()
         Dim RS = New ADODB.Recordset
@@ -76,6 +77,7 @@ Public Class Frm_OffReceive_Out
                 CNN.Execute("UPDATE AP_Location_out SET  Location_Nm=N'" & txtLocation_Nm.Text.Replace("'", "''") & "'  WHERE Location_id= '" & txtLocation_id.Text.Replace("'", "''") & "'  ")
             End If
         End With
+        If RS.State = 1 Then RS.Close()
         RS = Nothing
     End Sub
     Sub LoadData_new()
