@@ -63,6 +63,7 @@ Public Class Frm_OffSend
         Else
             txtOffSend_ID.Text = Format(1, "00000")
         End If
+        If rs.State = 1 Then rs.Close()
         txtOffSend_ID.Text = "" & txtOffSend_ID.Text
     End Sub
 
@@ -78,6 +79,7 @@ Public Class Frm_OffSend
                 Call CNN.Execute("UPDATE AP_OffSend SET  OffSend_nm=N'" & Replace(txtOffSend_nm.Text, "'", "''") & "'  WHERE OffSend_id= '" & Replace(txtOffSend_ID.Text, "'", "''") & "'  ")
             End If
         End With
+        If rs.State = 1 Then rs.Close()
     End Sub
 
     Public Sub LoadData_new()
@@ -98,6 +100,7 @@ Public Class Frm_OffSend
                 Loop
             End If
         End With
+        If rs.State = 1 Then rs.Close()
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
