@@ -64,6 +64,7 @@ Public Class Frm_OffSend_Item
 
             End If
         End With
+        If RSC.State = 1 Then RSC.Close()
     End Sub
 
     Sub LoadData_new()
@@ -83,6 +84,7 @@ Public Class Frm_OffSend_Item
                 Loop
             End If
         End With
+        If rsc.State = 1 Then rsc.Close()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
@@ -101,7 +103,7 @@ Public Class Frm_OffSend_Item
 
     End Sub
 
-    Private Sub txtOffSend_ID_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_ID.KeyDown
+    Private Sub txtOffSend_ID_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_ID.KeyUp
         ' Both filters apply together. Each clause keeps its last value until its own box gets
         ' another keypress.
         sql = " AND AP_OffSend.OffSend_id LIKE N'%" & Replace(txtOffSend_ID.Text, "'", "''") & "%' "
@@ -113,7 +115,7 @@ Public Class Frm_OffSend_Item
 
     End Sub
 
-    Private Sub txtOffSend_nm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_nm.KeyDown
+    Private Sub txtOffSend_nm_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_nm.KeyUp
         sql2 = " AND AP_OffSend.OffSend_nm LIKE N'%" & Replace(txtOffSend_nm.Text, "'", "''") & "%' "
         LoadData_new()
     End Sub
