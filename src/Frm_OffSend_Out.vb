@@ -95,6 +95,9 @@ Public Class Frm_OffSend_Out
                             " WHERE OffSend_id= ?", txtOffSend_nm.Text, txtOffSend_ID.Text)
             End If
         End With
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then
+            RS.Close()
+        End If
     End Sub
     Sub LoadData_new()
 
@@ -113,6 +116,9 @@ Public Class Frm_OffSend_Out
                 Loop
             End If
         End With
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then
+            RS.Close()
+        End If
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
