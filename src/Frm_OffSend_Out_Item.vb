@@ -71,6 +71,7 @@ Public Class Frm_OffSend_Out_Item
                 CNN.Execute("UPDATE AP_OffSend_out SET  OffSend_nm=N'" & Replace(txtOffSend_nm.Text, "'", "''") & "'  WHERE OffSend_id= '" & Replace(txtOffSend_ID.Text, "'", "''") & "'  ")
             End If
         End With
+        If RSC.State = 1 Then RSC.Close()
     End Sub
 
     Sub LoadData_new()
@@ -91,6 +92,7 @@ Public Class Frm_OffSend_Out_Item
                 End While
             End If
         End With
+        If rs.State = 1 Then rs.Close()
 
     End Sub
 
@@ -99,6 +101,7 @@ Public Class Frm_OffSend_Out_Item
     End Sub
 
     Private Sub FG_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FG.DblClick
+        If FG.Row < 1 Then Exit Sub
         MDSuppID = FG.TextMatrix(FG.Row, 1)
         MDSuppNm = FG.TextMatrix(FG.Row, 2)
         Me.Close()
@@ -108,7 +111,7 @@ Public Class Frm_OffSend_Out_Item
 
     End Sub
 
-    Private Sub txtOffSend_ID_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_ID.KeyDown
+    Private Sub txtOffSend_ID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_ID.KeyUp
         ' Quotes are doubled, and the pattern matches the code anywhere in the value.
         sql = " AND AP_OffSend_out.OffSend_id LIKE N'%" & Replace(txtOffSend_ID.Text, "'", "''") & "%' "
         LoadData_new()
@@ -118,7 +121,7 @@ Public Class Frm_OffSend_Out_Item
 
     End Sub
 
-    Private Sub txtOffSend_nm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_nm.KeyDown
+    Private Sub txtOffSend_nm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_nm.KeyUp
         sql2 = " AND AP_OffSend_out.OffSend_nm LIKE N'%" & Replace(txtOffSend_nm.Text, "'", "''") & "%' "
         LoadData_new()
     End Sub
