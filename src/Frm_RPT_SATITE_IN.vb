@@ -217,7 +217,7 @@ Public Class Frm_RPT_SATITE_IN
         End If
         If Me.CheckBox11.Checked = True Then
             Me.TextBox6.Enabled = True
-            sql = " AND AP_DocIn.Bill_no LIKE N'%" & SqlText(Me.TextBox6.Text) & "%' "
+            sql &= " AND AP_DocIn.Bill_no LIKE N'%" & SqlText(Me.TextBox6.Text) & "%' "
         Else
             Me.TextBox6.Enabled = False
             Me.sql = Me.sql
@@ -225,7 +225,7 @@ Public Class Frm_RPT_SATITE_IN
         End If
         If Me.CheckBox2.Checked = True Then
             txtSecType.Enabled = True
-            sql &= " AND AP_DocIn.SecType = N'" & SqlText(Me.txtSecType.Text) & "' "
+            sql &= " AND AP_DocIn.Urgent = N'" & SqlText(Me.txtSecType.Text) & "' "
         Else
             txtSecType.Enabled = False
             Me.sql = Me.sql
@@ -289,7 +289,7 @@ Public Class Frm_RPT_SATITE_IN
         If Me.CheckBox9.Checked = True Then
             DateTimePicker3.Enabled = True
             DateTimePicker4.Enabled = True
-            Me.sql = Me.sql & " AND dbo.AP_DocIn.Bill_Dt between '" & Format(Me.dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(Me.dpToDate.Value, "MM/dd/yyyy") & "'   "
+            Me.sql = Me.sql & " AND dbo.AP_DocIn.Bill_Dt between '" & Format(Me.DateTimePicker3.Value, "MM/dd/yyyy") & "'AND '" & Format(Me.DateTimePicker4.Value, "MM/dd/yyyy") & "'   "
         Else
             DateTimePicker3.Enabled = False
             DateTimePicker4.Enabled = False
@@ -380,7 +380,7 @@ Public Class Frm_RPT_SATITE_IN
         End If
         If Me.CheckBox11.Checked = True Then
             Me.TextBox6.Enabled = True
-            sql = " AND AP_DocIn.Bill_no LIKE N'%" & SqlText(Me.TextBox6.Text) & "%' "
+            sql &= " AND AP_DocIn.Bill_no LIKE N'%" & SqlText(Me.TextBox6.Text) & "%' "
         Else
             Me.TextBox6.Enabled = False
             Me.sql = Me.sql
@@ -450,7 +450,7 @@ Public Class Frm_RPT_SATITE_IN
         If Me.CheckBox9.Checked = True Then
             DateTimePicker3.Enabled = True
             DateTimePicker4.Enabled = True
-            Me.sql = Me.sql & " AND dbo.AP_DocIn.Bill_Dt between '" & Format(Me.dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(Me.dpToDate.Value, "MM/dd/yyyy") & "'   "
+            Me.sql = Me.sql & " AND dbo.AP_DocIn.Bill_Dt between '" & Format(Me.DateTimePicker3.Value, "MM/dd/yyyy") & "'AND '" & Format(Me.DateTimePicker4.Value, "MM/dd/yyyy") & "'   "
         Else
             DateTimePicker3.Enabled = False
             DateTimePicker4.Enabled = False
