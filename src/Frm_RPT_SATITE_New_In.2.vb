@@ -480,9 +480,12 @@ Partial Public Class Frm_RPT_SATITE_New_In
     Private Sub TextBox1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         If CheckBox1.Checked = True Then
             TextBox1.Enabled = True
-            ' This runs on every keystroke and replaces sql entirely, dropping any SecType
-            ' condition added before.
+            ' This runs on every keystroke and replaces sql, then adds back the current SecType
+            ' condition when that filter is on.
             sql = " AND AP_DocIn.Bill_no LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "' "
+            If CheckBox2.Checked = True AndAlso txtSecType.Text <> "" Then
+                sql = sql & " AND AP_DocIn.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
+            End If
         Else
             TextBox1.Enabled = False
         End If
@@ -491,8 +494,9 @@ Partial Public Class Frm_RPT_SATITE_New_In
     Private Sub txtSecType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSecType.SelectedIndexChanged
         If CheckBox2.Checked = True Then
             txtSecType.Enabled = True
-            ' Each selection change appends another SecType condition. Earlier ones stay until sql
-            ' is replaced, so two different selections in a row match nothing.
+            ' Each selection change removes the earlier SecType condition and appends the new one.
+            Dim secPos As Integer = InStr(sql, " AND AP_DocIn.SecType = ")
+            If secPos > 0 Then sql = Strings.Left(sql, secPos - 1)
             sql = sql & " AND AP_DocIn.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
         Else
             txtSecType.Enabled = False
