@@ -58,13 +58,12 @@ Partial Public Class Frm_RPT_SATITE_New_In
         ' This runs on uncheck as well as check, because Checked is not tested here. The dates and
         ' caption are then overwritten by the next option's handler.
         Enable_Search_Data()
-        ' The string is turned into a Date by Visual Basic's implicit conversion, which parses it
-        ' with the current culture's date order.
-        dpFromDate.Value = "1/" & Format(dpMonth.Value, "MM/yyyy") & ""
+        ' The start date is the first day of dpMonth's month in dpYear's year.
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         ' DateDiff of a value with itself is always 0. The step therefore adds one month to the
         ' first of the month and goes back a day, so a base date of 1 February 2024 gives 29
         ' February 2024.
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value)))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, Month(DTmonth_from.Value) & "/" & Year(dpYear.Value)))
         ' The caption takes the month from dpMonth and the year from dpYear, so it follows both
         ' pickers.
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
@@ -115,6 +114,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
 
     Private Sub OptDuring_CheckedChanged(sender As Object, e As EventArgs) Handles OptDuring.CheckedChanged
         Enable_Search_Data()
+        If OptDuring.Checked = True Then txtNo_id.Text = ""
     End Sub
 
     Private Sub dpFromDate_ValueChanged(sender As Object, e As EventArgs) Handles dpFromDate.ValueChanged
@@ -126,7 +126,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
     End Sub
 
     Private Sub dpMonth_ValueChanged(sender As Object, e As EventArgs) Handles dpMonth.ValueChanged
-        dpFromDate.Value = "1/" & Format(dpMonth.Value, "MM/yyyy") & ""
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
         ' Setting DTmonth_from raises its ValueChanged when the value differs, and that recomputes
         ' dpToDate. The start date is therefore set before the end date.
@@ -134,8 +134,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
     End Sub
 
     Private Sub dpYear_ValueChanged(sender As Object, e As EventArgs) Handles dpYear.ValueChanged
-        ' The start month comes from DTmonth_from, not dpMonth, while the year comes from dpYear.
-        dpFromDate.Value = "1/" & Format(DTmonth_from.Value, "MM") & "/" & dpYear.Value.Year
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         dpToDate.Value = (DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
 
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
@@ -160,9 +159,8 @@ Partial Public Class Frm_RPT_SATITE_New_In
     End Sub
 
     Private Sub DTmonth_from_ValueChanged(sender As Object, e As EventArgs) Handles DTmonth_from.ValueChanged
-        ' The end date follows only DTmonth_from's own month and year, so it is the last day of
-        ' that month.
-        dpToDate.Value = (DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        ' The end date is the last day of DTmonth_from's month in dpYear's year.
+        dpToDate.Value = (DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
 
     End Sub
 
@@ -176,8 +174,9 @@ Partial Public Class Frm_RPT_SATITE_New_In
     End Sub
 
     Private Sub DateTimePicker5_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker5.ValueChanged
-        ' Applying the enable rules again keeps input states matching whichever option is checked
-        ' when the year changes.
+        ' Applying the enable rules again keeps input states matching the grouped-period option
+        ' when the year changes while that option is checked.
+        If Not OptGrp.Checked Then Exit Sub
         Enable_Search_Data()
         txtNo_id.Text = "ປະຈຳງວດ ປີ" & DateTimePicker5.Value.Year
         dpFromDate.Value = "1/1/" & Format(DateTimePicker5.Value, "yyyy")
