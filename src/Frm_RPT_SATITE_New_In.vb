@@ -161,6 +161,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             Else
                 FG.Rows = 2
             End If
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
         End With
 
         FG.Redraw = CType(-1, VSFlex8U.RedrawSettings)
@@ -191,7 +192,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
         sql = " AND dbo.AP_DocIn.Bill_Dt between '" & Format(dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(dpToDate.Value, "MM/dd/yyyy") & "'   "
         If CheckBox1.Checked = True Then
             TextBox1.Enabled = True
-            sql = " AND AP_DocIn.Bill_no >='" & Replace(TextBox1.Text, "'", "''") & "'  " & _
+            sql = sql & " AND AP_DocIn.Bill_no >='" & Replace(TextBox1.Text, "'", "''") & "'  " & _
                   " AND AP_DocIn.Bill_no <= '" & Replace(TextBox7.Text, "'", "''") & "' "
         Else
             TextBox1.Enabled = False
@@ -199,7 +200,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
         End If
         If CheckBox11.Checked = True Then
             TextBox6.Enabled = True
-            sql = " AND AP_DocIn.Bill_no LIKE N'%" & Replace(TextBox6.Text, "'", "''") & "%' "
+            sql = sql & " AND AP_DocIn.Bill_no LIKE N'%" & Replace(TextBox6.Text, "'", "''") & "%' "
         Else
             TextBox6.Enabled = False
             sql = sql
@@ -298,7 +299,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
 
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sql = " WHERE 1=1 "
+        sql = ""
         LdData(mSql)
     End Sub
 
