@@ -74,13 +74,11 @@ Partial Public Class Frm_RPT_SATITE_New_Out
     ''' </summary>
     Private Sub OptMonth_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptMonth.CheckedChanged
         Enable_Search_Data()
-        ' CDate parses the text with the current culture's date order, so the "1/MM/yyyy" layout
-        ' assumes a day-first culture. The same holds for every CDate string built in this form.
-        dpFromDate.Value = CDate("1/" & Format(dpMonth.Value, "MM/yyyy"))
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         ' DateDiff of a value against itself is always 0, so this is the last day of
         ' DTmonth_from's month: the first of that month, plus one month, minus one day. For
         ' February 2024 that is 1 Mar 2024 minus 1 day, which gives 29 Feb 2024.
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
     End Sub
     ''' <summary>
@@ -128,6 +126,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
 
     Private Sub OptDuring_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptDuring.CheckedChanged
         Enable_Search_Data()
+        If OptDuring.Checked = True Then txtNo_id.Text = ""
     End Sub
 
     Private Sub dpFromDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dpFromDate.ValueChanged
@@ -139,7 +138,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
     End Sub
 
     Private Sub dpMonth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dpMonth.ValueChanged
-        dpFromDate.Value = CDate("1/" & Format(dpMonth.Value, "MM/yyyy"))
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
         ' Changing DTmonth_from raises its ValueChanged, which recomputes dpToDate. That event
         ' fires only when the value actually differs.
@@ -147,7 +146,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
     End Sub
 
     Private Sub dpYear_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dpYear.ValueChanged
-        dpFromDate.Value = CDate("1/" & Format(DTmonth_from.Value, "MM") & "/" & dpYear.Value.Year)
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
     End Sub
@@ -171,7 +170,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
     End Sub
 
     Private Sub DTmonth_from_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTmonth_from.ValueChanged
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
 
     End Sub
 
@@ -186,8 +185,9 @@ Partial Public Class Frm_RPT_SATITE_New_Out
     End Sub
 
     Private Sub DateTimePicker5_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker5.ValueChanged
-        ' Enable_Search_Data is not limited to OptGrp here, so it re-applies whichever option is
-        ' checked, and may reset the dates to today under OptDuring.
+        ' Only the group option uses this picker, so nothing is applied while another option is
+        ' checked.
+        If OptGrp.Checked = False Then Exit Sub
         Enable_Search_Data()
         txtNo_id.Text = "ປະຈຳງວດ ປີ" & DateTimePicker5.Value.Year
         dpFromDate.Value = CDate("1/1/" & Format(DateTimePicker5.Value, "yyyy"))
