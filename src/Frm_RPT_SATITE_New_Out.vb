@@ -183,7 +183,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
             TextBox1.Enabled = True
             ' Both bounds are inclusive and compared as text, so the range follows the column's
             ' string order.
-            sql = " AND AP_DocOut.Bill_no >='" & Replace(TextBox1.Text, "'", "''") & "'   AND AP_DocOut.Bill_no <= '" & Replace(TextBox7.Text, "'", "''") & "' "
+            sql = sql & " AND AP_DocOut.Bill_no >='" & Replace(TextBox1.Text, "'", "''") & "'   AND AP_DocOut.Bill_no <= '" & Replace(TextBox7.Text, "'", "''") & "' "
         Else
             TextBox1.Enabled = False
             sql = sql
@@ -191,7 +191,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
 
         If CheckBox11.Checked = True Then
             TextBox6.Enabled = True
-            sql = " AND AP_DocOut.Bill_no LIKE N'%" & Replace(TextBox6.Text, "'", "''") & "%' "
+            sql = sql & " AND AP_DocOut.Bill_no LIKE N'%" & Replace(TextBox6.Text, "'", "''") & "%' "
         Else
             TextBox6.Enabled = False
             sql = sql
