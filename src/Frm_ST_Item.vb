@@ -78,6 +78,7 @@ Public Class Frm_ST_Item
             Loop
         End If
 
+        If RSC.State = 1 Then RSC.Close()
         RSC = Nothing
     End Sub
 
@@ -111,7 +112,7 @@ Public Class Frm_ST_Item
     End Sub
 
     Private Sub txtOffSend_nm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOffSend_nm.KeyDown
-        sql2 = " AND AP_OffSend.OffSend_nm LIKE N'%" & Replace(txtOffSend_nm.Text, "'", "''") & "%' "
+        sql2 = " AND AP_section.Se_nm LIKE N'%" & Replace(txtOffSend_nm.Text, "'", "''") & "%' "
         LoadData_new()
     End Sub
 #End Region
