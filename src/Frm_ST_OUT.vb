@@ -92,12 +92,14 @@ Public Class Frm_ST_OUT
         ' An empty MDSuppID leaves the grid and AP_STOUT unchanged.
         If MDSuppID = "" Then
         Else
-            ' A department already in column 3 ends the sub and the grid stays as it is. Rows
-            ' checked before the match have already been set to CHK='0'.
-            For K As Integer = 1 To FG.Rows - 1
-                If MDSuppID = FG.TextMatrix(K, 3) Then
+            ' A department already in column 3 ends the sub and the grid stays as it is. No
+            ' row is set to CHK='0' in that case.
+            For J As Integer = 1 To FG.Rows - 1
+                If MDSuppID = FG.TextMatrix(J, 3) Then
                     Exit Sub
                 End If
+            Next
+            For K As Integer = 1 To FG.Rows - 1
                 CNN.Execute("UPDATE AP_STOUT SET CHK='0' WHERE Bill_no= '" & Apostrophe(MD_B) & "' and Bill_Run= '" & Apostrophe(MD_Run) & "' AND sect_idto=N'" & Apostrophe(VB.Trim(FG.TextMatrix(K, 3))) & "' ")
             Next
             ' Only the header remains, so the grid shows just the newly chosen department.
