@@ -50,16 +50,17 @@ Public Class Frm_section
     End Sub
     Private Sub AutoNumber()
         Dim RS As New Recordset
-        ' Takes the highest code in string order, keeps its last five characters and adds one,
-        ' padded to at least two digits: "07" gives "08", and an empty table gives "01". CDbl
-        ' throws if those characters are not numeric.
-        LoadData("SELECT top 1 right(Se_id,5) As Se_id from AP_section Order by Se_id DESC", RS)
+        ' Takes the highest code, the longest first and then in string order, keeps its last five
+        ' characters and adds one, padded to at least two digits: "07" gives "08", "100" follows
+        ' "99", and an empty table gives "01". CDbl throws if those characters are not numeric.
+        LoadData("SELECT top 1 right(Se_id,5) As Se_id from AP_section Order by len(Se_id) DESC, Se_id DESC", RS)
         If RS.RecordCount <> 0 Then
             txtOffSend_ID.Text = Format(CDbl(RS.Fields("Se_id").Value) + 1, "00")
         Else
             txtOffSend_ID.Text = Format(1, "00")
         End If
         txtOffSend_ID.Text = "" & txtOffSend_ID.Text
+        If RS.State = 1 Then RS.Close()
     End Sub
     Sub save()
         Dim rs As New Recordset
@@ -76,6 +77,7 @@ Public Class Frm_section
                 ExecuteCommand("UPDATE AP_section SET  se_nm=?  WHERE Se_id= ?  ", txtOffSend_nm.Text, txtOffSend_ID.Text)
             End If
         End With
+        If rs.State = 1 Then rs.Close()
         rs = Nothing
     End Sub
 
@@ -109,6 +111,7 @@ Public Class Frm_section
                 End While
             End If
         End With
+        If RS.State = 1 Then RS.Close()
         RS = Nothing
     End Sub
 

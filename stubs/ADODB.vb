@@ -123,6 +123,7 @@ Namespace ADODB
                 parts(i) = R(parts(i), "\bdbo\.", "")                     ' schema prefix
                 parts(i) = R(parts(i), "\bISNULL\s*\(", "IFNULL(")         ' ISNULL(a,b)
                 parts(i) = R(parts(i), "\bgetdate\s*\(\s*\)", "NOW()")     ' getdate()
+                parts(i) = R(parts(i), "\bLEN\s*\(", "CHAR_LENGTH(")      ' LEN(a)
                 parts(i) = R(parts(i), "\bChar(?=\s*[,=])", "`Char`")     ' column named Char, a reserved word here
             Next
             sql = String.Join("", parts)
