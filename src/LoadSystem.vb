@@ -41,8 +41,9 @@ Err1:
     Public Sub Load_Ptah()
         ' If the file is missing, Path_connect keeps its previous value.
         If File.Exists(Application.StartupPath + "\Connect Server.txt") Then
-            Dim ReadFile As StreamReader = File.OpenText(Application.StartupPath + "\Connect Server.txt")
-            Path_connect = ReadFile.ReadToEnd
+            Using ReadFile As StreamReader = File.OpenText(Application.StartupPath + "\Connect Server.txt")
+                Path_connect = ReadFile.ReadToEnd
+            End Using
         End If
 
     End Sub
