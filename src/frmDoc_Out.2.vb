@@ -91,15 +91,14 @@ Partial Public Class frmDoc_Out
         MyAddFile = New String() {"SELECT Bill_no FROM AP_STOUT" & _
                             " WHERE Bill_no =N'" & Apostrophe(txtBill_no.Text) & "' " & _
                             " AND Bill_Run =N'" & Apostrophe(txt_Run.Text) & "' "}
-        ' The routing row is looked up by bill and run number. The update below matches on bill
-        ' number alone.
+        ' The routing row is looked up by bill and run number. The update below matches on both.
         Call LoadData(MyAddFile(0), Rs)
         With Rs
             If .RecordCount = 0 Then
                 ' Every save resets CHK to 0 and sets both the sending and target section to MDSE.
                 CNN.Execute("INSERT INTO AP_STOUT (Bill_no,sect_id,Bill_Run,CHK,sect_idto) " & " VALUES(N'" & Apostrophe(txtBill_no.Text.Trim) & "', N'" & MDSE & "', N'" & Apostrophe(txt_Run.Text) & "', 0 , N'" & MDSE & "')")
             Else
-                CNN.Execute("UPDATE AP_STOUT SET  sect_id=N'" & MDSE & "' ,  Bill_Run=N'" & Apostrophe(txt_Run.Text) & "', CHK= 0 , sect_idto=N'" & MDSE & "'  WHERE Bill_no=N'" & Apostrophe(txtBill_no.Text) & "'  ")
+                CNN.Execute("UPDATE AP_STOUT SET  sect_id=N'" & MDSE & "' ,  Bill_Run=N'" & Apostrophe(txt_Run.Text) & "', CHK= 0 , sect_idto=N'" & MDSE & "'  WHERE Bill_no=N'" & Apostrophe(txtBill_no.Text) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "'  ")
             End If
         End With
     End Sub
@@ -164,21 +163,21 @@ Partial Public Class frmDoc_Out
 
     Private Sub Update_Dt()
         If dtFrom.Checked = True Then
-            ' These updates match on Bill_no only, while Save matches on Bill_Run.
-            CNN.Execute("UPDATE AP_DocOut SET DateFrom='" & Format(dtFrom.Value, "yyyy-MM-dd") & "' Where Bill_no= N'" & Apostrophe(Trim(txtBill_no.Text)) & "'  ")
+            ' These updates match on Bill_no and Bill_Run.
+            CNN.Execute("UPDATE AP_DocOut SET DateFrom='" & Format(dtFrom.Value, "yyyy-MM-dd") & "' Where Bill_no= N'" & Apostrophe(Trim(txtBill_no.Text)) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "'  ")
         Else
-            CNN.Execute("UPDATE AP_DocOut SET DateFrom = Null Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' ")
+            CNN.Execute("UPDATE AP_DocOut SET DateFrom = Null Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "' ")
         End If
         If dtTo.Checked = True Then
-            CNN.Execute("UPDATE AP_DocOut SET DateTo = '" & Format(dtTo.Value, "yyyy-MM-dd") & "' Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' ")
+            CNN.Execute("UPDATE AP_DocOut SET DateTo = '" & Format(dtTo.Value, "yyyy-MM-dd") & "' Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "' ")
         Else
-            CNN.Execute("UPDATE AP_DocOut SET DateTo = Null Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' ")
+            CNN.Execute("UPDATE AP_DocOut SET DateTo = Null Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "' ")
         End If
 
         If txtDt_Exp.Checked = True Then
-            CNN.Execute("UPDATE AP_DocOut SET Dt_Exp='" & Format(txtDt_Exp.Value, "yyyy-MM-dd") & "' Where Bill_no= N'" & Apostrophe(Trim(txtBill_no.Text)) & "'   ")
+            CNN.Execute("UPDATE AP_DocOut SET Dt_Exp='" & Format(txtDt_Exp.Value, "yyyy-MM-dd") & "' Where Bill_no= N'" & Apostrophe(Trim(txtBill_no.Text)) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "'   ")
         Else
-            CNN.Execute("UPDATE AP_DocOut SET Dt_Exp = Null Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "'  ")
+            CNN.Execute("UPDATE AP_DocOut SET Dt_Exp = Null Where  Bill_no=N'" & Apostrophe(Trim(txtBill_no.Text)) & "' AND Bill_Run=N'" & Apostrophe(txt_Run.Text) & "'  ")
         End If
     End Sub
 
