@@ -161,12 +161,15 @@ Public Class FrmDocOutList
                    " dbo.AP_OffSend_out ON dbo.AP_Docout.OffSend_ID = dbo.AP_OffSend_out.OffSend_id INNER JOIN  dbo.AP_Location_out" & _
                    " ON dbo.AP_Docout.OffReceive_Id = dbo.AP_Location_out.Location_id INNER JOIN  dbo.AP_Document" & _
                    " ON dbo.AP_Docout.DocType = dbo.AP_Document.Dcm_Id CROSS JOIN  dbo.AP_Office WHERE 1=1 " & _
-                   MD_SEC & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_Docout.Bill_no"
+                   MD_SEC & " AND dbo.AP_DocOut.Bill_dt between '" & Format(DTFrom.Value, "MM/dd/yyyy") & "' AND '" & Format(DTTo.Value, "MM/dd/yyyy") & "' " & _
+                   " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_Docout.Bill_no"
         Call LoadSystem.LoadData(mSql, rd)
-        Sub_office = rd![off_nm].Value.ToString
-        Sub_office_Tel = rd![Tel].Value.ToString
-        Sub_office_Fax = rd![Fax].Value.ToString
-        Sub_office_Email = rd![Email].Value.ToString
+        If Not rd.EOF Then
+            Sub_office = rd![off_nm].Value.ToString
+            Sub_office_Tel = rd![Tel].Value.ToString
+            Sub_office_Fax = rd![Fax].Value.ToString
+            Sub_office_Email = rd![Email].Value.ToString
+        End If
 
         crpt.SetDataSource(rd)
 
