@@ -31,6 +31,7 @@ Public Class Frm_OffReceive_Item
             End While
 
         End If
+        If row.State = 1 Then row.Close()
         row = Nothing
     End Sub
 

@@ -94,6 +94,7 @@ Public Class Frm_OffReceive_Out
                 Loop
             End If
         End With
+        If rsList.State = 1 Then rsList.Close()
         rsList = Nothing
     End Sub
 

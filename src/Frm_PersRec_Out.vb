@@ -61,6 +61,7 @@ Public Class Frm_PersRec_Out
             txtPersRec_id.Text = Format(1, "00000")
         End If
         txtPersRec_id.Text = "" & txtPersRec_id.Text
+        If LoadAutoRSC.State = ADODB.ObjectStateEnum.adStateOpen Then LoadAutoRSC.Close()
     End Sub
     Sub save()
         Dim Crss As ADODB.Recordset
@@ -75,6 +76,7 @@ Public Class Frm_PersRec_Out
                 CNN.Execute("UPDATE " & Tbl & " SET  PersRec_nm=N'" & Replace(Me.txtPersRec_nm.Text, "'", "''") & "'  WHERE PersRec_id= '" & Replace(txtPersRec_id.Text, "'", "''") & "'  ")
             End If
         End With
+        If Crss.State = ADODB.ObjectStateEnum.adStateOpen Then Crss.Close()
     End Sub
     Sub LoadData_new()
         Dim RSC As ADODB.Recordset
@@ -92,6 +94,7 @@ Public Class Frm_PersRec_Out
                 End While
             End If
         End With
+        If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
     End Sub
     Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Me.txtPersRec_id.Text = ""
