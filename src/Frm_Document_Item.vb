@@ -50,6 +50,7 @@ Public Class Frm_Document_Item
 
     Private Sub FG_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.DblClick
         ' Columns 1 and 2 hold code and name, in the order of FormatString.
+        If FG.Row < 1 Then Exit Sub
         MDSuppID2 = FG.TextMatrix(FG.Row, 1)
         MDSuppNm2 = FG.TextMatrix(FG.Row, 2)
         Me.Close()

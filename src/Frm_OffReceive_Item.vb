@@ -40,6 +40,7 @@ Public Class Frm_OffReceive_Item
     End Sub
 
     Private Sub FG_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FG.DblClick
+        If FG.Row < 1 Then Exit Sub
         UseAll.MDSuppID1 = FG.TextMatrix(FG.Row, 1)
         UseAll.MDSuppNm1 = FG.TextMatrix(FG.Row, 2)
 

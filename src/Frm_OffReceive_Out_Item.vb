@@ -39,6 +39,7 @@ Public Class Frm_OffReceive_Out_Item
 
     Private Sub FG_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.DblClick
         ' Columns 1 and 2 hold the code and the name, matching the header set in Load.
+        If FG.Row < 1 Then Exit Sub
         MDSuppID1 = FG.TextMatrix(FG.Row, 1)
         MDSuppNm1 = FG.TextMatrix(FG.Row, 2)
         Me.Close()

@@ -93,6 +93,7 @@ Public Class Frm_OffSend_Item
 
     Private Sub FG_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FG.DblClick
         ' Column 0 holds the running number, so the code is in column 1 and the name in column 2.
+        If FG.Row < 1 Then Exit Sub
         MDSuppID = FG.TextMatrix(FG.Row, 1)
         MDSuppNm = FG.TextMatrix(FG.Row, 2)
         Me.Close()

@@ -91,6 +91,7 @@ Public Class Frm_ST_Item
 
     Private Sub FG_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.DblClick
         ' The choice goes back to the caller through MDSuppID and MDSuppNm before the form closes.
+        If FG.Row < 1 Then Exit Sub
         MDSuppID = FG.TextMatrix(FG.Row, 1)
         MDSuppNm = FG.TextMatrix(FG.Row, 2)
         Me.Close()
