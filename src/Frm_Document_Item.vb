@@ -60,10 +60,9 @@ Public Class Frm_Document_Item
 
     End Sub
 
-    Private Sub txtDcm_Id_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDcm_Id.KeyDown
-        ' KeyDown runs before the key changes Text, so this filter uses the text as it stood
-        ' before the keystroke. Doubling single quotes keeps the typed text inside the N'...'
-        ' literal. The name filter in sql2 stays applied.
+    Private Sub txtDcm_Id_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDcm_Id.KeyUp
+        ' Doubling single quotes keeps the typed text inside the N'...' literal. The name filter
+        ' in sql2 stays applied.
         sql = " AND AP_Document.Dcm_Id LIKE N'%" & (txtDcm_Id.Text.Replace("'", "''")) + "%' "
         LoadData_new()
     End Sub
@@ -72,7 +71,7 @@ Public Class Frm_Document_Item
 
     End Sub
 
-    Private Sub txtDcm_Nm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDcm_Nm.KeyDown
+    Private Sub txtDcm_Nm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDcm_Nm.KeyUp
         sql2 = " AND AP_Document.Dcm_Nm LIKE N'%" & (txtDcm_Nm.Text.Replace("'", "''")) + "%' "
         LoadData_new()
     End Sub

@@ -49,9 +49,7 @@ Public Class Frm_OffReceive_Out_Item
 
     End Sub
     Dim sql As String = "", sql2 As String = ""
-    Private Sub txtLocation_id_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_id.KeyDown
-        ' KeyDown fires before the key reaches Text, so this filters on the text from before the
-        ' current keystroke.
+    Private Sub txtLocation_id_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_id.KeyUp
         sql = " AND AP_Location_Out.Location_id LIKE N'%" & Replace(txtLocation_id.Text, "'", "''") & "%' "
         LoadData_new()
     End Sub
@@ -60,7 +58,7 @@ Public Class Frm_OffReceive_Out_Item
 
     End Sub
 
-    Private Sub txtLocation_Nm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_Nm.KeyDown
+    Private Sub txtLocation_Nm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLocation_Nm.KeyUp
         sql2 = " AND AP_Location_Out.Location_Nm LIKE N'%" & Replace(txtLocation_Nm.Text, "'", "''") & "%' "
         LoadData_new()
     End Sub
