@@ -93,11 +93,12 @@ Public Class Frm_ST_ON
         Dim D As Integer = 0
 
         If MDSuppID = "" Then Exit Sub
-        ' The loop stops at the first row whose target equals the picked code. Every row checked
-        ' before that gets CHK='0'. If nothing matches, all shown rows get CHK='0' until cmdSave
-        ' sets them back to 1.
+        ' A picked code already shown as a target changes nothing. Otherwise all shown rows get
+        ' CHK='0' until cmdSave sets them back to 1.
         For I = 1 To FG.Rows - 1
             If MDSuppID = FG.TextMatrix(I, 3) Then Exit Sub
+        Next I
+        For I = 1 To FG.Rows - 1
             CNN.Execute("UPDATE AP_ST SET CHK='0' WHERE Bill_no= '" & Apostrophe(MD_B) & "' and Bill_Run= '" & Apostrophe(CStr(MD_Run)) & "' AND sect_idto=N'" & Apostrophe(Trim(FG.TextMatrix(I, 3))) & "' ")
         Next I
 
