@@ -209,7 +209,7 @@ Public Class Frm_RPT_SATITE_IN
         Me.sql = " AND dbo.AP_DocIn.Bill_Dt between '" & Format(Me.dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(Me.dpToDate.Value, "MM/dd/yyyy") & "'   "
         If Me.CheckBox1.Checked = True Then
             TextBox1.Enabled = True
-            Me.sql = " AND AP_DocIn.Bill_no >='" & SqlText(Me.TextBox1.Text) & "'   AND AP_DocIn.Bill_no <= '" & SqlText(Me.TextBox7.Text) & "' "
+            Me.sql &= " AND AP_DocIn.Bill_no >='" & SqlText(Me.TextBox1.Text) & "'   AND AP_DocIn.Bill_no <= '" & SqlText(Me.TextBox7.Text) & "' "
         Else
             TextBox1.Enabled = False
             Me.sql = Me.sql
@@ -372,7 +372,7 @@ Public Class Frm_RPT_SATITE_IN
         Me.sql = " AND dbo.AP_DocIn.Bill_Dt between '" & Format(Me.dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(Me.dpToDate.Value, "MM/dd/yyyy") & "'   "
         If Me.CheckBox1.Checked = True Then
             TextBox1.Enabled = True
-            Me.sql = " AND AP_DocIn.Bill_no >='" & SqlText(Me.TextBox1.Text) & "'   AND AP_DocIn.Bill_no <= '" & SqlText(Me.TextBox7.Text) & "' "
+            Me.sql &= " AND AP_DocIn.Bill_no >='" & SqlText(Me.TextBox1.Text) & "'   AND AP_DocIn.Bill_no <= '" & SqlText(Me.TextBox7.Text) & "' "
         Else
             TextBox1.Enabled = False
             Me.sql = Me.sql

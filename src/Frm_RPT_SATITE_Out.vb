@@ -129,25 +129,25 @@ Public Class Frm_RPT_SATITE_Out
 
 
         If CheckBox1.Checked = True Then
-            TextBox1.Enabled = True : sql = " AND AP_DocOut.Bill_no >='" & SqlText(TextBox1.Text) & "'   AND AP_DocOut.Bill_no <= '" & SqlText(TextBox7.Text) & "' "
+            TextBox1.Enabled = True : sql = sql & " AND AP_DocOut.Bill_no >='" & SqlText(TextBox1.Text) & "'   AND AP_DocOut.Bill_no <= '" & SqlText(TextBox7.Text) & "' "
         Else
             TextBox1.Enabled = False
             sql = sql
         End If
         If CheckBox11.Checked = True Then
-            TextBox6.Enabled = True : sql = " AND AP_DocOut.Bill_no LIKE N'%" & SqlText(TextBox6.Text) & "%' "
+            TextBox6.Enabled = True : sql = sql & " AND AP_DocOut.Bill_no LIKE N'%" & SqlText(TextBox6.Text) & "%' "
         Else
             TextBox6.Enabled = False
             sql = sql
         End If
         If CheckBox2.Checked = True Then
-            txtSecType.Enabled = True : sql = sql & " AND AP_DocOut.SecType = N'" & SqlText(txtSecType.Text) & "' "
+            txtSecType.Enabled = True : sql = sql & " AND AP_DocOut.Urgent = N'" & SqlText(txtSecType.Text) & "' "
         Else
             txtSecType.Enabled = False
             sql = sql
         End If
         If CheckBox5.Checked = True Then
-            ComboBox1.Enabled = True : sql = sql & " AND AP_DocOut.Urgent = N'" & SqlText(ComboBox1.Text) & "' "
+            ComboBox1.Enabled = True : sql = sql & " AND AP_DocOut.SecType = N'" & SqlText(ComboBox1.Text) & "' "
         Else
             ComboBox1.Enabled = False
             sql = sql
@@ -188,7 +188,7 @@ Public Class Frm_RPT_SATITE_Out
         If CheckBox9.Checked = True Then
             DateTimePicker3.Enabled = True
             DateTimePicker4.Enabled = True
-            sql = sql & " AND dbo.AP_DocOut.Bill_Dt between '" & Format(dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(dpToDate.Value, "MM/dd/yyyy") & "'   "
+            sql = sql & " AND dbo.AP_DocOut.Bill_Dt between '" & Format(DateTimePicker3.Value, "MM/dd/yyyy") & "'AND '" & Format(DateTimePicker4.Value, "MM/dd/yyyy") & "'   "
         Else
             DateTimePicker3.Enabled = False
             DateTimePicker4.Enabled = False
@@ -268,13 +268,13 @@ Public Class Frm_RPT_SATITE_Out
 
 
         If CheckBox1.Checked = True Then
-            TextBox1.Enabled = True : sql = " AND AP_DocOut.Bill_no >='" & SqlText(TextBox1.Text) & "'   AND AP_DocOut.Bill_no <= '" & SqlText(TextBox7.Text) & "' "
+            TextBox1.Enabled = True : sql = sql & " AND AP_DocOut.Bill_no >='" & SqlText(TextBox1.Text) & "'   AND AP_DocOut.Bill_no <= '" & SqlText(TextBox7.Text) & "' "
         Else
             TextBox1.Enabled = False
             sql = sql
         End If
         If CheckBox11.Checked = True Then
-            TextBox6.Enabled = True : sql = " AND AP_DocOut.Bill_no LIKE N'%" & SqlText(TextBox6.Text) & "%' "
+            TextBox6.Enabled = True : sql = sql & " AND AP_DocOut.Bill_no LIKE N'%" & SqlText(TextBox6.Text) & "%' "
         Else
             TextBox6.Enabled = False
             sql = sql
@@ -327,7 +327,7 @@ Public Class Frm_RPT_SATITE_Out
         If CheckBox9.Checked = True Then
             DateTimePicker3.Enabled = True
             DateTimePicker4.Enabled = True
-            sql = sql & " AND dbo.AP_DocOut.Bill_Dt between '" & Format(dpFromDate.Value, "MM/dd/yyyy") & "'AND '" & Format(dpToDate.Value, "MM/dd/yyyy") & "'   "
+            sql = sql & " AND dbo.AP_DocOut.Bill_Dt between '" & Format(DateTimePicker3.Value, "MM/dd/yyyy") & "'AND '" & Format(DateTimePicker4.Value, "MM/dd/yyyy") & "'   "
         Else
             DateTimePicker3.Enabled = False
             DateTimePicker4.Enabled = False
