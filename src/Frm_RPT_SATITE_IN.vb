@@ -718,13 +718,11 @@ Public Class Frm_RPT_SATITE_IN
     ''' </summary>
     Private Sub OptMonth_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptMonth.CheckedChanged
         Call Enable_Search_Data()
-        ' The string is day/month/year, so it becomes the first of the month only when the current
-        ' culture parses day first.
-        dpFromDate.Value = "1/" & Format(dpMonth.Value, "MM/yyyy")
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         ' DateDiff of a value with itself is always 0. The expression is therefore the first of
         ' DTmonth_from's month plus one month minus one day. For month 2 in a leap year, the 1st
         ' of month 3 minus a day gives the 29th.
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
     End Sub
 
@@ -785,7 +783,7 @@ Public Class Frm_RPT_SATITE_IN
     End Sub
 
     Private Sub dpMonth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpMonth.ValueChanged
-        dpFromDate.Value = "1/" & Format(dpMonth.Value, "MM/yyyy")
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         ' The assignment to dpFromDate above raises dpFromDate_ValueChanged, which writes range
         ' text into txtNo_id. This line must follow it to put the monthly label back.
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
@@ -795,9 +793,7 @@ Public Class Frm_RPT_SATITE_IN
     End Sub
 
     Private Sub dpYear_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpYear.ValueChanged
-        ' This builds the first of DTmonth_from's month in the year chosen on dpYear, again
-        ' written day first.
-        dpFromDate.Value = "1/" & Format(DTmonth_from.Value, "MM") & "/" & dpYear.Value.Year
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
     End Sub
@@ -825,7 +821,7 @@ Public Class Frm_RPT_SATITE_IN
     End Sub
 
     Private Sub DTmonth_from_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTmonth_from.ValueChanged
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
 
     End Sub
 

@@ -577,13 +577,11 @@ Public Class Frm_RPT_SATITE_Out
     ''' </summary>
     Private Sub OptMonth_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptMonth.CheckedChanged
         Enable_Search_Data()
-        ' CDate reads the text by the current culture's date order. This string puts the day
-        ' first.
-        dpFromDate.Value = CDate("1/" & Format(dpMonth.Value, "MM/yyyy"))
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         ' DateDiff of a value with itself is 0, so this is the 1st of DTmonth_from's month, plus
         ' one month, less one day. That is the month's last day; month 2 of a leap year gives the
         ' 29th.
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
         ' This is set last for the same reason: the two date assignments above rewrite txtNo_id
         ' through their ValueChanged handlers.
         txtNo_id.Text = "ປະຈຳເດືອນ " & Format(dpMonth.Value, "MM") & "/" & Format(dpYear.Value, "yyyy")
@@ -640,7 +638,7 @@ Public Class Frm_RPT_SATITE_Out
     End Sub
 
     Private Sub dpMonth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpMonth.ValueChanged
-        dpFromDate.Value = CDate("1/" & Format(dpMonth.Value, "MM/yyyy"))
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         ' The month heading is written after dpFromDate is set, because dpFromDate_ValueChanged
         ' replaces txtNo_id with a day-range heading. Moving this line up would leave the
         ' day-range text.
@@ -652,8 +650,8 @@ Public Class Frm_RPT_SATITE_Out
     End Sub
 
     Private Sub dpYear_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpYear.ValueChanged
-        ' The start date is the 1st of DTmonth_from's month in dpYear's year.
-        dpFromDate.Value = CDate("1/" & Format(DTmonth_from.Value, "MM") & "/" & dpYear.Value.Year)
+        ' The start date is the 1st of dpMonth's month in dpYear's year.
+        dpFromDate.Value = New Date(dpYear.Value.Year, dpMonth.Value.Month, 1)
         dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
         ' This also comes after the date lines, so the month heading replaces the day-range text
         ' they leave.
@@ -682,6 +680,6 @@ Public Class Frm_RPT_SATITE_Out
     End Sub
 
     Private Sub DTmonth_from_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTmonth_from.ValueChanged
-        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(DTmonth_from.Value))))
+        dpToDate.Value = DateAdd("d", -1, DateAdd("m", DateDiff("m", DTmonth_from.Value, DTmonth_from.Value) + 1, CDate(Month(DTmonth_from.Value) & "/" & Year(dpYear.Value))))
     End Sub
 End Class
