@@ -175,6 +175,7 @@ Public Class Frm_RPT_SATITE_IN
             ' With no data, one blank row is left under the header.
             FG.Rows = 2
         End If
+        If R.State = ADODB.ObjectStateEnum.adStateOpen Then R.Close()
         ' -1 is the True value of the redraw setting, which turns painting back on.
         FG.Redraw = CType(-1, VSFlex8U.RedrawSettings)
     End Sub
@@ -328,7 +329,7 @@ Public Class Frm_RPT_SATITE_IN
                          " Locate_Bill=N'" & SqlText(txtplace.Text) & "'  WHERE ID='1'  ")
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sql = " WHERE 1=1 "
+        sql = ""
         Call LdData(mSql)
     End Sub
 

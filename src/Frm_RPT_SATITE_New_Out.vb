@@ -149,6 +149,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
             End If
 
             FG.Redraw = True
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
         End With
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -291,7 +292,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sql = " WHERE 1=1 "
+        sql = ""
         Call LdData(mSql)
     End Sub
 

@@ -102,6 +102,7 @@ Public Class Frm_RPT_SATITE_Out
             ' An empty result leaves one blank row under the header.
             FG.Rows = 2
         End If
+        If Rsd.State = ADODB.ObjectStateEnum.adStateOpen Then Rsd.Close()
         FG.Redraw = True
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -227,7 +228,7 @@ Public Class Frm_RPT_SATITE_Out
         CNN.Execute(SQl_Update_Header_out)
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sql = " WHERE 1=1 "
+        sql = ""
         LdData(mSql)
     End Sub
     Private Sub FG2_DblClick(ByVal sender As Object, ByVal e As System.EventArgs)
