@@ -115,7 +115,12 @@ Public Class DocInTests
     Public Sub DeleteArchivesTheDocument()
         Dim run = SaveDocument()
         Try
-            Dim l = FindInList()
+            ' The row is chosen with the keyboard, so no mouse release has set the selection keys.
+            SaleID2 = ""
+            Dim l = SyreRen.My.MyProject.Forms.FrmDocInList
+            l.txtNo.Text = Tag
+            Key(l.txtNo, Keys.Enter)
+            l.FG.Row = 1
             Answer(DialogResult.Yes, Sub() Click(l.btnDel))
             Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM AP_DocIn WHERE Bill_Run='" & run & "'")))
             Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM AP_ST WHERE Bill_Run='" & run & "'")))

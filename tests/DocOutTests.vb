@@ -98,11 +98,16 @@ Public Class DocOutTests
             Assert.Equal(Tag, d.txtNumberIN.Text)
             Assert.Equal("one|two", d.TxtS1.Text & "|" & d.TxtS2.Text)
             d.txt_description.Text = "edited " & Tag
+            ' Another document with the same bill number keeps its dates and its routing.
+            Exec("INSERT INTO AP_DocOut (Bill_no, Bill_Run, Dt_Exp) SELECT Bill_no, '" & run & "b', '2026-01-02' FROM AP_DocOut WHERE Bill_Run='" & run & "'")
+            Exec("INSERT INTO AP_STOUT (Bill_no, Bill_Run, sect_id, sect_idto, CHK) SELECT Bill_no, '" & run & "b', 'S', 'T', 1 FROM AP_DocOut WHERE Bill_Run='" & run & "'")
             Assert.Equal({"ການບັນທຶກສຳເລັດ!"}, Answer(DialogResult.OK, Sub() Click(d.cmdSave)))
             Assert.Equal("edited " & Tag & "|" & billDt, Scalar("SELECT CONCAT(Description, '|', DATE(Bill_Dt)) FROM AP_DocOut WHERE Bill_Run='" & run & "'"))
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AP_DocOut WHERE NumberIN='" & Tag & "'")))
+            Assert.Equal("2026-01-02|T|1", Scalar("SELECT CONCAT(DATE(d.Dt_Exp), '|', s.sect_idto, '|', s.CHK) FROM AP_DocOut d JOIN AP_STOUT s ON s.Bill_Run=d.Bill_Run WHERE d.Bill_Run='" & run & "b'"))
         Finally
             SyreRen.My.MyProject.Forms.FrmDocOutList.DTFrom.Value = Date.Today
+            CleanUp(run & "b")
             CleanUp(run)
         End Try
     End Sub

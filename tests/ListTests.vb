@@ -67,6 +67,22 @@ Public Class ListTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SectionCodeAfter99IsANewOne()
+        LogIn()
+        Exec("INSERT INTO AP_section VALUES ('99','S99'),('100','S100')")
+        Dim f As New Frm_section
+        Try
+            f.Show()
+            f.txtOffSend_nm.Text = "S101"
+            Assert.Equal({"Save complete!"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
+            Assert.Equal("S100,S101", Scalar("SELECT GROUP_CONCAT(se_nm ORDER BY Se_id) FROM AP_section WHERE Se_id IN ('100','101')"))
+        Finally
+            Exec("DELETE FROM AP_section WHERE Se_id IN ('99','100','101')")
+            f.Dispose()
+        End Try
+    End Sub
+
     <Theory>
     <InlineData(GetType(Frm_OffSend_Item), "txtOffSend_ID", "txtOffSend_nm", "AP_OffSend", "OffSend_id", "")>
     <InlineData(GetType(Frm_OffSend_Out_Item), "txtOffSend_ID", "txtOffSend_nm", "AP_OffSend_out", "OffSend_id", "")>

@@ -276,8 +276,9 @@ Public Class MainTests
             Assert.Equal({"ກະລຸນາພິມລະຫັດຟົງເອກະສານກ່ອນ"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
             f.txtPhong.Text = k
             f.txtFolder.Text = "F" & k
+            f.txtPage.Text = "" ' a count box cleared with Backspace is saved as 0
             Assert.Equal({"ການບັນທຶກສໍາເລັດ"}, Answer(DialogResult.OK, Sub() Click(f.cmdSave)))
-            Assert.Equal("F" & k & "|ຖາວອນ|ເປີດ", Scalar("SELECT CONCAT(FolderNo,'|',ProtectTerm,'|',UsingTerm) FROM AP_Samnuon WHERE ItemID='" & f.txtItem.Text & "' AND PhongNo='" & k & "'"))
+            Assert.Equal("F" & k & "|ຖາວອນ|ເປີດ|0", Scalar("SELECT CONCAT(FolderNo,'|',ProtectTerm,'|',UsingTerm,'|',PageCnt) FROM AP_Samnuon WHERE ItemID='" & f.txtItem.Text & "' AND PhongNo='" & k & "'"))
             Click(f.CndClose)
             Assert.True(f.IsDisposed)
         Finally
