@@ -38,7 +38,7 @@ Public Class Frm_DoCument
         Else
             txtDcm_Id.Text = Format(1, "00000")
         End If
-        If RS.State = 1 Then RS.Close()
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
     End Sub
 
     Sub LoadData_new()
@@ -49,7 +49,7 @@ Public Class Frm_DoCument
             FG.AddItem(RS.AbsolutePosition & vbTab & RS.Fields("Dcm_Id").Value.ToString & vbTab & RS.Fields("Dcm_Nm").Value.ToString)
             RS.MoveNext()
         Loop
-        If RS.State = 1 Then RS.Close()
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
     End Sub
 
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click

@@ -40,7 +40,7 @@ Public Class Frm_Document_Item
                 End While
             End If
         End With
-        If rsLoad.State = 1 Then rsLoad.Close()
+        If rsLoad.State = ADODB.ObjectStateEnum.adStateOpen Then rsLoad.Close()
     End Sub
 
 

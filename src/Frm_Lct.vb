@@ -38,10 +38,10 @@ Public Class Frm_Lct
                 If RSC.RecordCount > 0 Then
                     MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtLct_refer_id.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                     txtLct_refer_id.Focus()
-                    If RSC.State = 1 Then RSC.Close()
+                    If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                     Exit Sub
                 End If
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
             End If
         End If
         save()
@@ -64,7 +64,7 @@ Public Class Frm_Lct
             txtLct_refer_id.Text = Format(1, "00000")
         End If
         txtLct_refer_id.Text = "" & txtLct_refer_id.Text
-        If RSC.State = 1 Then RSC.Close()
+        If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
     End Sub
     '########################################
     Sub save()
@@ -81,7 +81,7 @@ Public Class Frm_Lct
             CNN.Execute("UPDATE AP_Lct_refer SET  Lct_refer_nm=N'" & Replace(txtLct_refer_nm.Text, "'", "''") & "'  WHERE Lct_refer_id= '" & Replace(txtLct_refer_id.Text, "'", "''") & "'  ")
 
         End If
-        If Rs.State = 1 Then Rs.Close()
+        If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
         Rs = Nothing
 
     End Sub
@@ -101,7 +101,7 @@ Public Class Frm_Lct
                 RS.MoveNext()
             Loop
         End If
-        If RS.State = 1 Then RS.Close()
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
         RS = Nothing
     End Sub
 

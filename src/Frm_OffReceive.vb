@@ -40,10 +40,10 @@ Public Class Frm_OffReceive
                 If RSC.RecordCount > 0 Then
                     MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtLocation_id.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                     txtLocation_id.Focus()
-                    If RSC.State = 1 Then RSC.Close()
+                    If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                     Exit Sub
                 End If
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
             End If
 
             Call save()
@@ -81,7 +81,7 @@ Public Class Frm_OffReceive
                 CNN.Execute("UPDATE AP_Location SET  Location_Nm=N'" & Replace(txtLocation_Nm.Text, "'", "''") & "'  WHERE Location_id= '" & Replace(txtLocation_id.Text, "'", "''") & "'  ")
             End If
         End With
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
     Sub LoadData_new()
         Dim rs As ADODB.Recordset = New ADODB.Recordset
@@ -97,7 +97,7 @@ Public Class Frm_OffReceive
                 Loop
             End If
         End With
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click

@@ -31,7 +31,7 @@ Public Class Frm_OffReceive_Item
             End While
 
         End If
-        If row.State = 1 Then row.Close()
+        If row.State = ADODB.ObjectStateEnum.adStateOpen Then row.Close()
         row = Nothing
     End Sub
 

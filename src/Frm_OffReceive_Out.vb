@@ -37,10 +37,10 @@ Public Class Frm_OffReceive_Out
                 If RSC.RecordCount > 0 Then
                     MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtLocation_id.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                     txtLocation_id.Focus()
-                    If RSC.State = 1 Then RSC.Close()
+                    If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                     Exit Sub
                 Else
-                    If RSC.State = 1 Then RSC.Close()
+                    If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                 End If
             End If
         End If
@@ -64,7 +64,7 @@ Public Class Frm_OffReceive_Out
             txtLocation_id.Text = Format(1, "00000")
         End If
         txtLocation_id.Text = "" & txtLocation_id.Text
-        If RSSQ.State = 1 Then RSSQ.Close()
+        If RSSQ.State = ADODB.ObjectStateEnum.adStateOpen Then RSSQ.Close()
     End Sub
     Sub save()
         Dim RS = New ADODB.Recordset
@@ -77,7 +77,7 @@ Public Class Frm_OffReceive_Out
                 CNN.Execute("UPDATE AP_Location_out SET  Location_Nm=N'" & txtLocation_Nm.Text.Replace("'", "''") & "'  WHERE Location_id= '" & txtLocation_id.Text.Replace("'", "''") & "'  ")
             End If
         End With
-        If RS.State = 1 Then RS.Close()
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
         RS = Nothing
     End Sub
     Sub LoadData_new()
@@ -94,7 +94,7 @@ Public Class Frm_OffReceive_Out
                 Loop
             End If
         End With
-        If rsList.State = 1 Then rsList.Close()
+        If rsList.State = ADODB.ObjectStateEnum.adStateOpen Then rsList.Close()
         rsList = Nothing
     End Sub
 

@@ -30,7 +30,7 @@ Public Class Frm_OffReceive_Out_Item
                 Loop
             End If
         End With
-        If Rs.State = 1 Then Rs.Close()
+        If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click

@@ -37,11 +37,11 @@ Public Class Frm_OffSend
                 If UseAll.RSC.RecordCount > 0 Then
                     MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtOffSend_ID.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                     txtOffSend_ID.Focus()
-                    If UseAll.RSC.State = 1 Then UseAll.RSC.Close()
+                    If UseAll.RSC.State = ADODB.ObjectStateEnum.adStateOpen Then UseAll.RSC.Close()
 
                     Exit Sub
                 End If
-                If UseAll.RSC.State = 1 Then UseAll.RSC.Close()
+                If UseAll.RSC.State = ADODB.ObjectStateEnum.adStateOpen Then UseAll.RSC.Close()
             End If
         End If
 
@@ -63,7 +63,7 @@ Public Class Frm_OffSend
         Else
             txtOffSend_ID.Text = Format(1, "00000")
         End If
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         txtOffSend_ID.Text = "" & txtOffSend_ID.Text
     End Sub
 
@@ -79,7 +79,7 @@ Public Class Frm_OffSend
                 Call CNN.Execute("UPDATE AP_OffSend SET  OffSend_nm=N'" & Replace(txtOffSend_nm.Text, "'", "''") & "'  WHERE OffSend_id= '" & Replace(txtOffSend_ID.Text, "'", "''") & "'  ")
             End If
         End With
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     Public Sub LoadData_new()
@@ -100,7 +100,7 @@ Public Class Frm_OffSend
                 Loop
             End If
         End With
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click

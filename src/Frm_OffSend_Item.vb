@@ -39,10 +39,10 @@ Public Class Frm_OffSend_Item
             If RSC.RecordCount > 0 Then
                 MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtOffSend_ID.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                 txtOffSend_ID.Focus()
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                 Exit Sub
             End If
-            If RSC.State = 1 Then RSC.Close()
+            If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
         End If
         Call save()
         MsgBox("Save complete!")
@@ -64,7 +64,7 @@ Public Class Frm_OffSend_Item
 
             End If
         End With
-        If RSC.State = 1 Then RSC.Close()
+        If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
     End Sub
 
     Sub LoadData_new()
@@ -84,7 +84,7 @@ Public Class Frm_OffSend_Item
                 Loop
             End If
         End With
-        If rsc.State = 1 Then rsc.Close()
+        If rsc.State = ADODB.ObjectStateEnum.adStateOpen Then rsc.Close()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click

@@ -40,10 +40,10 @@ Public Class Frm_OffSend_Out_Item
             If RSC.RecordCount > 0 Then
                 MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtOffSend_ID.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                 txtOffSend_ID.Focus()
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                 Exit Sub
             End If
-            If RSC.State = 1 Then RSC.Close()
+            If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
         End If
 
         Call save()
@@ -71,7 +71,7 @@ Public Class Frm_OffSend_Out_Item
                 CNN.Execute("UPDATE AP_OffSend_out SET  OffSend_nm=N'" & Replace(txtOffSend_nm.Text, "'", "''") & "'  WHERE OffSend_id= '" & Replace(txtOffSend_ID.Text, "'", "''") & "'  ")
             End If
         End With
-        If RSC.State = 1 Then RSC.Close()
+        If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
     End Sub
 
     Sub LoadData_new()
@@ -92,7 +92,7 @@ Public Class Frm_OffSend_Out_Item
                 End While
             End If
         End With
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
 
     End Sub
 

@@ -31,10 +31,10 @@ Public Class Frm_ST_Item
             If RSC.RecordCount > 0 Then
                 MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtOffSend_ID.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                 txtOffSend_ID.Focus()
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                 Exit Sub
             End If
-            If RSC.State = 1 Then RSC.Close()
+            If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
 
         End If
 
@@ -78,7 +78,7 @@ Public Class Frm_ST_Item
             Loop
         End If
 
-        If RSC.State = 1 Then RSC.Close()
+        If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
         RSC = Nothing
     End Sub
 

@@ -34,10 +34,10 @@ Public Class Frm_section
             If RSC.RecordCount > 0 Then
                 MsgBox("ລະຫັດນີ້ມີແລ້ວ : " & Trim(txtOffSend_ID.Text) & "  ກະລຸນາປ່ຽນເລກໃໝ່!")
                 txtOffSend_ID.Focus()
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                 Exit Sub
             Else
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
             End If
         End If
 
@@ -60,7 +60,7 @@ Public Class Frm_section
             txtOffSend_ID.Text = Format(1, "00")
         End If
         txtOffSend_ID.Text = "" & txtOffSend_ID.Text
-        If RS.State = 1 Then RS.Close()
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
     End Sub
     Sub save()
         Dim rs As New Recordset
@@ -77,7 +77,7 @@ Public Class Frm_section
                 ExecuteCommand("UPDATE AP_section SET  se_nm=?  WHERE Se_id= ?  ", txtOffSend_nm.Text, txtOffSend_ID.Text)
             End If
         End With
-        If rs.State = 1 Then rs.Close()
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
     End Sub
 
@@ -111,7 +111,7 @@ Public Class Frm_section
                 End While
             End If
         End With
-        If RS.State = 1 Then RS.Close()
+        If RS.State = ADODB.ObjectStateEnum.adStateOpen Then RS.Close()
         RS = Nothing
     End Sub
 

@@ -7,7 +7,7 @@ Module LoadSystem
             ' Err1 is reached on both success and failure, so Err.Number decides the outcome
             ' there.
             On Error GoTo Err1
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ConnectionString = "Provider = SQLOLEDB.1; Password = " & MDServerPassword & "; Persist Security Info = True; User ID = " & MDServerUser _
                                       & "; Initial Catalog = " & MDDatabaName & "; Data Source =" & MDServerName & ""
             ' In ADO a timeout of 0 means no limit, so a slow server blocks the caller.
@@ -27,7 +27,7 @@ Err1:
     Public Sub ConnectionWeb()
         With CNW
             On Error GoTo Err1
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ConnectionString = "Provider = SQLOLEDB.1; Password = " & MDServerPassword & "; Persist Security Info = True; User ID = " & MDServerUser _
                                       & "; Initial Catalog = " & MDDatabaName & "; Data Source =" & MDServerName & ""
             .Open()
@@ -53,7 +53,7 @@ Err1:
     ''' </summary>
     Public Sub LoadData(ByVal StrSql As String, ByVal Rs As ADODB.Recordset)
         With Rs
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ActiveConnection = CNN
             .CursorLocation = CursorLocationEnum.adUseClient
             .CursorType = CursorTypeEnum.adOpenForwardOnly
@@ -78,7 +78,7 @@ Err1:
 
     Public Sub LoadWeb(ByVal StrSql As String, ByVal Rs As ADODB.Recordset)
         With Rs
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ActiveConnection = CNW
             .CursorLocation = CursorLocationEnum.adUseClient
             .CursorType = CursorTypeEnum.adOpenForwardOnly

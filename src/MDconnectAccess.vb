@@ -10,8 +10,8 @@ Module MDconnectAccess
         ' Application.StartupPath as in Connet_Language2.
         Dim CONNECTSTRING As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source =Connection.mdb;Persist Security Info=False"
         Try
-            ' State 1 means open; closing first lets repeated calls reopen without an error.
-            If CONWEB.State = 1 Then CONWEB.Close()
+            ' Closing an open connection first lets repeated calls reopen without an error.
+            If CONWEB.State = ADODB.ObjectStateEnum.adStateOpen Then CONWEB.Close()
             CONWEB.Open(CONNECTSTRING)
         Catch ex As Exception
             MessageBox.Show("ບໍ່ສາມາດເຊື່ອມຕໍ່ກັບຖານຂໍ້ມູນໄດ້ຍ້ອນ: " & vbCrLf & ex.ToString(), "ການເຊື່ອມຕໍ່ກັບຖານຂໍ້ມູນຜິດພາດ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -20,7 +20,7 @@ Module MDconnectAccess
     Public Sub Connect()
         Dim CONNECTSTRING As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source =Connection.mdb;Persist Security Info=False"
         Try
-            If CONN.State = 1 Then CONN.Close()
+            If CONN.State = ADODB.ObjectStateEnum.adStateOpen Then CONN.Close()
             CONN.Open(CONNECTSTRING)
         Catch ex As Exception
             MessageBox.Show("ບໍ່ສາມາດເຊື່ອມຕໍ່ກັບຖານຂໍ້ມູນໄດ້ຍ້ອນ: " & vbCrLf & ex.ToString(), "ການເຊື່ອມຕໍ່ກັບຖານຂໍ້ມູນຜິດພາດ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -32,10 +32,10 @@ Module MDconnectAccess
     ''' file until ConnectionData runs again. Errors are not caught here.
     ''' </summary>
     Public Sub Connet_Language2()
-        If CNN.State = 1 Then CNN.Close()
+        If CNN.State = ADODB.ObjectStateEnum.adStateOpen Then CNN.Close()
         With CNN
             .ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Application.StartupPath & "\Language.mdb;Persist Security Info=True;Jet OLEDB:Database Password=<LANGUAGE_DB_PASSWORD>"
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .Open()
         End With
     End Sub
@@ -46,7 +46,7 @@ Module MDconnectAccess
     ''' </summary>
     Public Sub LoadDataWEB(ByVal sql As String, ByVal rs As Recordset)
         With rs
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ActiveConnection = CONWEB
             .CursorLocation = CursorLocationEnum.adUseClient
             .CursorType = CursorTypeEnum.adOpenForwardOnly
@@ -58,7 +58,7 @@ Module MDconnectAccess
 
     Public Sub LoadDataAC(ByVal sql As String, ByVal rs As Recordset)
         With rs
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ActiveConnection = CONN
             .CursorLocation = CursorLocationEnum.adUseClient
             .CursorType = CursorTypeEnum.adOpenForwardOnly
@@ -70,7 +70,7 @@ Module MDconnectAccess
 
     Public Sub LoadDataACL(ByVal sql As String, ByVal rs As Recordset)
         With rs
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ActiveConnection = CNN
             .CursorLocation = CursorLocationEnum.adUseClient
             .CursorType = CursorTypeEnum.adOpenForwardOnly

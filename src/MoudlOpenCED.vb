@@ -88,7 +88,7 @@ Module Functions
         Dim rs_h As New ADODB.Recordset
         Dim RM As New Recordset
         With rs_h
-            If .State = 1 Then .Close()
+            If .State = ADODB.ObjectStateEnum.adStateOpen Then .Close()
             .ActiveConnection = CNN
             .CursorType = CursorTypeEnum.adOpenForwardOnly
             .CursorLocation = CursorLocationEnum.adUseClient

@@ -56,12 +56,12 @@ Partial Public Class frmDoc_Out
                 Call LoadData(StrSQL, RSC)
                 If RSC.RecordCount > 0 Then
                     txtBill_no.Focus()
-                    If RSC.State = 1 Then RSC.Close()
+                    If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
                     MsgBox("ເລກທີເອກະສານນີ້ມີແລ້ວ ກະລຸນາກວດເຊັກເລກທີເອກະສານຄືນໃໝ່ ")
                     txtBill_no.Focus()
                     Exit Sub
                 End If
-                If RSC.State = 1 Then RSC.Close()
+                If RSC.State = ADODB.ObjectStateEnum.adStateOpen Then RSC.Close()
             End If
 
             ' AutoNumber runs only for an empty run number. An existing run number is kept whether
