@@ -21,7 +21,7 @@ Namespace AxVSFlex8U
     ''' accessors VB makes for the indexed properties TextMatrix and ColHidden.</summary>
     Public Class AxVSFlexGridAccessors
         Inherits Control
-        Friend ReadOnly G As New View
+        Friend ReadOnly Grid As New View
 
         ' The DataGridView moves its current cell to the first row when its handle or binding context
         ' comes; Resync puts the grid's Row back on screen after that.
@@ -41,16 +41,16 @@ Namespace AxVSFlex8U
         End Class
 
         Public Function get_TextMatrix(ByVal row As Integer, ByVal col As Integer) As String
-            If row = 0 Then Return G.Columns(col).HeaderText
-            Return G.Rows(row - 1).Cells(col).Value & ""
+            If row = 0 Then Return Grid.Columns(col).HeaderText
+            Return Grid.Rows(row - 1).Cells(col).Value & ""
         End Function
 
         Public Sub set_TextMatrix(ByVal row As Integer, ByVal col As Integer, ByVal value As String)
-            If row = 0 Then G.Columns(col).HeaderText = value Else G.Rows(row - 1).Cells(col).Value = value
+            If row = 0 Then Grid.Columns(col).HeaderText = value Else Grid.Rows(row - 1).Cells(col).Value = value
         End Sub
 
         Public Sub set_ColHidden(ByVal col As Integer, ByVal value As Boolean)
-            G.Columns(col).Visible = Not value
+            Grid.Columns(col).Visible = Not value
         End Sub
     End Class
 
@@ -67,25 +67,25 @@ Namespace AxVSFlex8U
         Private _row As Integer = 1
 
         Public Sub New()
-            G.Dock = DockStyle.Fill
-            G.ReadOnly = True
-            G.AllowUserToAddRows = False
-            G.AllowUserToDeleteRows = False
-            G.RowHeadersVisible = False
-            G.MultiSelect = False
-            G.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            Grid.Dock = DockStyle.Fill
+            Grid.ReadOnly = True
+            Grid.AllowUserToAddRows = False
+            Grid.AllowUserToDeleteRows = False
+            Grid.RowHeadersVisible = False
+            Grid.MultiSelect = False
+            Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             FormatString = "|||||||||" ' 10 columns and one empty data row until FormatString and Rows say otherwise
             Rows = 2
-            Controls.Add(G)
-            G.Resync = AddressOf Sync
+            Controls.Add(Grid)
+            Grid.Resync = AddressOf Sync
             ' Row follows the user's clicks and keys only, not the DataGridView's own moves of its current cell.
-            AddHandler G.CellMouseDown, Sub(s, e) If e.RowIndex >= 0 Then Row = e.RowIndex + 1
-            AddHandler G.MouseUp, Sub() RaiseEvent MouseUpEvent(Me, New _IVSFlexGridEvents_MouseUpEvent)
-            AddHandler G.KeyUp, Sub()
-                                    If G.CurrentCell IsNot Nothing Then Row = G.CurrentCell.RowIndex + 1
+            AddHandler Grid.CellMouseDown, Sub(s, e) If e.RowIndex >= 0 Then Row = e.RowIndex + 1
+            AddHandler Grid.MouseUp, Sub() RaiseEvent MouseUpEvent(Me, New _IVSFlexGridEvents_MouseUpEvent)
+            AddHandler Grid.KeyUp, Sub()
+                                    If Grid.CurrentCell IsNot Nothing Then Row = Grid.CurrentCell.RowIndex + 1
                                     RaiseEvent KeyUpEvent(Me, New _IVSFlexGridEvents_KeyUpEvent)
                                 End Sub
-            AddHandler G.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent DblClick(Me, EventArgs.Empty)
+            AddHandler Grid.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent DblClick(Me, EventArgs.Empty)
         End Sub
 
         Public Shadows Property TextMatrix(ByVal row As Integer, ByVal col As Integer) As String
@@ -119,10 +119,10 @@ Namespace AxVSFlex8U
         ''' <summary>Row count including the header row.</summary>
         Public Property Rows As Integer
             Get
-                Return G.RowCount + 1
+                Return Grid.RowCount + 1
             End Get
             Set(ByVal value As Integer)
-                G.RowCount = value - 1
+                Grid.RowCount = value - 1
                 If _row >= value Then _row = value - 1
                 Sync()
             End Set
@@ -133,49 +133,49 @@ Namespace AxVSFlex8U
         Public WriteOnly Property FormatString As String
             Set(ByVal value As String)
                 Dim heads() As String = value.Split("|"c)
-                G.ColumnCount = heads.Length
+                Grid.ColumnCount = heads.Length
                 For c As Integer = 0 To heads.Length - 1
                     Dim h As String = heads(c)
                     If h <> "" AndAlso "<^>".Contains(h(0)) Then h = h.Substring(1)
-                    G.Columns(c).HeaderText = h
-                    G.Columns(c).Width = TextRenderer.MeasureText(h & "|", G.Font).Width + 4 ' "|" keeps trailing spaces measured
-                    G.Columns(c).SortMode = DataGridViewColumnSortMode.NotSortable
+                    Grid.Columns(c).HeaderText = h
+                    Grid.Columns(c).Width = TextRenderer.MeasureText(h & "|", Grid.Font).Width + 4 ' "|" keeps trailing spaces measured
+                    Grid.Columns(c).SortMode = DataGridViewColumnSortMode.NotSortable
                 Next
-                G.Columns(0).DefaultCellStyle.BackColor = Drawing.SystemColors.Control
+                Grid.Columns(0).DefaultCellStyle.BackColor = Drawing.SystemColors.Control
                 Sync()
             End Set
         End Property
 
         Public WriteOnly Property Redraw As VSFlex8U.RedrawSettings
             Set(ByVal value As VSFlex8U.RedrawSettings)
-                If value <> VSFlex8U.RedrawSettings.flexRDNone Then G.Refresh()
+                If value <> VSFlex8U.RedrawSettings.flexRDNone Then Grid.Refresh()
             End Set
         End Property
 
         ''' <summary>Appends a row; the item's tab-separated parts fill its cells from column 0.</summary>
         Public Sub AddItem(ByVal item As String)
             Dim cells() As String = item.Split(ControlChars.Tab)
-            Dim r As Integer = G.Rows.Add()
-            For c As Integer = 0 To Math.Min(cells.Length, G.ColumnCount) - 1
-                G.Rows(r).Cells(c).Value = cells(c)
+            Dim r As Integer = Grid.Rows.Add()
+            For c As Integer = 0 To Math.Min(cells.Length, Grid.ColumnCount) - 1
+                Grid.Rows(r).Cells(c).Value = cells(c)
             Next
             Sync()
         End Sub
 
         Public Sub RemoveItem(ByVal row As Integer)
-            G.Rows.RemoveAt(row - 1)
+            Grid.Rows.RemoveAt(row - 1)
             If _row >= Rows Then _row = Rows - 1
             Sync()
         End Sub
 
         ' Shows Row as the DataGridView's current row (none for row 0).
         Private Sub Sync()
-            If _row < 1 OrElse _row > G.RowCount Then
-                G.CurrentCell = Nothing
-                G.ClearSelection()
-            ElseIf G.CurrentCell Is Nothing OrElse G.CurrentCell.RowIndex <> _row - 1 Then
-                Dim col As DataGridViewColumn = G.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.Visible)
-                If col IsNot Nothing Then G.CurrentCell = G.Rows(_row - 1).Cells(col.Index)
+            If _row < 1 OrElse _row > Grid.RowCount Then
+                Grid.CurrentCell = Nothing
+                Grid.ClearSelection()
+            ElseIf Grid.CurrentCell Is Nothing OrElse Grid.CurrentCell.RowIndex <> _row - 1 Then
+                Dim col As DataGridViewColumn = Grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.Visible)
+                If col IsNot Nothing Then Grid.CurrentCell = Grid.Rows(_row - 1).Cells(col.Index)
             End If
         End Sub
 

@@ -107,7 +107,7 @@ Public Class ListTests
             Assert.Equal(2, fg.Rows)
 
             fg.Row = 1
-            Dim g = CType(GetType(AxVSFlexGridAccessors).GetField("G", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fg), DataGridView)
+            Dim g = CType(fg.Controls(0), DataGridView)
             GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, 0)})
             Dim held = Function(v As String) GetType(UseAll).GetField(v & slot).GetValue(Nothing)
             Assert.Equal(ids(1), held("MDSuppID"))
