@@ -21,7 +21,6 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         Else
             strField = "OffReceive_Id"
         End If
-        MD_DAY = Format(dpToDate.Value, "dd")
         Dim SqlCMD As String = ""
         ' Emptying the table first means later steps and the final SELECT see only this run's
         ' categories. A category gets a row only if it has at least one document with Quant > 0 in
@@ -165,7 +164,6 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         Else
             strField = "OffReceive_Id"
         End If
-        MD_DAY = Format(dpToDate.Value, "dd")
         Dim SqlCMD As String = ""
         Dim SqlInsert As String = " Delete Ap_RPT_QTY  insert into Ap_RPT_QTY (Cat_id) select " & strField & " from AP_DocOut where AP_DocOut.Quant > 0  And year(Bill_dt)='" & (Format(dpFromDate.Value, "yyyy")) & "'    group by " & strField & " "
         CNN.Execute(SqlInsert)
