@@ -64,7 +64,7 @@ Public Class FrmDocInList
         Me.Close()
     End Sub
 
-    Private Sub FrmCategory_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub FrmDocInList_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         FG.Width = Width - 50
     End Sub
 

@@ -71,7 +71,7 @@ Public Class FrmDocOutList
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
         Me.Close()
     End Sub
-    Private Sub FrmCategory_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FrmDocOutList_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         FG.Width = Me.Width - 50
     End Sub
     Private Sub FG_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FG.DblClick
@@ -241,7 +241,7 @@ Public Class FrmDocOutList
         frmDoc_Out.Focus()
     End Sub
 
-    Private Sub FrmDocInList_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmDocOutList_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         
         FG.FormatString = "<ລ/ດ |<ເລກທີອອກ       |^ວັນທີອອກ      |<ເລກທີແລະຕົວອັກສອນຫຍໍ້ |^ວັນເດືອນປີເອກະສານ |<ລະດັບລັບ |<ລະດັບດ່ວນ |^ກຳນົດເວລາແກ້ໄຂ|<ອົງການຜູ່ແຕ່ງ          |<ບ່ອນນຳສົ່ງ                 |<ຊື່ເອກະສານ         |<ເລື່ອງ                |<ສະເໜີການນຳ     |<ຂັ້ນຕອນການແກ້ໄຂ      |<ຕອບເອກະສານເລກທີ |<ເນື້ອໃນຄຳຕອບ          |<ຄຳເຫັນຂອງການແກ້ໄຂ       |<ສັງລວມເນື້ອໃນຫຍໍ້          |<ຜູ່ເຊັນເອກະສານ     |^ເອກະສານເຂົ້າທັງໝົດ  |^ຢູ່ເອກະສານສະບັບທີ |^ເກັບມ້ຽນສຳນວນເລກທີ |^ສະຖານະ    |<ຜູ່ບັນທຶກ     |<ເລກບິນ      "
         FG.set_ColHidden(9, True)

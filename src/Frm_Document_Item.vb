@@ -11,7 +11,7 @@ Public Class Frm_Document_Item
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Document_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ເອກກະສານ                                                "
 
         LoadData_new()

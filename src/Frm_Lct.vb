@@ -4,7 +4,7 @@ Public Class Frm_Lct
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Lct_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ລະຫັດ             |<ສະຖານທີ່ເກັບມ້ຽນສຳນວນ                                            "
         LoadData_new()
         ' Opens in add mode with both boxes empty.

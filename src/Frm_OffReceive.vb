@@ -5,7 +5,7 @@ Public Class Frm_OffReceive
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
         Me.Close()
     End Sub
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_OffReceive_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Column 1 holds the code and column 2 the name; selection and delete read these
         ' positions.
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ບ່ອນນຳສົ່ງເອກະສານ                                              "

@@ -6,7 +6,7 @@ Public Class Frm_OffReceive_Item
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_OffReceive_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Column order here (number, code, name) must match the indexes 1 and 2 that FG_DblClick
         ' reads back.

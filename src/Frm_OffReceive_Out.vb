@@ -3,7 +3,7 @@ Public Class Frm_OffReceive_Out
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_OffReceive_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Column 1 holds the code and column 2 the name; the row handlers and delete read those
         ' indexes, so keep the order.
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ບ່ອນນຳສົ່ງເອກະສານ                                              "

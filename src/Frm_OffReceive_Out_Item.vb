@@ -5,7 +5,7 @@ Public Class Frm_OffReceive_Out_Item
     End Sub
 
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_OffReceive_Out_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ບ່ອນນຳສົ່ງເອກກະສານ                                                "
         LoadData_new()
     End Sub

@@ -14,7 +14,7 @@ Public Class Frm_OffSend_Item
     End Sub
 
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_OffSend_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Three columns: running number, code, name. "<" left-aligns a column, and the padding
         ' sets its width.
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ອົງການຜູ້ແຕ່ງເອກກະສານ                                                "

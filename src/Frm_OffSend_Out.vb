@@ -3,7 +3,7 @@ Public Class Frm_OffSend_Out
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_OffSend_Out_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Column 1 holds the code and column 2 the name; FG_SelChange and btnDel_Click read those
         ' indexes, so keep this column order.
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ອົງການຜູ່ແຕ່ງເອກະສານ                                                "

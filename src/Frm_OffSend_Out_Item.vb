@@ -15,7 +15,7 @@ Public Class Frm_OffSend_Out_Item
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_OffSend_Out_Item_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Column order here (row number, code, name) must match the TextMatrix indexes 1 and 2
         ' read in FG_DblClick.

@@ -4,7 +4,7 @@ Public Class Frm_PersRec_Out
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
         Me.Close()
     End Sub
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_PersRec_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ລະຫັດ             |<" & Hd & "                                              "
         Call LoadData_new()
         ' Clearing both boxes at load means the first save takes the empty-id path and gets an

@@ -29,7 +29,7 @@ Public Class Frm_RPT_SATITE_IN
     ''' Each lookup combo starts on its first item so a filter never begins empty. Every filter
     ''' input starts disabled until its checkbox is ticked.
     ''' </summary>
-    Private Sub Frm_S_in_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_RPT_SATITE_IN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.Visible = False
         TextBox2.Items.Clear()
         Call Functions.load_Cmb(" SELECT OffSend_nm FROM AP_OffSend ORDER BY OffSend_id ", "OffSend_nm", TextBox2)

@@ -47,7 +47,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
     Private mSql As String
     Private sql As String
 
-    Private Sub Frm_S_in_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_RPT_SATITE_New_In_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FG.Visible = False
         TextBox2.Items.Clear()
         TextBox2.Items.Add("ທັງໝົດ")

@@ -225,7 +225,7 @@ Partial Class Frm_RPT_SATITE_New_Out
         Me.ClientSize = New System.Drawing.Size(972, 564)
         Me.Name = "Frm_RPT_SATITE_New_Out"
         Me.Text = "ລາຍງານສະຖິຕິເອກະສານອອກ"
-        AddHandler Me.Load, AddressOf Frm_S_in_Load
+        AddHandler Me.Load, AddressOf Frm_RPT_SATITE_New_Out_Load
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents CndClose As System.Windows.Forms.Button

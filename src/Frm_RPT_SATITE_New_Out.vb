@@ -49,7 +49,7 @@ Partial Public Class Frm_RPT_SATITE_New_Out
 
     Dim mSql As String
     Dim sql As String
-    Private Sub Frm_S_in_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_RPT_SATITE_New_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FG.Visible = False
         TextBox2.Items.Clear()
         ' A fixed first item is added ahead of the lookup rows and selected by default. It is

@@ -6,7 +6,7 @@ Imports ADODB
 ''' </summary>
 Public Class Frm_RPT_SATITE_Out
     Dim mSql As String, sql As String = "", MDS As String = "", MDS2 As String = "", MDSD As String = "", MD_CMB1 As String = "", MD_CMB2 As String = "", MD_S As String = ""
-    Private Sub Frm_S_in_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_RPT_SATITE_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.Visible = False
         TextBox2.Items.Clear()
         load_Cmb(" SELECT OffSend_nm FROM AP_OffSend_out ORDER BY OffSend_id ", "OffSend_nm", TextBox2)

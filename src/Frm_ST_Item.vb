@@ -6,7 +6,7 @@ Public Class Frm_ST_Item
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_ST_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Three columns are set here. FG_DblClick reads column 1 as the code and column 2 as the
         ' name.
         FG.FormatString = " ລດ |<ລະຫັດ        |<ຊື່ພະແນກ                   "

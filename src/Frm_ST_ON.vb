@@ -6,7 +6,7 @@ Public Class Frm_ST_ON
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_ST_ON_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ເລກທີເອກກະສານ |<ພະແນກ  |<ລະຫັດ         |<ຊື່ພະແນກ                 "
         LoadData_new()
         ' Column 2 holds the sending department; it is hidden but still read when saving. Columns

@@ -7,7 +7,7 @@ Public Class Frm_ST_OUT
         Me.Close()
     End Sub
 
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_ST_OUT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Column indexes set here are read by position elsewhere: 1 bill number, 2 sect_id, 3
         ' sect_idto, 4 name. A leading < left-aligns the column.
         FG.FormatString = " ລດ |<ເລກທີເອກກະສານ |<ພະແນກ  |<ລະຫັດ  |<ພະແນກ                 "

@@ -12,7 +12,7 @@ Public Class Frm_S_Out
     Dim MD_S As String = ""
 
 
-    Private Sub Frm_S_in_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_S_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FG2.ColHidden(5) = True
         FG2.ColHidden(6) = True

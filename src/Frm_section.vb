@@ -4,7 +4,7 @@ Public Class Frm_section
     Private Sub CndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CndClose.Click
         Me.Close()
     End Sub
-    Private Sub Frm_OffSend_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_section_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FG.FormatString = " ລດ |<ລະຫັດ             |<ຊື່ພະແນກ                                               "
         LoadData_new()
         ' Starts with empty boxes, ready for a new entry.

@@ -34,7 +34,7 @@ Partial Public Class frmDoc_Out
     ''' Fills the receiver and reference lists, then either loads the record chosen for editing or
     ''' starts a new one.
     ''' </summary>
-    Private Sub frmDocIn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDoc_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' "|" separates the three columns; "<" left-aligns and "^" centres a column's text.
         FG.FormatString = "ລ/ດ   |<ຊື່ເອກະສານ                              |^ປະເພດ"
         txtPersRec.Items.Clear()
