@@ -230,13 +230,13 @@ Partial Public Class frmDoc_Out
     End Sub
 
 
-    Private Sub txtItemIN_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBill_no.KeyDown
+    Private Sub txtBill_no_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBill_no.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter : txtBill_Dt.Focus()
         End Select
     End Sub
 
-    Private Sub txtDateIN_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBill_Dt.KeyDown
+    Private Sub txtBill_Dt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBill_Dt.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter : txtNumberIN.Focus()
         End Select
@@ -351,7 +351,7 @@ Partial Public Class frmDoc_Out
 
     End Sub
 
-    Private Sub txtUnit_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Lct_refer.KeyDown
+    Private Sub txt_Lct_refer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Lct_refer.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter : txtQuant.Focus()
         End Select
