@@ -104,15 +104,15 @@ Partial Public Class Frm_RPT_SATITE_New_In
         If MD_DAY = 28 Then
             Dim CrystalReport_RPT_SATETI_Month_28 As New CrystalReport_RPT_SATETI_Month_28
             Dim Frm_view As New FrmPreview
-            Dim Has As String = ""
+            Dim TxtReceive As String = ""
             If Me.RadioButton1.Checked = True Then
                 ' The column heading text follows the same option as chk, so the heading matches
                 ' the grouping.
-                Has = "ອົງກອນຜູ່ແຕ່ງ"
+                TxtReceive = "ອົງກອນຜູ່ແຕ່ງ"
             ElseIf Me.RadioButton2.Checked = True Then
-                Has = "ຊື່ເອກະສານ"
+                TxtReceive = "ຊື່ເອກະສານ"
             Else
-                Has = "ບ່ອນນຳສົ່ງ"
+                TxtReceive = "ບ່ອນນຳສົ່ງ"
             End If
 
             Dim ks As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -133,7 +133,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month_28.ReportDefinition.ReportObjects("Text2")
             ks.Text = Me.txtplace.Text
             ks = CrystalReport_RPT_SATETI_Month_28.ReportDefinition.ReportObjects("Text5")
-            ks.Text = Has
+            ks.Text = TxtReceive
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
                                 "FROM         dbo.AP_RPT_QTY CROSS JOIN  dbo.AP_Office  " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
@@ -161,13 +161,13 @@ Partial Public Class Frm_RPT_SATITE_New_In
         ElseIf MD_DAY = 29 Then
             Dim CrystalReport_RPT_SATETI_Month_29 As New CrystalReport_RPT_SATETI_Month_29
             Dim Frm_view As New FrmPreview
-            Dim Has As String = ""
+            Dim TxtReceive As String = ""
             If Me.RadioButton1.Checked = True Then
-                Has = "ອົງກອນຜູ່ແຕ່ງ"
+                TxtReceive = "ອົງກອນຜູ່ແຕ່ງ"
             ElseIf Me.RadioButton2.Checked = True Then
-                Has = "ຊື່ເອກະສານ"
+                TxtReceive = "ຊື່ເອກະສານ"
             Else
-                Has = "ບ່ອນນຳສົ່ງ"
+                TxtReceive = "ບ່ອນນຳສົ່ງ"
             End If
 
             Dim ks As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -186,7 +186,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month_29.ReportDefinition.ReportObjects("Text2")
             ks.Text = Me.txtplace.Text
             ks = CrystalReport_RPT_SATETI_Month_29.ReportDefinition.ReportObjects("Text5")
-            ks.Text = Has
+            ks.Text = TxtReceive
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
                                 "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
@@ -204,13 +204,13 @@ Partial Public Class Frm_RPT_SATITE_New_In
         ElseIf MD_DAY = 30 Then
             Dim CrystalReport_RPT_SATETI_Month_30 As New CrystalReport_RPT_SATETI_Month_30
             Dim Frm_view As New FrmPreview
-            Dim Has As String = ""
+            Dim TxtReceive As String = ""
             If Me.RadioButton1.Checked = True Then
-                Has = "ອົງກອນຜູ່ແຕ່ງ"
+                TxtReceive = "ອົງກອນຜູ່ແຕ່ງ"
             ElseIf Me.RadioButton2.Checked = True Then
-                Has = "ຊື່ເອກະສານ"
+                TxtReceive = "ຊື່ເອກະສານ"
             Else
-                Has = "ບ່ອນນຳສົ່ງ"
+                TxtReceive = "ບ່ອນນຳສົ່ງ"
             End If
 
             Dim ks As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -229,7 +229,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month_30.ReportDefinition.ReportObjects("Text2")
             ks.Text = Me.txtplace.Text
             ks = CrystalReport_RPT_SATETI_Month_30.ReportDefinition.ReportObjects("Text5")
-            ks.Text = Has
+            ks.Text = TxtReceive
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
                                 "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
@@ -247,13 +247,13 @@ Partial Public Class Frm_RPT_SATITE_New_In
         Else
             Dim CrystalReport_RPT_SATETI_Month As New CrystalReport_RPT_SATETI_Month
             Dim Frm_view As New FrmPreview
-            Dim Has As String = ""
+            Dim TxtReceive As String = ""
             If Me.RadioButton1.Checked = True Then
-                Has = "ອົງກອນຜູ່ແຕ່ງ"
+                TxtReceive = "ອົງກອນຜູ່ແຕ່ງ"
             ElseIf Me.RadioButton2.Checked = True Then
-                Has = "ຊື່ເອກະສານ"
+                TxtReceive = "ຊື່ເອກະສານ"
             Else
-                Has = "ບ່ອນນຳສົ່ງ"
+                TxtReceive = "ບ່ອນນຳສົ່ງ"
             End If
 
             Dim ks As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -272,7 +272,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ks = CrystalReport_RPT_SATETI_Month.ReportDefinition.ReportObjects("Text2")
             ks.Text = Me.txtplace.Text
             ks = CrystalReport_RPT_SATETI_Month.ReportDefinition.ReportObjects("Text5")
-            ks.Text = Has
+            ks.Text = TxtReceive
             tmpSQL = " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax ,AP_Office.Email  " & _
                 "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office " & sql & " and  AP_Office.off_id=N'" & office_id & "'   Order by AP_RPT_QTY.Cat_id  "
             Call LoadData(tmpSQL, RS2)
@@ -347,17 +347,17 @@ Partial Public Class Frm_RPT_SATITE_New_In
             End With
         End If
         Dim nm As String = Nothing
-        Dim Has As String
+        Dim TxtReceive As String
         If Me.RadioButton1.Checked = True Then
-            Has = "ອົງກອນຜູ່ແຕ່ງ"
+            TxtReceive = "ອົງກອນຜູ່ແຕ່ງ"
             CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_OffSend.OffSend_nm FROM AP_RPT_QTY,AP_OffSend WHERE AP_RPT_QTY.Cat_id = AP_OffSend.OffSend_id ")
             If Me.TextBox2.SelectedIndex <> 0 Then nm = Me.TextBox2.Text
         ElseIf Me.RadioButton2.Checked = True Then
-            Has = "ຊື່ເອກະສານ"
+            TxtReceive = "ຊື່ເອກະສານ"
             CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_Document.Dcm_Nm FROM AP_RPT_QTY,AP_Document WHERE AP_RPT_QTY.Cat_id = AP_Document.Dcm_Id ")
             If Me.TextBox5.SelectedIndex <> 0 Then nm = Me.TextBox5.Text
         Else
-            Has = "ບ່ອນນຳສົ່ງ"
+            TxtReceive = "ບ່ອນນຳສົ່ງ"
             CNN.Execute("UPDATE AP_RPT_QTY set Cat_nm = AP_Location.Location_Nm FROM AP_RPT_QTY,AP_Location WHERE AP_RPT_QTY.Cat_id = AP_Location.Location_id ")
             If Me.TextBox4.SelectedIndex <> 0 Then nm = Me.TextBox4.Text
         End If
@@ -379,7 +379,7 @@ Partial Public Class Frm_RPT_SATITE_New_In
         ks = rpts.ReportDefinition.ReportObjects("Text2")
         ks.Text = Me.txtplace.Text
         ks = rpts.ReportDefinition.ReportObjects("Text5")
-        ks.Text = Has
+        ks.Text = TxtReceive
         Dim RS2 As ADODB.Recordset = ExecuteSql(CNN, " SELECT     dbo.AP_RPT_QTY.*, dbo.AP_Office.off_id, dbo.AP_Office.off_nm, dbo.AP_Office.off_StrtL, dbo.AP_Office.off_NoL, dbo.AP_Office.off_VillageL, dbo.AP_Office.Off_DistL,  dbo.AP_Office.Off_ProvL, dbo.AP_Office.Tel, dbo.AP_Office.Fax  " & _
                       "FROM         dbo.AP_RPT_QTY CROSS JOIN   dbo.AP_Office WHERE AP_Office.off_id=? " & If(nm Is Nothing, "", " AND AP_RPT_QTY.Cat_nm=? ") & " Order by AP_RPT_QTY.Cat_id  ", If(nm Is Nothing, {office_id}, {office_id, nm}))
         If RS2.RecordCount <= 0 Then
