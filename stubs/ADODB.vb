@@ -19,7 +19,7 @@ Namespace ADODB
         Public ConnectionString As String = ""
         Public CommandTimeout As Integer = 30
         Public ConnectionTimeout As Integer = 15
-        Private cn As MySqlConnection, tx As MySqlTransaction, b As MySqlConnectionStringBuilder
+        Private cn As MySqlConnection, tx As MySqlTransaction, builder As MySqlConnectionStringBuilder
 
         Public ReadOnly Property State As Integer
             Get
@@ -38,17 +38,17 @@ Namespace ADODB
             Next
             Dim v = Function(k As String) If(d.ContainsKey(k), d(k), "")
             ' A backslash is plain text, as in SQL Server (db/start.sh runs MariaDB with NO_BACKSLASH_ESCAPES).
-            b = New MySqlConnectionStringBuilder With {.ConvertZeroDateTime = True, .NoBackslashEscapes = True,
+            builder = New MySqlConnectionStringBuilder With {.ConvertZeroDateTime = True, .NoBackslashEscapes = True,
                 .ConnectionTimeout = CUInt(ConnectionTimeout), .DefaultCommandTimeout = CUInt(CommandTimeout)}
             If v("Provider").StartsWith("Microsoft.Jet", StringComparison.OrdinalIgnoreCase) Then
-                b.Server = "127.0.0.1" : b.UserID = "Admin"
-                b.Database = Regex.Match(v("Data Source"), "([^\\/]*?)(\.\w*)?$").Groups(1).Value
+                builder.Server = "127.0.0.1" : builder.UserID = "Admin"
+                builder.Database = Regex.Match(v("Data Source"), "([^\\/]*?)(\.\w*)?$").Groups(1).Value
             Else
                 Dim s() As String = v("Data Source").Split(","c)
-                b.Server = s(0).Trim() : If s.Length > 1 Then b.Port = CUInt(s(1).Trim())
-                b.Database = v("Initial Catalog") : b.UserID = v("User ID") : b.Password = v("Password")
+                builder.Server = s(0).Trim() : If s.Length > 1 Then builder.Port = CUInt(s(1).Trim())
+                builder.Database = v("Initial Catalog") : builder.UserID = v("User ID") : builder.Password = v("Password")
             End If
-            Dim c As New MySqlConnection(b.ConnectionString)
+            Dim c As New MySqlConnection(builder.ConnectionString)
             c.Open()
             cn = c
         End Sub
@@ -108,7 +108,7 @@ Namespace ADODB
         ' BACKUP DATABASE x TO DISK = 'file': the same copy made with mariadb-dump.
         Private Sub Backup(ByVal db As String, ByVal file As String)
             Dim psi As New ProcessStartInfo("mariadb-dump", String.Format("--host={0} --port={1} --user={2} --password={3} --result-file=""{4}"" {5}",
-                b.Server, b.Port, b.UserID, b.Password, file, db)) With {.UseShellExecute = False, .RedirectStandardError = True}
+                builder.Server, builder.Port, builder.UserID, builder.Password, file, db)) With {.UseShellExecute = False, .RedirectStandardError = True}
             Using p As Process = Process.Start(psi)
                 Dim err As String = p.StandardError.ReadToEnd()
                 p.WaitForExit()
