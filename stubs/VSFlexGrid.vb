@@ -82,9 +82,9 @@ Namespace AxVSFlex8U
             AddHandler Grid.CellMouseDown, Sub(s, e) If e.RowIndex >= 0 Then Row = e.RowIndex + 1
             AddHandler Grid.MouseUp, Sub() RaiseEvent MouseUpEvent(Me, New _IVSFlexGridEvents_MouseUpEvent)
             AddHandler Grid.KeyUp, Sub()
-                                    If Grid.CurrentCell IsNot Nothing Then Row = Grid.CurrentCell.RowIndex + 1
-                                    RaiseEvent KeyUpEvent(Me, New _IVSFlexGridEvents_KeyUpEvent)
-                                End Sub
+                                       If Grid.CurrentCell IsNot Nothing Then Row = Grid.CurrentCell.RowIndex + 1
+                                       RaiseEvent KeyUpEvent(Me, New _IVSFlexGridEvents_KeyUpEvent)
+                                   End Sub
             AddHandler Grid.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent DblClick(Me, EventArgs.Empty)
         End Sub
 
