@@ -17,9 +17,9 @@ Partial Public Class Frm_RPT_SATITE_New_In
 
         Dim I As Integer
         Dim sqlInsert As String
-        ' The day of dpToDate picks the report layout below (28, 29, 30, otherwise the default).
-        ' The month and year used for counting come from dpFromDate.
-        MD_DAY = Format(dpToDate.Value, "dd")
+        ' The length of dpFromDate's month, the month counted, picks the report layout below
+        ' (28, 29, 30, otherwise the default).
+        MD_DAY = Date.DaysInMonth(dpFromDate.Value.Year, dpFromDate.Value.Month)
         sql_day = ""
         ' The scratch table Ap_RPT_QTY is emptied and refilled on every run, with one row per
         ' distinct category value that has Quant > 0 in the chosen month. Categories with no

@@ -23,9 +23,9 @@ Partial Public Class Frm_RPT_SATITE_New_Out
             Grp = "OffReceive_Id"
         End If
 
-        ' The month comes from dpFromDate, but the report layout is chosen from the day number of
-        ' dpToDate. For example, a dpToDate of 30 June selects the 30-column report.
-        MD_DAY = Format(dpToDate.Value, "dd")
+        ' The month comes from dpFromDate, and so does the report layout: its number of days. For
+        ' example, June selects the 30-column report.
+        MD_DAY = Date.DaysInMonth(dpFromDate.Value.Year, dpFromDate.Value.Month)
 
         Dim Sql1 As String = ""
 

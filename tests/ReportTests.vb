@@ -67,6 +67,9 @@ Public Class ReportTests
         Assert.Equal("ຜູ່ສົ່ງ " & K & "A", Row(t, "A")("Cat_nm"))
         Assert.Equal({3.0, 0.0, 4.0}, {CDbl(Row(t, "A")("QTY3")), CDbl(Row(t, "A")("QTY4")), CDbl(Row(t, "A")("QTY10"))})
         Assert.Equal(5.0, CDbl(Row(t, "B")("QTY28")))
+        ' A later to-month leaves the layout to the counted month.
+        f.DTmonth_from.Value = #3/1/2037#
+        Assert.IsType(Of CrystalReport_RPT_SATETI_Month_28)(Print(f.btnPrint).CryViewer1.ReportSource)
     End Sub
 
     <Fact>
@@ -84,6 +87,8 @@ Public Class ReportTests
         Dim t = Rows(p)
         Assert.Equal("ປະເພດ " & K, Row(t, "D")("Cat_nm"))
         Assert.Equal(3.0, CDbl(Row(t, "D")("QTY5")))
+        f.DTmonth_from.Value = #5/1/2037#
+        Assert.IsType(Of CrystalReport_RPT_SATETI_Month_30)(Print(f.btnPrint).CryViewer1.ReportSource)
     End Sub
 
     <Fact>
