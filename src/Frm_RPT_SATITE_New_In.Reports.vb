@@ -472,6 +472,9 @@ Partial Public Class Frm_RPT_SATITE_New_In
             ' typed text: "12" matches "A0012" but not "120". A % or _ typed by the user also acts
             ' as a wildcard.
             sql = " AND AP_DocIn.Bill_no LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "' "
+            If CheckBox2.Checked = True AndAlso txtSecType.Text <> "" Then
+                sql = sql & " AND AP_DocIn.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
+            End If
             Call LdData(mSql)
         Else
             TextBox1.Enabled = False

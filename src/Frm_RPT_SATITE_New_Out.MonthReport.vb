@@ -456,9 +456,12 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         If CheckBox1.Checked = True Then
 
             TextBox1.Enabled = True
-            ' The leading % matches any Bill_no ending in the typed text. Assigning rather than
-            ' appending discards any SecType condition added earlier.
+            ' The leading % matches any Bill_no ending in the typed text. The current SecType
+            ' condition is added back when that filter is on.
             sql = " AND AP_DocOut.Bill_no LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "' "
+            If CheckBox2.Checked = True AndAlso txtSecType.Text <> "" Then
+                sql = sql & " AND AP_DocOut.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
+            End If
             LdData(mSql)
         Else
             TextBox1.Enabled = False
@@ -470,8 +473,12 @@ Partial Public Class Frm_RPT_SATITE_New_Out
 
             TextBox1.Enabled = True
             ' This runs on every keystroke, so sql always holds the latest Bill_no pattern even
-            ' before Button2 is pressed.
+            ' before Button2 is pressed, followed by the current SecType condition when that
+            ' filter is on.
             sql = " AND AP_DocOut.Bill_no LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "' "
+            If CheckBox2.Checked = True AndAlso txtSecType.Text <> "" Then
+                sql = sql & " AND AP_DocOut.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
+            End If
         Else
             TextBox1.Enabled = False
         End If
@@ -481,8 +488,9 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         If CheckBox2.Checked = True Then
             txtSecType.Enabled = True
 
-            ' Each selection change appends another condition. After two changes both SecType
-            ' values must match, until the next TextBox1 edit resets sql.
+            ' Each selection change removes the earlier SecType condition and appends the new one.
+            Dim secPos As Integer = InStr(sql, " AND AP_DocOut.SecType = ")
+            If secPos > 0 Then sql = Strings.Left(sql, secPos - 1)
             sql = sql & " AND AP_DocOut.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
         Else
             txtSecType.Enabled = False
