@@ -468,13 +468,10 @@ Partial Public Class Frm_RPT_SATITE_New_In
     Private Sub Button2_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
         If CheckBox1.Checked = True Then
             TextBox1.Enabled = True
-            ' The LIKE pattern puts % only in front, so it matches bill numbers that end with the
-            ' typed text: "12" matches "A0012" but not "120". A % or _ typed by the user also acts
-            ' as a wildcard.
-            sql = " AND AP_DocIn.Bill_no LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "' "
-            If CheckBox2.Checked = True AndAlso txtSecType.Text <> "" Then
-                sql = sql & " AND AP_DocIn.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
-            End If
+            ' The filter is built as on each keystroke. Its LIKE pattern puts % only in front, so it
+            ' matches bill numbers that end with the typed text: "12" matches "A0012" but not "120".
+            ' A % or _ typed by the user also acts as a wildcard.
+            TextBox1_TextChanged_1(sender, e)
             Call LdData(mSql)
         Else
             TextBox1.Enabled = False

@@ -456,12 +456,9 @@ Partial Public Class Frm_RPT_SATITE_New_Out
         If CheckBox1.Checked = True Then
 
             TextBox1.Enabled = True
-            ' The leading % matches any Bill_no ending in the typed text. The current SecType
-            ' condition is added back when that filter is on.
-            sql = " AND AP_DocOut.Bill_no LIKE N'%" & Replace(TextBox1.Text, "'", "''") & "' "
-            If CheckBox2.Checked = True AndAlso txtSecType.Text <> "" Then
-                sql = sql & " AND AP_DocOut.SecType = N'" & Replace(txtSecType.Text, "'", "''") & "' "
-            End If
+            ' The filter is built as on each keystroke. The leading % matches any Bill_no ending in
+            ' the typed text.
+            TextBox1_TextChanged_1(sender, e)
             LdData(mSql)
         Else
             TextBox1.Enabled = False
